@@ -1,0 +1,57 @@
+Partial Class MonthViewCAL
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents tblMain As TableLayoutPanel
+    Friend WithEvents tblViewer As TableLayoutPanel
+    Friend WithEvents tblCalendar As TableLayoutPanel
+    Friend WithEvents tblConversions As TableLayoutPanel
+    Friend WithEvents DToday As GlassButton
+    Friend WithEvents DMonth As GlassButton
+    Friend WithEvents tblDays As TableLayoutPanel
+    Friend WithEvents DPrevMonth As GlassButton
+    Friend WithEvents DNextMonth As GlassButton
+    Friend WithEvents D7 As GlassButton
+    Friend WithEvents D6 As GlassButton
+    Friend WithEvents D5 As GlassButton
+    Friend WithEvents D4 As GlassButton
+    Friend WithEvents D3 As GlassButton
+    Friend WithEvents D2 As GlassButton
+    Friend WithEvents D1 As GlassButton
+    Friend WithEvents DM1 As GlassButton
+    Friend WithEvents DM2 As GlassButton
+    Friend WithEvents DM3 As GlassButton
+    Friend WithEvents DM4 As GlassButton
+    Friend WithEvents DM5 As GlassButton
+    Friend WithEvents DM6 As GlassButton
+    Friend WithEvents DM7 As GlassButton
+    Friend WithEvents DM8 As GlassButton
+    Friend WithEvents DM9 As GlassButton
+    Friend WithEvents DM10 As GlassButton
+    Friend WithEvents DM11 As GlassButton
+    Friend WithEvents DM12 As GlassButton
+    Friend WithEvents DM13 As GlassButton
+    Friend WithEvents DM14 As GlassButton
+    Friend WithEvents DM15 As GlassButton
+    Friend WithEvents DM16 As GlassButton
+    Friend WithEvents DM17 As GlassButton
+    Friend WithEvents DM18 As GlassButton
+    Friend WithEvents DM19 As GlassButton
+    Friend WithEvents DM20 As GlassButton
+    Friend WithEvents DM21 As GlassButton
+    Friend WithEvents DM22 As GlassButton
+    Friend WithEvents DM23 As GlassButton
+    Friend WithEvents DM24 As GlassButton
+    Friend WithEvents DM25 As GlassButton
+    Friend WithEvents DM26 As GlassButton
+    Friend WithEvents DM27 As GlassButton
+    Friend WithEvents DM28 As GlassButton
+    Friend WithEvents DM29 As GlassButton
+    Friend WithEvents DM30 As GlassButton
+    Friend WithEvents DM31 As GlassButton
+    Friend WithEvents DM32 As GlassButton
+    Friend WithEvents DM33 As GlassButton
+    Friend WithEvents DM34 As GlassButton
+    Friend WithEvents DM35 As GlassButton
+    Friend WithEvents DM36 As GlassButton
+    Friend WithEvents DM37 As GlassButton
+End Class

@@ -1,0 +1,56 @@
+Partial Class MonthViewCalLittle
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents tblMain As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents tblViewer As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents tblCalendar As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents tblDays As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents D7 As Common.GlassButton
+    Friend WithEvents D6 As Common.GlassButton
+    Friend WithEvents D5 As Common.GlassButton
+    Friend WithEvents D4 As Common.GlassButton
+    Friend WithEvents D3 As Common.GlassButton
+    Friend WithEvents D2 As Common.GlassButton
+    Friend WithEvents D1 As Common.GlassButton
+    Friend WithEvents DM1 As Common.GlassButton
+    Friend WithEvents DM2 As Common.GlassButton
+    Friend WithEvents DM3 As Common.GlassButton
+    Friend WithEvents DM4 As Common.GlassButton
+    Friend WithEvents DM5 As Common.GlassButton
+    Friend WithEvents DM6 As Common.GlassButton
+    Friend WithEvents DM7 As Common.GlassButton
+    Friend WithEvents DM8 As Common.GlassButton
+    Friend WithEvents DM9 As Common.GlassButton
+    Friend WithEvents DM10 As Common.GlassButton
+    Friend WithEvents DM11 As Common.GlassButton
+    Friend WithEvents DM12 As Common.GlassButton
+    Friend WithEvents DM13 As Common.GlassButton
+    Friend WithEvents DM14 As Common.GlassButton
+    Friend WithEvents DM15 As Common.GlassButton
+    Friend WithEvents DM16 As Common.GlassButton
+    Friend WithEvents DM17 As Common.GlassButton
+    Friend WithEvents DM18 As Common.GlassButton
+    Friend WithEvents DM19 As Common.GlassButton
+    Friend WithEvents DM20 As Common.GlassButton
+    Friend WithEvents DM21 As Common.GlassButton
+    Friend WithEvents DM22 As Common.GlassButton
+    Friend WithEvents DM23 As Common.GlassButton
+    Friend WithEvents DM24 As Common.GlassButton
+    Friend WithEvents DM25 As Common.GlassButton
+    Friend WithEvents DM26 As Common.GlassButton
+    Friend WithEvents DM27 As Common.GlassButton
+    Friend WithEvents DM28 As Common.GlassButton
+    Friend WithEvents DM29 As Common.GlassButton
+    Friend WithEvents DM30 As Common.GlassButton
+    Friend WithEvents DM31 As Common.GlassButton
+    Friend WithEvents DM32 As Common.GlassButton
+    Friend WithEvents DM33 As Common.GlassButton
+    Friend WithEvents DM34 As Common.GlassButton
+    Friend WithEvents DM35 As Common.GlassButton
+    Friend WithEvents DM36 As Common.GlassButton
+    Friend WithEvents DM37 As Common.GlassButton
+    Friend WithEvents DM38 As Common.GlassButton
+    Friend WithEvents DM39 As Common.GlassButton
+    Friend WithEvents DM40 As Common.GlassButton
+    Friend WithEvents DM41 As Common.GlassButton
+End Class

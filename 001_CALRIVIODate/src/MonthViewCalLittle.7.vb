@@ -1,0 +1,284 @@
+Option Explicit On
+Imports Common
+Imports System.Globalization
+Partial Public Class MonthViewCalLittle : Inherits System.Windows.Forms.UserControl
+
+#Region " Declarations "
+
+#End Region
+
+#Region " Enums "
+
+    Enum CalendarStyle
+        Gregorian = 0
+        Jalali = 2
+        Hijri = 1
+    End Enum
+    Enum TitleMode
+        Full = 0
+        Brief = 1
+    End Enum
+
+    Enum JalaliMonth
+        فروردین = 1
+        اردیبهشت = 2
+        خرداد = 3
+        تیر = 4
+        مرداد = 5
+        شهریور = 6
+        مهر = 7
+        آبان = 8
+        آذر = 9
+        دی = 10
+        بهمن = 11
+        اسفند = 12
+    End Enum
+    Enum HijriMonth
+        المحرّم = 1
+        صفر = 2
+        Rabi = 3
+        Rabi2 = 4
+        Jumada = 5
+        Jumada2 = 6
+        رجب = 7
+        شعبان = 8
+        رمضان = 9
+        شوّال = 10
+        Dh = 11
+        Dh2 = 12
+
+    End Enum
+
+    Enum GregorianMonth
+        January = 1
+        February = 2
+        March = 3
+        April = 4
+        May = 5
+        June = 6
+        July = 7
+        August = 8
+        September = 9
+        October = 10
+        November = 11
+        December = 12
+    End Enum
+
+    Enum WeekDayGregorian
+        Saturday = 1
+        Sunday = 2
+        Monday = 3
+        Tuesday = 4
+        Wednesday = 5
+        Thursday = 6
+        Friday = 7
+        None = 8
+    End Enum
+
+    Enum WeekdayJalali
+        شنبه = 1
+        یکشنبه = 2
+        دوشنبه = 3
+        سه‌شنبه = 4
+        چهارشنبه = 5
+        پنجشنبه = 6
+        جمعه = 7
+    End Enum
+    Enum WeekdayHijri
+        السَّبْتْ = 1
+        الأَحَد = 2
+        الإِثْنَيْنْ = 3
+        الثُّلاَثَاءْ = 4
+        الأَرْبِعَاء = 5
+        الْخَمِيْسْ = 6
+        الْجُمْعَة = 7
+    End Enum
+    Enum ViewMode
+        Month = 0
+        Year = 1
+        Decade = 2
+        Century = 3
+    End Enum
+    ''' <summary>
+    ''' These share CalendarStyle's values so the two enums convert directly. Local (4) has no
+    ''' CalendarStyle match.
+    ''' </summary>
+    Enum DayType
+        Local = 4
+        Gregorian = CalendarStyle.Gregorian
+        Jalali = CalendarStyle.Jalali
+        Hijri = CalendarStyle.Hijri
+    End Enum
+#End Region
+#Region " Public Fields "
+
+
+    Public Delegate Sub DayClickEventHandler(ByVal sender As Object, ByVal e As EventArgs)
+
+#End Region
+
+
+    ''' <summary>
+    ''' Runs on every resize so the today image always fits its button, 4 px smaller each way. Only
+    ''' the day button whose Tag equals DToday.Tag gets the base and image; every other button is
+    ''' cleared, so the mark never lingers on an old day.
+    ''' </summary>
+    Private Sub CheckImage() Handles tblDays.Resize, Me.Resize
+
+        ' Day buttons are named DM1 to DM42 (six weeks of seven days). The loop stops at the first
+        ' missing name, so the numbering must have no gaps.
+        For I = 1 To 42
+            Dim me1 As GlassButton = CType(tblDays.Controls.Item("DM" & I), GlassButton)
+            If me1 Is Nothing Then Exit For
+            me1.ImageSize = New Size(me1.Width - 4, me1.Height - 4)
+            If (tblDays.Controls("DM" & I).Tag) = DToday.Tag Then
+                me1.ShowBase = GlassButton.MB_ShowBase.Yes
+                me1.Image = My.Resources.TodaysS
+            Else
+                me1.ShowBase = GlassButton.MB_ShowBase.No
+                me1.Image = Nothing
+            End If
+        Next I
+    End Sub
+    Private Sub Now()
+        ' Any month offset is dropped, so the view returns to the current month.
+        _monthDif = 0
+        _currentMonthGr = CInt(Date.Now.ToString("MM", _enCul.DateTimeFormat))
+        ' Hijri month and year come from the date shifted by _hijriCorrection days and formatted
+        ' through _arCul. The other calendars are not shifted.
+        _currentMonthHj = CInt(Date.Now.AddDays(_hijriCorrection).ToString("MM", _arCul.DateTimeFormat))
+        _currentMonthJa = _faCal.GetMonth(Date.Now)
+
+        _currentYearGr = CInt(Date.Now.ToString("yyyy", _enCul.DateTimeFormat))
+        _currentYearHj = CInt(Date.Now.AddDays(_hijriCorrection).ToString("yyyy", _arCul.DateTimeFormat))
+        _currentYearJa = _faCal.GetYear(Date.Now)
+
+        If CalenderType = CalendarStyle.Gregorian Then
+            CurMonth(_currentYearGr, _currentMonthGr)
+        ElseIf CalenderType = CalendarStyle.Hijri Then
+            CurMonth(_currentYearHj, _currentMonthHj)
+        ElseIf CalenderType = CalendarStyle.Jalali Then
+            CurMonth(_currentYearJa, _currentMonthJa)
+
+        End If
+
+    End Sub
+    Private Sub SetFonts()
+        DToday.Font = TitleFont
+        DMonth.Font = SubtitleFont
+        btnT.Font = TitleFont
+        btnToday.Font = SubtitleFont
+        M1.Font = MonthNameFont
+        M2.Font = MonthNameFont
+        M3.Font = MonthNameFont
+        M4.Font = MonthNameFont
+        M5.Font = MonthNameFont
+        M6.Font = MonthNameFont
+        M7.Font = MonthNameFont
+        M8.Font = MonthNameFont
+        M9.Font = MonthNameFont
+        M10.Font = MonthNameFont
+        M11.Font = MonthNameFont
+        M12.Font = MonthNameFont
+    End Sub
+
+    Private Function DayNumber(ByVal dayname As String) As Integer
+        If dayname = "Saturday" Or dayname = "السبت" Then
+            Return 1
+        ElseIf dayname = "Sunday" Or dayname = "الاحد" Then
+            Return 2
+        ElseIf dayname = "Monday" Or dayname = "الاثنين" Then
+            Return 3
+        ElseIf dayname = "Tuesday" Or dayname = "الثلاثاء" Then
+            Return 4
+        ElseIf dayname = "Wednesday" Or dayname = "الاربعاء" Then
+            Return 5
+        ElseIf dayname = "Thursday" Or dayname = "الخمیس" Then
+            Return 6
+        ElseIf dayname = "Friday" Or dayname = "الجمعة" Then
+            Return 7
+        Else
+            ' An unmatched name returns 0, which is outside the 1 to 7 range.
+            Return Nothing
+        End If
+    End Function
+
+
+    ''' <summary>
+    ''' Year and Month are ByRef and get overwritten with the result. Example: 2020/11 plus 14 gives
+    ''' 2022/1. 2020/3 minus 5 gives 2019/10.
+    ''' </summary>
+    Private Function DateCalc(ByRef Year As Integer, ByRef Month As Integer, ByVal Diffs As Integer) As String
+
+        Dim m As Integer = 0
+        Dim y As Integer = 0
+
+        If Diffs > 0 Then
+            If Diffs + Month <= 12 Then
+                m = Diffs + Month
+                y = Year
+            Else
+                Dim sa As Integer = Diffs - (12 - Month)
+                y = Year + 1
+                m = sa Mod 12
+                If m = 0 Then
+                    m = 12
+                End If
+                ' When sa is an exact multiple of 12, the month is already 12 of the year before.
+                ' Example: sa 24 lands on December of Year + 2, not Year + 3.
+                If sa / 12 > 1 Then
+                    If sa Mod 12 = 0 Then
+                        Dim oo As Integer = sa \ 12
+                        y = y + oo - 1
+                    Else
+                        Dim oo As Integer = sa \ 12
+                        y = y + oo
+
+                    End If
+
+                End If
+            End If
+        ElseIf Math.Abs(Diffs) = Month Then
+            m = 12
+            y = Year - 1
+        ElseIf Math.Abs(Diffs) > Month Then
+            Dim asaxx As Integer = Month + Diffs
+            y = Year - 1
+            ' Mod keeps the sign of a negative asaxx. Example: asaxx -2 gives m 10.
+            m = 12 + asaxx Mod 12
+            If System.Math.Abs(asaxx / 12) >= 1 Then
+                ' \ truncates toward zero. Example: asaxx -14 gives sj -1, so y becomes Year - 2.
+                Dim sj As Integer = asaxx \ 12
+                y = y + sj
+            Else
+
+            End If
+        Else
+            m = Month + Diffs
+            y = Year
+        End If
+
+        Year = y : Month = m
+        Return y & "/" & m
+    End Function
+
+
+    ' This version use Minus
+    Private Function DateCalcM(ByVal Year As Integer, ByVal Month As Integer, ByVal Diffs As Integer) As String
+
+        Dim m As Integer = 0
+        Dim y As Integer = 0
+        If Month + Diffs < 1 Then
+            If Month + Diffs = 0 Then
+                m = 12
+                y = Year - 1
+            Else
+                m = 12 - Math.Abs((Month + Diffs)) Mod 12
+                y = CInt(Year + Math.Floor((Month + Diffs - 1) / 12))
+            End If
+        Else : m = Month + Diffs
+            y = Year
+        End If
+        Return y & "/" & m
+    End Function
+End Class

@@ -1,0 +1,57 @@
+Partial Public Class Picker
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents tblMain As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents tblViewer As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents tblCalendar As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents tblDays As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents D7 As CALRIVIO.GlassButton
+    Friend WithEvents D6 As CALRIVIO.GlassButton
+    Friend WithEvents D5 As CALRIVIO.GlassButton
+    Friend WithEvents D4 As CALRIVIO.GlassButton
+    Friend WithEvents D3 As CALRIVIO.GlassButton
+    Friend WithEvents D2 As CALRIVIO.GlassButton
+    Friend WithEvents D1 As CALRIVIO.GlassButton
+    Friend WithEvents DM1 As CALRIVIO.GlassButton
+    Friend WithEvents DM2 As CALRIVIO.GlassButton
+    Friend WithEvents DM3 As CALRIVIO.GlassButton
+    Friend WithEvents DM4 As CALRIVIO.GlassButton
+    Friend WithEvents DM5 As CALRIVIO.GlassButton
+    Friend WithEvents DM6 As CALRIVIO.GlassButton
+    Friend WithEvents DM7 As CALRIVIO.GlassButton
+    Friend WithEvents DM8 As CALRIVIO.GlassButton
+    Friend WithEvents DM9 As CALRIVIO.GlassButton
+    Friend WithEvents DM10 As CALRIVIO.GlassButton
+    Friend WithEvents DM11 As CALRIVIO.GlassButton
+    Friend WithEvents DM12 As CALRIVIO.GlassButton
+    Friend WithEvents DM13 As CALRIVIO.GlassButton
+    Friend WithEvents DM14 As CALRIVIO.GlassButton
+    Friend WithEvents DM15 As CALRIVIO.GlassButton
+    Friend WithEvents DM16 As CALRIVIO.GlassButton
+    Friend WithEvents DM17 As CALRIVIO.GlassButton
+    Friend WithEvents DM18 As CALRIVIO.GlassButton
+    Friend WithEvents DM19 As CALRIVIO.GlassButton
+    Friend WithEvents DM20 As CALRIVIO.GlassButton
+    Friend WithEvents DM21 As CALRIVIO.GlassButton
+    Friend WithEvents DM22 As CALRIVIO.GlassButton
+    Friend WithEvents DM23 As CALRIVIO.GlassButton
+    Friend WithEvents DM24 As CALRIVIO.GlassButton
+    Friend WithEvents DM25 As CALRIVIO.GlassButton
+    Friend WithEvents DM26 As CALRIVIO.GlassButton
+    Friend WithEvents DM27 As CALRIVIO.GlassButton
+    Friend WithEvents DM28 As CALRIVIO.GlassButton
+    Friend WithEvents DM29 As CALRIVIO.GlassButton
+    Friend WithEvents DM30 As CALRIVIO.GlassButton
+    Friend WithEvents DM31 As CALRIVIO.GlassButton
+    Friend WithEvents DM32 As CALRIVIO.GlassButton
+    Friend WithEvents DM33 As CALRIVIO.GlassButton
+    Friend WithEvents DM34 As CALRIVIO.GlassButton
+    Friend WithEvents DM35 As CALRIVIO.GlassButton
+    Friend WithEvents DM36 As CALRIVIO.GlassButton
+    Friend WithEvents DM37 As CALRIVIO.GlassButton
+    Friend WithEvents DM38 As CALRIVIO.GlassButton
+    Friend WithEvents DM39 As CALRIVIO.GlassButton
+    Friend WithEvents DM40 As CALRIVIO.GlassButton
+    Friend WithEvents DM41 As CALRIVIO.GlassButton
+    Friend WithEvents DM42 As CALRIVIO.GlassButton
+End Class

@@ -1,0 +1,29 @@
+Imports DevExpress.XtraEditors
+Imports ZallaVan
+Imports System.ComponentModel
+Namespace ZallaVan
+Partial Public Class frmColorPickerMinimal
+    Inherits DevExpress.XtraEditors.XtraForm
+#Region " Private members "
+
+    Private drawColor As System.Drawing.Color = System.Drawing.Color.Black
+#End Region
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+End Class
+End Namespace
