@@ -4,8 +4,6 @@ Imports mduEnums
 Partial Public Class clsTelvaLinSwiftGadgetShllExt
     Inherits SharpShell.SharpContextMenu.SharpContextMenu
 
-    Private Property _MainContainer As ToolStripMenuItem
-
     Public Function _14_Shortcuts_Dir() As ToolStripMenuItem
         ' Reload re-reads the stored settings, so shortcuts saved after this extension was loaded
         ' are included.

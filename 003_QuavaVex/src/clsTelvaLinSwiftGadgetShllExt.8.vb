@@ -10,11 +10,6 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
 #Region " Context Menu Main Items "
 
 
-    ''' <summary>
-    ''' The handlers below dispose these once their command has been dispatched.
-    ''' </summary>
-    Private Property _MainContainer As ToolStripMenuItem
-
     Private Sub _Resize(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         Dim _ToolStripMenuItem As ToolStripMenuItem = CType(sender, ToolStripMenuItem)
@@ -502,7 +497,7 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
     ''' first and written last, so once it reappears, List.dll and Path.dll already hold this
     ''' command's entries and path.
     ''' </summary>
-    Public Async Sub Command(ByVal _List As List(Of String), ByVal _Path As String, ByVal _Section As Sections)
+    Public Async Sub Command(ByVal _List As List(Of String), Optional ByVal _Path As String = "", Optional ByVal _Section As Sections = Nothing)
 
         Dim o As New TelvaLinSecurity
 
