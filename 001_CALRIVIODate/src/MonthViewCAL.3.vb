@@ -11,7 +11,7 @@ Partial Public Class MonthViewCAL
     ''' right-to-left and left-to-right layouts.
     ''' </summary>
     Private Sub MonthViewCAL_RightToLeftChanged(sender As Object, e As EventArgs) Handles Me.RightToLeftChanged
-        If Me.RightToLeft = Windows.Forms.RightToLeft.Yes Then
+        If Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes Then
             GlassButton1.Image = My.Resources._24x24_GoN
             GlassButton2.Image = My.Resources._24x24_Go
             GlassButton4.Image = My.Resources._24x24_GoN
@@ -40,7 +40,7 @@ Partial Public Class MonthViewCAL
         RaiseEvent DayClick(sender, e)
         If CalenderType = CalendarStyle.Gregorian Then
             selDate = Date.ParseExact(sender.Tag, "yyyy/MM/dd", enCul)
-            btnSelected.RightToLeft = Windows.Forms.RightToLeft.No
+            btnSelected.RightToLeft = System.Windows.Forms.RightToLeft.No
             btnSelected.Text = "Selected Date:" & vbCrLf & selectedDate
         ElseIf CalenderType = CalendarStyle.Hijri Then
             ' Parsed with arCul, unlike the Gregorian branch which uses enCul.
@@ -48,14 +48,14 @@ Partial Public Class MonthViewCAL
             ' Shifts the parsed date back by the Hijri correction. For example, a correction of 1
             ' moves 1445/03/10 to 1445/03/09 before conversion.
             selDate = selDate.AddDays(-1 * _HijriCorrection)
-            btnSelected.RightToLeft = Windows.Forms.RightToLeft.Yes
+            btnSelected.RightToLeft = System.Windows.Forms.RightToLeft.Yes
             btnSelected.Text = "التاريخ المحدد:" & vbCrLf & selectedDate
         Else
             ' Expects exactly three "/"-separated parts (year, month, day). Any other Tag shape
             ' throws here.
             splitDate = selectedDate.Split("/"c)
             selDate = New Date(splitDate(0), splitDate(1), splitDate(2))
-            btnSelected.RightToLeft = Windows.Forms.RightToLeft.Yes
+            btnSelected.RightToLeft = System.Windows.Forms.RightToLeft.Yes
             btnSelected.Text = "تاریخ انتخاب شده:" & vbCrLf & selectedDate
         End If
 
@@ -94,16 +94,16 @@ Partial Public Class MonthViewCAL
         ElseIf _CalendarType = CalendarStyle.Hijri Then
             M1.Text = HijriMonth.المحرّم.ToString
             M2.Text = HijriMonth.صفر.ToString
-            M3.Text = HijriMonth.ربيع_الأوّل.ToString
-            M4.Text = HijriMonth.ربيع_الآخر.ToString
-            M5.Text = HijriMonth.جمادى_الأولى.ToString
-            M6.Text = HijriMonth.جمادى_الآخرة.ToString
+            M3.Text = HijriMonth.ربيع_الاول.ToString
+            M4.Text = HijriMonth.ربيع_الثانى.ToString
+            M5.Text = HijriMonth.جمادى_الاول.ToString
+            M6.Text = HijriMonth.جمادى_الثانى.ToString
             M7.Text = HijriMonth.رجب.ToString
             M8.Text = HijriMonth.شعبان.ToString
             M9.Text = HijriMonth.رمضان.ToString
             M10.Text = HijriMonth.شوّال.ToString
-            M11.Text = HijriMonth.ذو_القعدة.ToString
-            M12.Text = HijriMonth.ذو_الحجة.ToString
+            M11.Text = HijriMonth.ذى_القعدة.ToString
+            M12.Text = HijriMonth.ذى_الحجة.ToString
         Else
             M1.Text = JalaliMonth.فروردین.ToString
             M2.Text = JalaliMonth.اردیبهشت.ToString

@@ -105,16 +105,16 @@ Partial Public Class MonthViewCAL
             ElseIf Me._CalendarType = CalendarStyle.Hijri Then
                 Me.M1.Text = HijriMonth.المحرّم.ToString
                 Me.M2.Text = HijriMonth.صفر.ToString
-                Me.M3.Text = HijriMonth.ربيعالأول.ToString
-                Me.M4.Text = HijriMonth.ربيعالثاني.ToString
-                Me.M5.Text = HijriMonth.جمادىالأولى.ToString
-                Me.M6.Text = HijriMonth.جمادىالثانية.ToString
+                Me.M3.Text = HijriMonth.ربيع_الاول.ToString
+                Me.M4.Text = HijriMonth.ربيع_الثانى.ToString
+                Me.M5.Text = HijriMonth.جمادى_الاول.ToString
+                Me.M6.Text = HijriMonth.جمادى_الثانى.ToString
                 Me.M7.Text = HijriMonth.رجب.ToString
                 Me.M8.Text = HijriMonth.شعبان.ToString
                 Me.M9.Text = HijriMonth.رمضان.ToString
                 Me.M10.Text = HijriMonth.شوّال.ToString
-                Me.M11.Text = HijriMonth.ذوالقعدة.ToString
-                Me.M12.Text = HijriMonth.ذوالحجة.ToString
+                Me.M11.Text = HijriMonth.ذى_القعدة.ToString
+                Me.M12.Text = HijriMonth.ذى_الحجة.ToString
             Else
                 Me.M1.Text = JalaliMonth.فروردین.ToString
                 Me.M2.Text = JalaliMonth.اردیبهشت.ToString

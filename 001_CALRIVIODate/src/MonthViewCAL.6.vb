@@ -167,7 +167,7 @@ Partial Public Class MonthViewCAL
                     Case 3
                         Return WeekdayJalali.دوشنبه.ToString
                     Case 4
-                        Return WeekdayJalali.سه_شنبه.ToString
+                        Return WeekdayJalali.سهشنبه.ToString
                     Case 5
                         Return WeekdayJalali.چهارشنبه.ToString
                     Case 6
@@ -318,15 +318,15 @@ Partial Public Class MonthViewCAL
             DMonth.Text = mt.ToString & "   (" & Year & "/" & Format(Month, "00") & ")"
             ' Gregorian titles read left to right, while the Hijri and Jalali titles below read
             ' right to left.
-            DMonth.RightToLeft = Windows.Forms.RightToLeft.No
+            DMonth.RightToLeft = System.Windows.Forms.RightToLeft.No
         ElseIf CalenderType = CalendarStyle.Hijri Then
             Dim mt As HijriMonth = Month
             DMonth.Text = mt.ToString & "   (" & Year & "/" & Format(Month, "00") & ")"
-            DMonth.RightToLeft = Windows.Forms.RightToLeft.Yes
+            DMonth.RightToLeft = System.Windows.Forms.RightToLeft.Yes
         Else
             Dim mt As JalaliMonth = Month
             DMonth.Text = mt.ToString & "   (" & Year & "/" & Format(Month, "00") & ")"
-            DMonth.RightToLeft = Windows.Forms.RightToLeft.Yes
+            DMonth.RightToLeft = System.Windows.Forms.RightToLeft.Yes
         End If
     End Sub
 End Class

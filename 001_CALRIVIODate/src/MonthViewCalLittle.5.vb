@@ -221,7 +221,7 @@ Partial Public Class MonthViewCalLittle
                     Case 3
                         day = WeekdayJalali.دوشنبه.ToString()
                     Case 4
-                        day = WeekdayJalali.سه_شنبه.ToString()
+                        day = WeekdayJalali.سه‌شنبه.ToString()
                     Case 5
                         day = WeekdayJalali.چهارشنبه.ToString()
                     Case 6

@@ -52,14 +52,7 @@ Partial Public Class MonthViewCalLittle
     Public Event DayClick As DayClickEventHandler
 
 #Region "Fields"
-    ''' <summary>
-    ''' Month and year are kept separately for each reckoning, so each must be updated whenever the
-    ''' shown month changes.
-    ''' </summary>
-    Private _monthDif, _currentMonthGr, _currentMonthHj, _currentMonthJa, _
-        _currentYearGr, _currentYearHj, _currentYearJa As Integer
-    Private _thisMonthDayColor, _lastMonthDaysColor, _nextMonthDaysColor, _
-        _holidaysColor As Color
+    Private _thisMonthDayColor As Color
     Private _weekStartDay As WeekDayGregorian
     Private _calendarViewMode As ViewMode
     Private _selectedDate As String

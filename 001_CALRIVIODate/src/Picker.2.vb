@@ -7,7 +7,7 @@ Partial Public Class Picker
     ''' way in each reading direction.
     ''' </summary>
     Private Sub MonthViewCAL_RightToLeftChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.RightToLeftChanged, MyBase.Load
-        If Me.RightToLeft = Windows.Forms.RightToLeft.Yes Then
+        If Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes Then
 
             GlassButton1.Image = My.Resources._24x24_GoN
             GlassButton2.Image = My.Resources._24x24_Go
@@ -119,16 +119,16 @@ Partial Public Class Picker
             ' names are spelled, underscores included.
             M1.Text = CType(HijriMonth.المحرّم, HijriMonth).ToString
             M2.Text = CType(HijriMonth.صفر, HijriMonth).ToString
-            M3.Text = CType(HijriMonth.الاوّل, HijriMonth).ToString
-            M4.Text = CType(HijriMonth.الاخر, HijriMonth).ToString
-            M5.Text = CType(HijriMonth.جماد_الاولى, HijriMonth).ToString
-            M6.Text = CType(HijriMonth.جماد_الاخرة, HijriMonth).ToString
+            M3.Text = CType(HijriMonth.ربيع_الاول, HijriMonth).ToString
+            M4.Text = CType(HijriMonth.ربيع_الاخر, HijriMonth).ToString
+            M5.Text = CType(HijriMonth.جمادى_الاولى, HijriMonth).ToString
+            M6.Text = CType(HijriMonth.جمادى_الأخرة, HijriMonth).ToString
             M7.Text = CType(HijriMonth.رجب, HijriMonth).ToString
             M8.Text = CType(HijriMonth.شعبان, HijriMonth).ToString
             M9.Text = CType(HijriMonth.رمضان, HijriMonth).ToString
             M10.Text = CType(HijriMonth.شوّال, HijriMonth).ToString
-            M11.Text = CType(HijriMonth.ذوالقعدة, HijriMonth).ToString
-            M12.Text = CType(HijriMonth.ذوالحجة, HijriMonth).ToString
+            M11.Text = CType(HijriMonth.ذو_القعدة, HijriMonth).ToString
+            M12.Text = CType(HijriMonth.ذو_الحجة, HijriMonth).ToString
         Else
             M1.Text = CType(JalaliMonth.فروردین, JalaliMonth).ToString
             M2.Text = CType(JalaliMonth.اردیبهشت, JalaliMonth).ToString

@@ -72,8 +72,6 @@ Partial Public Class Picker
         If _CalendarViewMode = ViewMode.Year Then
             _CalendarViewMode = ViewMode.Month : Me.tblViewer.ColumnStyles(1).Width = 100 : Me.tblViewer.ColumnStyles(2).Width = 0
 
-            ' This reads the public CalenderType property, which is separate storage from the
-            ' _CalendarType field tested in the Decade branch.
             If CalenderType = CalendarStyle.Gregorian Then
                 ' In Year view sender.Tag is the month number 1 to 12 assigned in the Decade
                 ' branch.
@@ -117,16 +115,16 @@ Partial Public Class Picker
 
                 Me.M1.Text = HijriMonth.المحرّم.ToString
                 Me.M2.Text = HijriMonth.صفر.ToString
-                Me.M3.Text = HijriMonth.ربيع_الأوّل.ToString
-                Me.M4.Text = HijriMonth.ربيع_الثاني.ToString
-                Me.M5.Text = HijriMonth.جمادى_الأولى.ToString
-                Me.M6.Text = HijriMonth.جمادى_الثانية.ToString
+                Me.M3.Text = HijriMonth.ربيع_الاول.ToString
+                Me.M4.Text = HijriMonth.ربيع_الاخر.ToString
+                Me.M5.Text = HijriMonth.جمادى_الاولى.ToString
+                Me.M6.Text = HijriMonth.جمادى_الأخرة.ToString
                 Me.M7.Text = HijriMonth.رجب.ToString
                 Me.M8.Text = HijriMonth.شعبان.ToString
                 Me.M9.Text = HijriMonth.رمضان.ToString
                 Me.M10.Text = HijriMonth.شوّال.ToString
-                Me.M11.Text = HijriMonth.ذوالقعده.ToString
-                Me.M12.Text = HijriMonth.ذوالحجّه.ToString
+                Me.M11.Text = HijriMonth.ذو_القعدة.ToString
+                Me.M12.Text = HijriMonth.ذو_الحجة.ToString
 
             Else
 
@@ -191,8 +189,6 @@ Partial Public Class Picker
         Me.tblViewer.ColumnStyles(1).Width = 100
         Me.tblViewer.ColumnStyles(2).Width = 0
     End Sub
-
-    Public Property CalenderType As CalendarStyle
 
     Private Sub DToday_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DToday.Click
         Me.MonthDif = 0

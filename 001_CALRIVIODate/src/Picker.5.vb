@@ -397,18 +397,18 @@ Partial Public Class Picker
 
         If CalenderType = CalendarStyle.Gregorian Then
             DMonth.Text = GrMonthName.ToString() & "   (" & Year & "/" & Format(Month, "00") & ")"
-            DMonth.RightToLeft = Windows.Forms.RightToLeft.No
+            DMonth.RightToLeft = System.Windows.Forms.RightToLeft.No
         Else
             ' Arabic and Persian month names read right to left, while the Gregorian name reads
             ' left to right.
             If CalenderType = CalendarStyle.Hijri Then
                 DMonth.Text = HjMonthName.ToString() & "   (" & Year & "/" & Format(Month, "00") & ")"
-                DMonth.RightToLeft = Windows.Forms.RightToLeft.Yes
+                DMonth.RightToLeft = System.Windows.Forms.RightToLeft.Yes
             Else
                 DMonth.Text = JaMonthName.ToString() & "   (" & Year & "/" & Format(Month, "00") & ")"
 
 
-                DMonth.RightToLeft = Windows.Forms.RightToLeft.Yes
+                DMonth.RightToLeft = System.Windows.Forms.RightToLeft.Yes
             End If
 
         End If

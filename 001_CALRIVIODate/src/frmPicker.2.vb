@@ -1,15 +1,13 @@
 Partial Class frmPicker
     Inherits System.Windows.Forms.Form
 
-    Public Property CalenderType As CalendarStyle
-
     ''' <summary>
     ''' This runs on Load as well as on RightToLeftChanged, so the arrows start out correct. In each
     ''' pair (1/2 and 3/4) the two images are swapped, so the arrow glyphs mirror together with the
     ''' layout.
     ''' </summary>
     Private Sub MonthViewCAL_RightToLeftChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.RightToLeftChanged, MyBase.Load
-        If RightToLeft = Windows.Forms.RightToLeft.Yes Then
+        If RightToLeft = System.Windows.Forms.RightToLeft.Yes Then
             Me.GlassButton1.Image = My.Resources._24x24_GoN
             Me.GlassButton2.Image = My.Resources._24x24_Go
             Me.GlassButton4.Image = My.Resources._24x24_GoN
@@ -57,16 +55,16 @@ Partial Class frmPicker
         ElseIf _CalendarType = CalendarStyle.Hijri Then
             M1.Text = HijriMonth.المحرّم.ToString
             M2.Text = HijriMonth.صفر.ToString
-            M3.Text = HijriMonth.ربيع_الاول.ToString
+            M3.Text = HijriMonth.ربيع_الأول.ToString
             M4.Text = HijriMonth.ربيع_الثاني.ToString
-            M5.Text = HijriMonth.جمادي_الاولى.ToString
-            M6.Text = HijriMonth.جمادي_الثانية.ToString
+            M5.Text = HijriMonth.جمادى_الأولى.ToString
+            M6.Text = HijriMonth.جمادى_الآخرة.ToString
             M7.Text = HijriMonth.رجب.ToString
             M8.Text = HijriMonth.شعبان.ToString
             M9.Text = HijriMonth.رمضان.ToString
             M10.Text = HijriMonth.شوّال.ToString
-            M11.Text = HijriMonth.ذي_القعده.ToString
-            M12.Text = HijriMonth.ذي_الحجه.ToString
+            M11.Text = HijriMonth.ذو_القعدة.ToString
+            M12.Text = HijriMonth.ذو_الحجة.ToString
         Else
             M1.Text = JalaliMonth.فروردین.ToString
             M2.Text = JalaliMonth.اردیبهشت.ToString
@@ -97,8 +95,6 @@ Partial Class frmPicker
         M10.Tag = 10
         M11.Tag = 11
         M12.Tag = 12
-        ' The year label follows the public CalenderType property, while the month names above
-        ' follow _CalendarType.
         If CalenderType = CalendarStyle.Gregorian Then
             btnT.Text = CurrentYearGr
 

@@ -107,10 +107,10 @@ Partial Class frmPicker
             ElseIf _CalendarType = CalendarStyle.Hijri Then
                 M1.Text = HijriMonth.المحرّم.ToString
                 M2.Text = HijriMonth.صفر.ToString
-                M3.Text = HijriMonth.ربيع_ألاول.ToString
-                M4.Text = HijriMonth.ربيع_ألاخر.ToString
-                M5.Text = HijriMonth.جمادى_ألاولى.ToString
-                M6.Text = HijriMonth.جمادى_ألاخرة.ToString
+                M3.Text = HijriMonth.ربيع_الأول.ToString
+                M4.Text = HijriMonth.ربيع_الثاني.ToString
+                M5.Text = HijriMonth.جمادى_الأولى.ToString
+                M6.Text = HijriMonth.جمادى_الآخرة.ToString
                 M7.Text = HijriMonth.رجب.ToString
                 M8.Text = HijriMonth.شعبان.ToString
                 M9.Text = HijriMonth.رمضان.ToString

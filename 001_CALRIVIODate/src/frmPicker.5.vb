@@ -196,7 +196,7 @@ Partial Friend Class frmPicker
                     Case 3
                         Return WeekdayJalali.دوشنبه.ToString()
                     Case 4
-                        Return WeekdayJalali.سه‌شنبه.ToString()
+                        Return WeekdayJalali.سه_شنبه.ToString()
                     Case 5
                         Return WeekdayJalali.چهارشنبه.ToString()
                     Case 6
