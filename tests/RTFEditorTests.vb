@@ -1,15 +1,130 @@
+Imports System.Drawing.Printing
+Imports System.Globalization
+Imports System.Reflection
 Imports GARTALIN.Office
 Imports Xunit
 
 Public Class RTFEditorTests
-    ' The editor builds its menu, its three bars and its rich text box, which holds what is typed.
+    Private Shared ReadOnly Field As Func(Of String, FieldInfo) =
+        Function(name) GetType(AdvancedRTFEditor).GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic)
+
+    ' Save writes rich text to the file last opened or saved (no dialog then); New empties the
+    ' editor and forgets that file.
     <Fact>
-    Public Sub ConstructsWithItsBarsAndHoldsTypedText()
+    Public Sub SaveWritesRichTextToItsFileAndNewStartsAfresh()
+        Dim path = IO.Path.GetTempFileName()
+        Using editor As New AdvancedRTFEditor(), loaded As New RichTextBox()
+            editor.rtbText.Text = "bold word"
+            editor.rtbText.Select(0, 4)
+            editor.btnBold.PerformClick()
+            Field("filePath").SetValue(editor, path)
+            editor.SaveToolStripMenuItem.PerformClick()
+            loaded.LoadFile(path, RichTextBoxStreamType.RichText)
+            loaded.Select(0, 4)
+            Assert.Equal("bold word", loaded.Text.TrimEnd())
+            Assert.True(loaded.SelectionFont.Bold)
+            editor.btnNew.PerformClick()
+            Assert.Equal("", editor.rtbText.Text)
+            Assert.Equal("", Field("filePath").GetValue(editor))
+        End Using
+        IO.File.Delete(path)
+    End Sub
+
+    ' The printed pages carry the editor's whole text, page after page, and then stop.
+    <Fact>
+    Public Sub PrintPagesCarryTheWholeText()
+        Using editor As New AdvancedRTFEditor(), page As New Bitmap(850, 1100), g = Graphics.FromImage(page)
+            editor.rtbText.Text = String.Join(vbLf, Enumerable.Repeat("a line of the editor's text", 200))
+            Dim raise = Sub(name As String, e As EventArgs) GetType(PrintDocument).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(editor.PrintDocument1, {e})
+            raise("OnBeginPrint", New PrintEventArgs())
+            Dim pages = 0, args As PrintPageEventArgs
+            Do
+                args = New PrintPageEventArgs(g, New Rectangle(100, 100, 650, 900), New Rectangle(0, 0, 850, 1100), Nothing)
+                raise("OnPrintPage", args)
+                pages += 1
+            Loop While args.HasMorePages AndAlso pages < 100
+            Assert.InRange(pages, 2, 99)
+            Assert.Equal(editor.rtbText.TextLength, Field("printedChars").GetValue(editor))
+        End Using
+    End Sub
+
+    ' Typed text is held by the editor's box; Undo, Redo, Select All, Cut and Paste act on it.
+    <Fact>
+    Public Sub EditCommandsActOnTheTypedText()
         Using editor As New AdvancedRTFEditor()
-            Assert.Equal({"ToolStrip1", "ToolStrip2", "ToolStrip3"},
-                         editor.ToolStripContainer1.TopToolStripPanel.Controls.Cast(Of Control).Select(Function(c) c.Name).OrderBy(Function(n) n))
             editor.rtbText.SelectedText = "typed text"
+            editor.btnUndo.PerformClick()
+            Assert.Equal("", editor.rtbText.Text)
+            editor.RedoToolStripMenuItem.PerformClick()
             Assert.Equal("typed text", editor.rtbText.Text)
+            editor.SelectAllToolStripMenuItem.PerformClick()
+            Assert.Equal(10, editor.rtbText.SelectionLength)
+            editor.btnCut.PerformClick()
+            Assert.Equal("", editor.rtbText.Text)
+            editor.PasteToolStripMenuItem.PerformClick()
+            Assert.Equal("typed text", editor.rtbText.Text.TrimEnd())
+        End Using
+    End Sub
+
+    ' Bold toggles on the selection, the font and size boxes keep its style, Uppercase keeps it selected.
+    <Fact>
+    Public Sub CharacterCommandsChangeTheSelection()
+        Using editor As New AdvancedRTFEditor()
+            editor.rtbText.Text = "hello world"
+            editor.rtbText.Select(0, 5)
+            editor.btnBold.PerformClick()
+            editor.cbFonts.SelectedIndex = editor.cbFonts.Items.Count - 1
+            editor.cbbSize.Text = "14"
+            Assert.Equal(editor.cbFonts.Text, editor.rtbText.SelectionFont.Name)
+            Assert.Equal(14, editor.rtbText.SelectionFont.Size)
+            Assert.True(editor.rtbText.SelectionFont.Bold)
+            editor.btnBold.PerformClick()
+            Assert.False(editor.rtbText.SelectionFont.Bold)
+            editor.UppercaseToolStripMenuItem.PerformClick()
+            Assert.Equal("HELLO world", editor.rtbText.Text)
+            Assert.Equal(5, editor.rtbText.SelectionLength)
+        End Using
+    End Sub
+
+    ' Alignment and numbering act on every paragraph the selection touches, and on no other.
+    <Fact>
+    Public Sub ParagraphCommandsActOnTheSelectedParagraphs()
+        Using editor As New AdvancedRTFEditor()
+            editor.rtbText.Text = "first" & vbLf & "second" & vbLf & "third"
+            editor.rtbText.Select(8, 7)
+            editor.CenterToolStripMenuItem.PerformClick()
+            Assert.Equal(HorizontalAlignment.Center, editor.rtbText.SelectionAlignment)
+            editor.btnNumbering.PerformClick()
+            Assert.Equal({"first", "1. second", "2. third"}, editor.rtbText.Lines)
+        End Using
+    End Sub
+
+    ' Auto Text writes the current date in the format that its item shows.
+    <Fact>
+    Public Sub AutoTextWritesTheDateInTheItemsFormat()
+        Using editor As New AdvancedRTFEditor()
+            editor.ToolStripMenuItem19.PerformClick()
+            Assert.Equal(Now.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture), editor.rtbText.Text)
+        End Using
+    End Sub
+
+    ' Find selects the first match, Find Next the next, past the last it starts over; Clear empties
+    ' the search, after which Find Next does nothing.
+    <Fact>
+    Public Sub FindSelectsEachMatchInTurnAndClearStartsOver()
+        Using editor As New AdvancedRTFEditor()
+            editor.rtbText.Text = "one two one"
+            editor.txtFind.Text = "one"
+            editor.ToolStripButton3.PerformClick()
+            Assert.Equal({0, 3}, {editor.rtbText.SelectionStart, editor.rtbText.SelectionLength})
+            editor.ToolStripButton4.PerformClick()
+            Assert.Equal({8, 3}, {editor.rtbText.SelectionStart, editor.rtbText.SelectionLength})
+            editor.ToolStripButton4.PerformClick()
+            editor.ToolStripButton4.PerformClick()
+            Assert.Equal({0, 3}, {editor.rtbText.SelectionStart, editor.rtbText.SelectionLength})
+            editor.ToolStripButton1.PerformClick()
+            editor.ToolStripButton4.PerformClick()
+            Assert.Equal("", editor.txtFind.Text)
         End Using
     End Sub
 End Class
