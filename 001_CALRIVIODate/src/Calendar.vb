@@ -60,6 +60,16 @@ Public Class Calendar
         arCal = New HijriCalendar()
         enCal = New GregorianCalendar(GregorianCalendarTypes.USEnglish)
         faCal = New PersianCalendar()
+        Try
+            faCul.DateTimeFormat.Calendar = faCal
+            arCul.DateTimeFormat.Calendar = arCal
+        Catch ex As ArgumentOutOfRangeException
+            ' Mono lists neither calendar for fa-IR or ar-SA and its setter refuses them, so the
+            ' field behind the setter takes them.
+            Dim calField = GetType(DateTimeFormatInfo).GetField("calendar", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+            calField.SetValue(faCul.DateTimeFormat, faCal)
+            calField.SetValue(arCul.DateTimeFormat, arCal)
+        End Try
     End Sub
 
 #End Region
@@ -251,7 +261,7 @@ Public Class Calendar
 
             ddiff = DateAdd(DateInterval.Day, days, ddiff)
 
-            Dim res As String = dgr.ToString("yyyy/MM/dd", enCul.DateTimeFormat)
+            Dim res As String = ddiff.ToString("yyyy/MM/dd", enCul.DateTimeFormat)
             Return res
 
         Catch ex As Exception
@@ -312,12 +322,11 @@ Public Class Calendar
         ' Year to Month
         year -= 1331
         year *= 365
-        ' year \ 365 recovers the number of elapsed years, and one day is added per four of them.
-        ' For 1339: 8 years, 2920 days, plus 2, giving 2922.
-        year += Fix(year \ 365 / 4)
-        If IsKabiseh(Mid(shdate, 1, 4) + "/01/01") Then
-            year -= 1
-        End If
+        ' One day more for each leap year from 1331 up to the year before. For 1339: 8 years,
+        ' 2920 days, plus 2 (1333 and 1337), giving 2922.
+        For i As Integer = 1331 To CInt(Mid(shdate, 1, 4)) - 1
+            If IsKabiseh(CStr(i)) Then year += 1
+        Next
 
         ' Month
         If (month <= 6) Then
@@ -348,23 +357,12 @@ Public Class Calendar
         Dim res As Boolean
         Dim year As String
         year = Mid(shdate, 1, 4)
-        Dim i As Long
         Dim thisYear As Long
         thisYear = Val(year)
 
-        ' A year counts as leap only when it equals 1331 + 4k. 1335 is true and 1336 is false.
-        ' Years before 1331, or non-numeric years (Val gives 0), never enter the loop and return
-        ' False.
-        For i = 1331 To thisYear Step 4
-            If i = year Then
-                res = True
-            Else
-                res = False
-            End If
-            If i > year Then
-                Exit For
-            End If
-        Next
+        ' The 33-year rule of SunCalendar.IsKabiseh: 1399 and 1403 are leap, 1404 is not. A
+        ' non-numeric year (Val gives 0) returns False.
+        res = SunCalendar.IsKabiseh(CInt(thisYear))
         Return res
 
     End Function

@@ -32,13 +32,13 @@ Public Module SunCalendar
     ''' <summary>
     ''' Numbering runs from 1 (شنبه) to 7 (جمعه), the same as ShamsiWeekDay_number and DayOfWeek.
     ''' The member names become output text through ToString, so renaming a member changes the
-    ''' returned strings.
+    ''' returned strings. The underscore in سه_شنبه is printed as a space.
     ''' </summary>
     Enum DayName
         شنبه = 1
         يکشنبه = 2
         دوشنبه = 3
-        av = 4
+        سه_شنبه = 4
         چهارشنبه = 5
         پنجشنبه = 6
         جمعه = 7
@@ -108,11 +108,7 @@ Public Module SunCalendar
                         IsShamsi = False
                     End If
                 ElseIf Val(m) = 12 Then
-                    ' KabiseYear is overwritten on every pass, so it ends True only when y − 1201
-                    ' is a multiple of 4. For example, 1397 gives 196, so it is leap.
-                    For i = 1201 To Val(y) Step 4
-                        If i = y Then KabiseYear = True Else KabiseYear = False
-                    Next
+                    KabiseYear = IsKabiseh(CInt(Val(y)))
                     If KabiseYear = False Then
                         If Val(d) >= 1 And Val(d) <= 29 Then
                             IsShamsi = True
@@ -139,17 +135,11 @@ Public Module SunCalendar
 
     '‫اين تابع مشخص مي کند که يک تاريخ هجری شمسی کبيسه است يا خير
     Function IsKabiseh(ByVal shdate As String) As Boolean
-        Dim SearchYear As Long
         Dim year As String
         year = Mid(shdate, 1, 4)
         If IsShamsiStyle(shdate) = True Then
-            ' Leap only when year − 1331 is a multiple of 4; for example, 1399 and 1403 are leap.
-            ' This differs from the Integer overload. DayOfYear and DayOfWeek pass Integers and so
-            ' use the 33-year rule, while every caller that passes a string uses this one.
-            For SearchYear = 1331 To Val(year) Step 4
-                If SearchYear = year Then IsKabiseh = True Else IsKabiseh = False
-                If SearchYear > year Then Exit For
-            Next
+            ' The same 33-year rule as the Integer overload; for example, 1399 and 1403 are leap.
+            IsKabiseh = IsKabiseh(CInt(year))
         Else
             ' Invalid input shows a message box and returns False.
             MsgBox(shdate & " is not a valid Hijri Shamsi date.", MsgBoxStyle.Critical, "Shamsi")
@@ -158,7 +148,7 @@ Public Module SunCalendar
 
     '‫اين تابع نام اولين روز هفته مربوط به يک ماه از يک تاريخ هجری شمسی را باز مي گرداند
     Function FirstDayNameOfMonth(ByVal SunDate As String) As String
-        ' Keeps the yyyy/mm/ prefix. A value of 4 returns the member name av as text.
+        ' Keeps the yyyy/mm/ prefix.
         Dim ShDate As String = Mid(SunDate, 1, 8) & "01"
         Select Case ShamsiWeekDay_number(ShDate)
             Case 1
@@ -168,7 +158,7 @@ Public Module SunCalendar
             Case 3
                 Return DayName.دوشنبه.ToString
             Case 4
-                Return DayName.av.ToString
+                Return "سه شنبه"
             Case 5
                 Return DayName.چهارشنبه.ToString
             Case 6
@@ -192,7 +182,7 @@ Public Module SunCalendar
             Case 3
                 Return DayName.دوشنبه.ToString
             Case 4
-                Return DayName.av.ToString
+                Return "سه شنبه"
             Case 5
                 Return DayName.چهارشنبه.ToString
             Case 6
@@ -378,8 +368,9 @@ Public Module SunCalendar
             d = Mid(shdate, 9, 2)
             y1 -= 1331
             y1 *= 365
-            y1 += Fix((y1 \ 365) / 4)
-            If IsKabiseh(Mid(shdate, 1, 4) & "/01/01") Then y1 -= 1
+            For i As Integer = 1331 To CInt(Mid(shdate, 1, 4)) - 1
+                If IsKabiseh(i) Then y1 += 1
+            Next
             If m <= 6 Then
                 s = m * 31
             End If
@@ -393,8 +384,8 @@ Public Module SunCalendar
                 add_days += 29
             End If
             num = y1 + d + s + add_days
-            ' Remainder 0 maps to 6, 1 maps to 7, and 2 to 6 map to 1 to 5. For example, day 0
-            ' (1331/01/01) gives 6, which is پنجشنبه.
+            ' Remainder 0 maps to 6, 1 maps to 7, and 2 to 6 map to 1 to 5. For example, day 1
+            ' (1331/01/01) gives 7, which is جمعه.
             rtn = num Mod 7 - 1
             If num Mod 7 - 1 = -1 Then rtn = 6
             If num Mod 7 - 1 = 0 Then rtn = 7
@@ -436,7 +427,7 @@ Public Module SunCalendar
     Function Shamsi2Day(ByVal shdate As String) As Long
         Dim num, add_days, s, y1, m, d As Double
         Dim rtn As Long
-        ' Day number counted from 1952/03/20, where 1331/01/01 is day 0 and 1332/02/05 is day 401
+        ' Day number counted from 1952/03/20, where 1331/01/01 is day 1 and 1332/02/05 is day 401
         ' (365 + 31 + 5). Invalid input shows a message box and returns 0.
         If IsShamsiStyle(shdate) = True Then
             y1 = Mid(shdate, 1, 4)
@@ -444,12 +435,11 @@ Public Module SunCalendar
             d = Mid(shdate, 9, 2)
             y1 -= 1331
             y1 *= 365
-            ' y1 \ 365 recovers the number of years, so one day is added per four complete years.
-            ' For 1336 that is 5 years, adding 1.
-            y1 += Fix((y1 \ 365) / 4)
-            ' Subtracts 1 in years that pass the string IsKabiseh (1331, 1335, ...). The reverse
-            ' conversion adds it back.
-            If IsKabiseh(Mid(shdate, 1, 4) & "/01/01") Then y1 -= 1
+            ' One day more for each leap year from 1331 up to the year before. For 1336 that is
+            ' 5 years and 1333, adding 1.
+            For i As Integer = 1331 To CInt(Mid(shdate, 1, 4)) - 1
+                If IsKabiseh(i) Then y1 += 1
+            Next
             ' m counts the months already elapsed: 31 days each for up to six months, then 186
             ' plus 30 for each month beyond the sixth.
             If m <= 6 Then
@@ -514,7 +504,6 @@ Public Module SunCalendar
     'اين تابع يک تاريخ ميلادی را به تاريخ هجری شمسی تبديل نموده و برمي گرداند
     Function Miladi2Shamsi(ByVal mdate As String) As String
         Dim FinalDay As Double
-        Dim i As Integer
         Dim Year As Double
         Dim FinalString As String = ""
         Dim FinalMonth As String = ""
@@ -524,18 +513,14 @@ Public Module SunCalendar
             ' Uses the same year and month split as the private shamsi function, applied to this
             ' date instead of today. Keep the copies in step.
             FinalDay = DateDiff("d", "1952/03/20", mdate)
-            i = 4
-            Do While FinalDay >= 365
+            Do While FinalDay > 365
                 FinalDay -= 365
-                i -= 1
-                If i = 0 Then i = 4 : FinalDay -= 1
+                If IsKabiseh(CInt(Val(Year) + 1331)) Then FinalDay -= 1
 
 
                 Year += 1
             Loop
             Year += 1331
-            shdate = Year & "/01/01"
-            If IsKabiseh(shdate) Then FinalDay += 1
             If Val(FinalDay) <= 186 Then
 
                 FinalString = (FinalDay \ 31) + 1
@@ -585,7 +570,6 @@ Public Module SunCalendar
     'اين تابع يک تاريخ ميلادی را به تاريخ طولانی شمسی تبديل نموده و برمي گرداند
     Function Miladi2ShamsiLong(ByVal mdate As String) As String
         Dim FinalDay As Double
-        Dim i As Integer
         Dim Year As Double
         Dim FinalString As String = ""
         Dim FinalMonth As String = ""
@@ -594,18 +578,14 @@ Public Module SunCalendar
         If IsDate(mdate) Then
             ' The body is identical to Miladi2Shamsi, so this also returns the yyyy/mm/dd text.
             FinalDay = DateDiff("d", "1952/03/20", mdate)
-            i = 4
-            Do While FinalDay >= 365
+            Do While FinalDay > 365
                 FinalDay -= 365
-                i -= 1
-                If i = 0 Then i = 4 : FinalDay -= 1
+                If IsKabiseh(CInt(Val(Year) + 1331)) Then FinalDay -= 1
 
 
                 Year += 1
             Loop
             Year += 1331
-            shdate = Year & "/01/01"
-            If IsKabiseh(shdate) Then FinalDay += 1
             If Val(FinalDay) <= 186 Then
 
                 FinalString = (FinalDay \ 31) + 1
@@ -656,8 +636,8 @@ Public Module SunCalendar
     Function Shamsi2Miladi(ByVal shdate As String) As String
         Dim rtn As String = ""
         Dim days As Double
-        ' Day 0 of Shamsi2Day is this date. So 1331/01/01 maps here, and 1332/01/01 (day 366) maps
-        ' to 1953/03/21.
+        ' Day 0 of Shamsi2Day is this date. So 1331/01/01 (day 1) maps to 1952/03/21, and
+        ' 1332/01/01 (day 366) maps to 1953/03/21.
         Dim dateMiladi As System.DateTime = Date.Parse("1952/03/20", New CultureInfo("en-US"))
         ' Input that is not in yyyy/mm/dd form returns an empty string with no message box.
         If IsShamsiStyle(shdate) Then
@@ -671,7 +651,6 @@ Public Module SunCalendar
     'اين تابع يک تاريخ هجری شمسی را دريافت نموده و ابتدا آن را به صورت متغير تاريخ روز درآورده و مقدار روز مشخص شده را با آن جمع زده و نتيجه را برمي گرداند
     Function ShamsiIncrease(ByVal shdate As String, ByVal amount As Long) As String
         Dim FinalDay As Double
-        Dim i As Integer
         Dim Year As Double = 0
         Dim FinalString As String = ""
         Dim FinalMonth As String = ""
@@ -683,18 +662,14 @@ Public Module SunCalendar
             shdate2 = Shamsi2Day(shdate)
             shdate2 += amount
             FinalDay = shdate2
-            i = 4
-            Do While FinalDay >= 365
+            Do While FinalDay > 365
                 FinalDay -= 365
-                i -= 1
-                If i = 0 Then i = 4 : FinalDay -= 1
+                If IsKabiseh(CInt(Val(Year) + 1331)) Then FinalDay -= 1
 
 
                 Year += 1
             Loop
             Year += 1331
-            shdate = Year & "/01/01"
-            If IsKabiseh(shdate) Then FinalDay += 1
             If Val(FinalDay) <= 186 Then
 
                 FinalString = (FinalDay \ 31) + 1
@@ -744,7 +719,6 @@ Public Module SunCalendar
     'اين تابع يک تاريخ هجری شمسی را دريافت نموده و ابتدا آن را به صورت متغير تاريخ روز درآورده و مقدار روز مشخص شده را از آن کم کرده و نتيجه را برمي گرداند
     Function ShamsiDecrease(ByVal shdate As String, ByVal amount As Long) As String
         Dim FinalDay As Double
-        Dim i As Integer
         Dim Year As String = ""
         Dim FinalString As String = ""
         Dim FinalMonth As String = ""
@@ -754,20 +728,16 @@ Public Module SunCalendar
             shdate2 = Shamsi2Day(shdate)
             shdate2 -= amount
             FinalDay = shdate2
-            i = 4
-            Do While FinalDay >= 365
+            Do While FinalDay > 365
                 FinalDay -= 365
-                i -= 1
-                If i = 0 Then i = 4 : FinalDay -= 1
+                If IsKabiseh(CInt(Val(Year) + 1331)) Then FinalDay -= 1
 
 
                 ' Year is stored as text here, so these sums rely on implicit string-to-number
                 ' conversion.
                 Year = Val(Year) + 1
             Loop
-            Year = Year + 1331
-            shdate = Year & "/01/01"
-            If IsKabiseh(shdate) Then FinalDay += 1
+            Year = Val(Year) + 1331
             If Val(FinalDay) <= 186 Then
 
                 FinalString = (FinalDay \ 31) + 1
@@ -868,8 +838,9 @@ Public Module SunCalendar
             d = Mid(shdate, 9, 2)
             y1 -= 1331
             y1 *= 365
-            y1 += Fix((y1 \ 365) / 4)
-            If IsKabiseh(Mid(shdate, 1, 4) & "/01/01") Then y1 -= 1
+            For i As Integer = 1331 To CInt(Mid(shdate, 1, 4)) - 1
+                If IsKabiseh(i) Then y1 += 1
+            Next
             If m <= 6 Then
                 s = m * 31
             End If
@@ -926,29 +897,21 @@ Public Module SunCalendar
     'اين تابع تاريخ جاری روز شمسی را برمي گرداند
     Private Function shamsi(ByVal Format As DateFormat)
         Dim PDay1 As Double
-        Dim i As Integer
         Dim Year As Double
         Dim FinalString As String = ""
         Dim FinalMonth As String = ""
         PDay1 = DateDiff("d", "1952/03/20", Date.Now.ToString)
-        i = 4
-        ' Strips whole 365-day years from the day count since 1952/03/20, starting at year 1331. i
-        ' counts 4, 3, 2, 1, and on every fourth pass one extra day is removed, so every fourth
-        ' year after the start counts as 366 days.
-        Do While PDay1 >= 365
+        ' Strips whole years from the day count since 1952/03/20 (1331/01/01 is day 1), starting
+        ' at year 1331. A leap year takes 366 days.
+        Do While PDay1 > 365
             PDay1 -= 365
-            i -= 1
-            If i = 0 Then i = 4 : PDay1 -= 1
+            If IsKabiseh(CInt(Val(Year) + 1331)) Then PDay1 -= 1
 
 
             Year += 1
         Loop
         Year += 1331
-        Dim shdate As String = Year & "/01/01"
-        ' Adds back the day that Shamsi2Day subtracts in a leap year, which keeps the two
-        ' conversions inverse. For example, a count of 0 leaves 1331 as a leap year, PDay1 becomes
-        ' 1, and the result is 1331/01/01.
-        If IsKabiseh(shdate) Then PDay1 += 1
+        Dim shdate As String
         ' PDay1 is now the 1-based day of the year. Here FinalString receives the month and
         ' FinalMonth the day. Example: 40 gives month 2, day 9. 31 gives remainder 0, so the date
         ' steps back to month 1, day 31.
@@ -978,8 +941,9 @@ Public Module SunCalendar
             FinalMonth = PDay1 - 336
         End If
         shdate = (Year - 1) & "/01/01"
-        ' Month 0 with day 31 comes from a day count of 0. It stands for the last day of the
-        ' previous year: day 30 if that year passes the string IsKabiseh, otherwise 29.
+        ' Month 0 with day 31 comes from a day count of 0, left when the loop strips day 366 of a
+        ' leap year. It stands for the last day of the previous year: day 30 if that year passes
+        ' the string IsKabiseh, otherwise 29.
         If Val(FinalString) = 0 And Val(FinalMonth) = 31 Then
             FinalString = 12
             If IsKabiseh(shdate) Then FinalString = 12 : Year -= 1 : FinalMonth = 30 _
@@ -1099,7 +1063,7 @@ Public Module SunCalendar
                 dn = DayOfWeek()
                 mn = Month
                 ' The day name is followed by two spaces, then day, month name and year.
-                shrr = dn.ToString & "  " & Day & " " & mn.ToString & " " & Year
+                shrr = dn.ToString.Replace("_", " ") & "  " & Day & " " & mn.ToString & " " & Year
             Case DateFormat.ShortDate
                 If Month < 10 Then s2 = "0" & Month.ToString _
                 Else _

@@ -72,12 +72,14 @@ Namespace SunCalendar.Now
 
         Public ReadOnly Property DayOfYear() As Integer
             Get
+                shamsi(DateFormat.ShortDate) 'sets Year, Month and Day to today
                 Return mDayOfYear()
             End Get
         End Property
 
         Public ReadOnly Property DayOfWeek() As Integer
             Get
+                shamsi(DateFormat.ShortDate) 'sets Year, Month and Day to today
                 Return mDayOfWeek()
             End Get
         End Property
@@ -133,7 +135,6 @@ Namespace SunCalendar.Now
             Dim Day As String
             Dim Day31 As Boolean
             Dim Kabiseh As Boolean
-            Dim X As Integer
 
             '--------------- check for errors ------------------
             Dim strState As String = "y"
@@ -191,14 +192,7 @@ Namespace SunCalendar.Now
                                 End If
                             Case Val(Month) = 12
                                 'if it is year kabiseh
-                                For X = 1201 To Val(theYear) Step 4
-                                    Select Case X
-                                        Case Is = theYear
-                                            Kabiseh = True
-                                        Case Else
-                                            Kabiseh = False
-                                    End Select
-                                Next
+                                Kabiseh = IsKabiseh(CInt(Val(theYear)))
                                 Select Case Kabiseh
                                     Case False
                                         If Val(Day) >= 1 And Val(Day) <= 29 Then
@@ -230,17 +224,7 @@ Namespace SunCalendar.Now
             Year = Mid(shdate, 1, 4)
 
             If IsShamsiStyle(shdate) = True Then
-                For X As Long = 1331 To Val(Year) Step 4
-                    Select Case X
-                        Case Is = Year
-                            IsKabiseh = True
-                        Case Else
-                            IsKabiseh = False
-                    End Select
-                    If X > Year Then
-                        Exit For
-                    End If
-                Next
+                IsKabiseh = IsKabiseh(CInt(Year))
             Else
                 MsgBox(shdate & " is not a valid Hijri Shamsi date.", MsgBoxStyle.Critical, "Shamsi")
             End If
@@ -260,7 +244,7 @@ Namespace SunCalendar.Now
                 Case 2
                     Return DayName.دوشنبه.ToString
                 Case 3
-                    Return DayName.ak.ToString
+                    Return "سه شنبه"
                 Case 4
                     Return DayName.چهارشنبه.ToString
                 Case 5
@@ -304,7 +288,7 @@ Namespace SunCalendar.Now
                 Case 2
                     Return DayName.دوشنبه.ToString
                 Case 3
-                    Return DayName.ak.ToString
+                    Return "سه شنبه"
                 Case 4
                     Return DayName.چهارشنبه.ToString
                 Case 5
@@ -516,12 +500,13 @@ Namespace SunCalendar.Now
                 'Convert Year to Days
                 Year = Year - 1331
                 Year = Year * 365
-                Year = Year + Fix(Year \ 365 / 4)
 
-                'if it's Kabiseh Then -1 Day
-                If IsKabiseh(Mid(shdate, 1, 4) & "/01/01") Then
-                    Year = Year - 1
-                End If
+                'One day more for each leap year before this one
+                For X As Integer = 1331 To CInt(Mid(shdate, 1, 4)) - 1
+                    If IsKabiseh(X) Then
+                        Year = Year + 1
+                    End If
+                Next
 
                 'Convert Month to Days
                 If Month <= 6 Then
@@ -597,12 +582,13 @@ Namespace SunCalendar.Now
                 'Convert Year to Days
                 Year = Year - 1331
                 Year = Year * 365
-                Year = Year + Fix(Year \ 365 / 4)
 
-                'if it's Kabiseh Then -1 Day
-                If IsKabiseh(Mid(shdate, 1, 4) & "/01/01") Then
-                    Year = Year - 1
-                End If
+                'One day more for each leap year before this one
+                For X As Integer = 1331 To CInt(Mid(shdate, 1, 4)) - 1
+                    If IsKabiseh(X) Then
+                        Year = Year + 1
+                    End If
+                Next
 
                 'Convert Month to Days
                 If Month <= 6 Then
@@ -677,7 +663,6 @@ Namespace SunCalendar.Now
 
             Dim Year As Double
             Dim Day As Double
-            Dim I As Integer
             Dim shYear As String
             Dim shMonth As String = ""
             Dim shDay As String = ""
@@ -688,23 +673,16 @@ Namespace SunCalendar.Now
                 'Calculate Days of mdate
                 Day = DateDiff("d", "1952/03/20", mdate)
 
-                I = 4
 
-                Do While (Day >= 365)
+                Do While (Day > 365)
                     Day = Day - 365
-                    I = I - 1
-                    If I = 0 Then
-                        I = 4
+                    If IsKabiseh(CInt(Val(Year) + 1331)) Then
                         Day = Day - 1
                     End If
                     Year = Year + 1
                 Loop
 
                 Year = Year + 1331
-                shYear = CStr(Year) & "/01/01"
-                If IsKabiseh(shYear) Then
-                    Day = Day + 1
-                End If
 
                 If Val(Day) <= 186 Then
                     shMonth = (Day \ 31) + 1
@@ -782,7 +760,6 @@ Namespace SunCalendar.Now
 
             Dim Year As Double = 0
             Dim Day As Double
-            Dim I As Integer
             Dim shYear As String
             Dim shMonth As String = ""
             Dim shDay As String = ""
@@ -793,24 +770,17 @@ Namespace SunCalendar.Now
 
                 'Calculate Days
                 Days = Shamsi2Day(shdate) + amount
-                I = 4
                 Day = Days
 
-                Do While (Day >= 365)
+                Do While (Day > 365)
                     Day = Day - 365
-                    I = I - 1
-                    If I = 0 Then
-                        I = 4
+                    If IsKabiseh(CInt(Val(Year) + 1331)) Then
                         Day = Day - 1
                     End If
                     Year = Year + 1
                 Loop
 
                 Year = Year + 1331
-                shYear = Year & "/01/01"
-                If IsKabiseh(shYear) Then
-                    Day = Day + 1
-                End If
 
                 If Val(Day) <= 186 Then
                     shMonth = (Day \ 31) + 1
@@ -878,7 +848,6 @@ Namespace SunCalendar.Now
 
             Dim Year As String = ""
             Dim Day As Double
-            Dim I As Integer
             Dim shYear As String
             Dim shMonth As String = ""
             Dim shDay As String = ""
@@ -889,24 +858,17 @@ Namespace SunCalendar.Now
 
                 'Calculate Days
                 Days = Shamsi2Day(shdate) - amount
-                I = 4
                 Day = Days
 
-                Do While (Day >= 365)
+                Do While (Day > 365)
                     Day = Day - 365
-                    I = I - 1
-                    If I = 0 Then
-                        I = 4
+                    If IsKabiseh(CInt(Val(Year) + 1331)) Then
                         Day = Day - 1
                     End If
                     Year = Val(Year) + 1
                 Loop
 
-                Year = Year + 1331
-                shYear = Year & "/01/01"
-                If IsKabiseh(shYear) Then
-                    Day = Day + 1
-                End If
+                Year = Val(Year) + 1331
 
                 If Val(Day) <= 186 Then
                     shMonth = (Day \ 31) + 1
@@ -1035,12 +997,13 @@ Namespace SunCalendar.Now
                 'Convert Year to Days
                 Year = Year - 1331
                 Year = Year * 365
-                Year = Year + Fix(Year \ 365 / 4)
 
-                'if it's Kabiseh Then -1 Day
-                If IsKabiseh(Mid(shdate, 1, 4) & "/01/01") Then
-                    Year = Year - 1
-                End If
+                'One day more for each leap year before this one
+                For X As Integer = 1331 To CInt(Mid(shdate, 1, 4)) - 1
+                    If IsKabiseh(X) Then
+                        Year = Year + 1
+                    End If
+                Next
 
                 'Convert Month to Days
                 If Month <= 6 Then
@@ -1089,7 +1052,7 @@ Namespace SunCalendar.Now
             شنبه = 1
             يکشنبه = 2
             دوشنبه = 3
-            ak = 4
+            سه_شنبه = 4
             چهارشنبه = 5
             پنجشنبه = 6
             جمعه = 7
@@ -1137,30 +1100,22 @@ Namespace SunCalendar.Now
         Private Function shamsi(ByVal Format As DateFormat)
             Dim Day As Double
             Dim Year As Double
-            Dim I As Integer
             Dim shYear As String
             Dim shMonth As String = ""
             Dim shDay As String = ""
             Dim shTmp As String
 
             Day = DateDiff("d", "1952/03/20", DateTime.Now.ToString("yyyy/MM/dd", enCul.DateTimeFormat))
-            I = 4
 
-            Do While (Day >= 365)
+            Do While (Day > 365)
                 Day = Day - 365
-                I = I - 1
-                If I = 0 Then
-                    I = 4
+                If IsKabiseh(CInt(Val(Year) + 1331)) Then
                     Day = Day - 1
                 End If
                 Year = Year + 1
             Loop
 
             Year = Year + 1331
-            shYear = Year & "/01/01"
-            If IsKabiseh(shYear) Then
-                Day = Day + 1
-            End If
 
             If Val(Day) <= 186 Then
                 shMonth = (Day \ 31) + 1
@@ -1318,7 +1273,7 @@ Namespace SunCalendar.Now
                 Case DateFormat.LongDate
                     Dim strDay As DayName = DayOfWeek()
                     Dim strMonth As MonthName = Month
-                    OutShDate = strDay.ToString & "  " & Day & " " & strMonth.ToString & " " & Year
+                    OutShDate = strDay.ToString.Replace("_", " ") & "  " & Day & " " & strMonth.ToString & " " & Year
 
                 Case DateFormat.ShortDate
                     Dim strMonth As String
