@@ -1,14 +1,17 @@
 ' Stand-in for the outside library PopupControl (class PopupControl.Popup), which no package
 ' registry serves: a drop-down that hosts one control, shows under another control and raises
-' Closed when it closes. The hosted control's Parent is the popup.
+' Closed when it closes. The hosted control's Parent is the popup; it fills the popup.
 Namespace PopupControl
     Public Class Popup
         Inherits System.Windows.Forms.ToolStripDropDown
 
+        Private ReadOnly _content As System.Windows.Forms.Control
+
         Public Sub New(ByVal content As System.Windows.Forms.Control)
-            Padding = System.Windows.Forms.Padding.Empty
-            Dim host As New System.Windows.Forms.ToolStripControlHost(content) With {.Margin = System.Windows.Forms.Padding.Empty, .Padding = System.Windows.Forms.Padding.Empty, .AutoSize = False, .Size = content.Size}
-            Items.Add(host)
+            _content = content
+            Padding = New System.Windows.Forms.Padding(1)
+            Size = content.Size + Padding.Size
+            Controls.Add(content)
         End Sub
 
         ''' <summary>Shows the popup just below the given control.</summary>
@@ -16,9 +19,9 @@ Namespace PopupControl
             Show(control, New System.Drawing.Point(0, control.Height))
         End Sub
 
-        Protected Overrides Sub OnSizeChanged(ByVal e As System.EventArgs)
-            MyBase.OnSizeChanged(e)
-            If Items.Count > 0 Then Items(0).Size = New System.Drawing.Size(Width - Padding.Horizontal, Height - Padding.Vertical)
+        Protected Overrides Sub OnLayout(ByVal e As System.Windows.Forms.LayoutEventArgs)
+            MyBase.OnLayout(e)
+            _content.SetBounds(Padding.Left, Padding.Top, Width - Padding.Horizontal, Height - Padding.Vertical)
         End Sub
     End Class
 End Namespace

@@ -1,4 +1,3 @@
-Imports System.ComponentModel
 Imports System.Drawing.Drawing2D
 
 ''' <summary>
@@ -10,7 +9,8 @@ Public Class GlassButton
     Inherits Button
 
     ''' <summary>
-    ''' The names the calendars use: each either shows the idle base or shows it only under the mouse.
+    ''' The names the calendars use. Base: the base shows in BaseColor; None: it shows only under the
+    ''' mouse; Hot: it shows in OnColor, as under the mouse.
     ''' </summary>
     Public Enum MB_ShowBase
         Yes = 0
@@ -18,7 +18,6 @@ Public Class GlassButton
         Show = 0
         Filled = 0
         Back = 0
-        OnThemeEnable = 0
         AlphaHalfbase = 0
         MB_Shadow = 0
         No = 1
@@ -27,8 +26,9 @@ Public Class GlassButton
         Hide = 1
         MB_None = 1
         AlphaNoBase = 1
-        TransparentColor = 1
-        Hot_Only = 1
+        OnThemeEnable = 2
+        Hot_Only = 2
+        TransparentColor = 2
     End Enum
 
     Private _hot, _pressed As Boolean
@@ -92,7 +92,7 @@ Public Class GlassButton
         Dim fill, stroke As Color
         If _pressed Then
             fill = PressColor : stroke = PressStrokeColor
-        ElseIf _hot Then
+        ElseIf _hot OrElse _showBase = MB_ShowBase.Hot_Only Then
             fill = OnColor : stroke = OnStrokeColor
         ElseIf _showBase = MB_ShowBase.Yes Then
             fill = BaseColor : stroke = BaseStrokeColor

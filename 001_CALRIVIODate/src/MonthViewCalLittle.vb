@@ -53,7 +53,7 @@ Partial Public Class MonthViewCalLittle
 
 #Region "Fields"
     Private _thisMonthDayColor As Color
-    Private _weekStartDay As WeekDayGregorian
+    Private _weekStartDay As WeekDayGregorian = WeekDayGregorian.Saturday
     Private _calendarViewMode As ViewMode
     Private _selectedDate As String
 #End Region

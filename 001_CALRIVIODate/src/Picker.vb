@@ -62,7 +62,7 @@ Partial Public Class Picker
     Private _ThisMonthDayColor As System.Drawing.Color
     Private _LastMonthDaysColor As System.Drawing.Color
     Private _NextMonthDaysColor As System.Drawing.Color
-    Private _WeekStartDay As Picker.WeekDayGregorian
+    Private _WeekStartDay As Picker.WeekDayGregorian = WeekDayGregorian.Saturday
     Private _CalendarViewMode As Picker.ViewMode
     Private _SelectedDate As String
 

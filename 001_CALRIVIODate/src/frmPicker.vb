@@ -54,7 +54,7 @@ Partial Friend Class frmPicker
     Private _ThisMonthDayColor As Color
     Private _LastMonthDaysColor As Color
     Private _NextMonthDaysColor As Color
-    Private _WeekStartDay As WeekDayGregorian
+    Private _WeekStartDay As WeekDayGregorian = WeekDayGregorian.Saturday
     Private _CalendarViewMode As ViewMode
     Private _SelectedDate As String
 
