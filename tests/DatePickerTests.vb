@@ -1,0 +1,45 @@
+Imports System.Reflection
+Imports CALRIVIO.Date
+Imports Xunit
+
+Public Class DatePickerTests
+    ' The DatePicker's button opens the month popup; clicking a day there closes it and puts
+    ' that day (yyyy/MM/dd) into the box.
+    <Fact>
+    Public Sub DatePickerPicksADayThroughItsPopup()
+        Using f As New Form
+            Dim dp As New DatePicker
+            f.Controls.Add(dp)
+            f.Show()
+            dp.Btn.PerformClick()
+            Dim picker = CType(GetType(DatePicker).GetField("_drm", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dp), Picker)
+            Assert.IsType(Of PopupControl.Popup)(picker.Parent)
+            Assert.True(picker.Parent.Visible)
+            Dim day = CType(picker.Controls.Find("DM10", True)(0), GlassButton)
+            day.PerformClick()
+            Assert.False(picker.Parent.Visible)
+            Assert.Matches("^\d{4}/\d{2}/\d{2}$", dp.Text)
+            Assert.Equal(CStr(day.Tag), dp.Text)
+        End Using
+    End Sub
+
+    ' Each of the four month controls, put on a form, shows the current month with today's
+    ' cell marked apart from the other days.
+    <Fact>
+    Public Sub MonthControlsShowTheCurrentMonthWithTodayMarked()
+        Dim today As String = Date.Today.ToString("yyyy/MM/dd", Globalization.CultureInfo.InvariantCulture)
+        Dim frmPicker As Type = GetType(Picker).Assembly.GetType("CALRIVIO.Date.frmPicker")
+        For Each c As Control In {New Picker, New MonthViewCalLittle, New MonthViewCAL, CType(Activator.CreateInstance(frmPicker, True), Control)}
+            Using f As Form = If(TryCast(c, Form), New Form)
+                If f IsNot c Then f.Controls.Add(c)
+                f.Show()
+                Application.DoEvents()
+                Assert.Equal(today, CStr(c.Controls.Find("DToday", True)(0).Tag))
+                Dim cells = Enumerable.Range(1, 42).Select(Function(i) CType(c.Controls.Find("DM" & i, True)(0), GlassButton)).ToList()
+                Dim marked = cells.Single(Function(b) CStr(b.Tag) = today)
+                Assert.Equal(Date.Today.ToString("dd"), marked.Text)
+                Assert.NotEqual(cells.First(Function(b) b IsNot marked AndAlso b.Text <> "").ShowBase, marked.ShowBase)
+            End Using
+        Next
+    End Sub
+End Class
