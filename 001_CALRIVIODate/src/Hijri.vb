@@ -14,10 +14,12 @@ Namespace Hijri
             Return _hjCal.GetYear(d) & "/" & Format(_hjCal.GetMonth(d), "00") & "/" & Format(_hjCal.GetDayOfMonth(d), "00")
         End Function
 
-        ''' <summary>The Arabic weekday name followed by HDateNow.</summary>
+        ''' <summary>Today written out in Arabic: weekday, day, Hijri month name, year.</summary>
         Public Function HDateNowLong(ByVal correction As Integer) As String
             Dim d As Date = Date.Now.AddDays(correction)
-            Return New CultureInfo("ar-SA").DateTimeFormat.GetDayName(d.DayOfWeek) & " " & HDateNow(correction)
+            ' ar-SA names the Hijri months; its weekday names are empty under Mono, ar-EG has the same ones.
+            Return New CultureInfo("ar-EG").DateTimeFormat.GetDayName(d.DayOfWeek) & " " & Format(_hjCal.GetDayOfMonth(d), "00") & " " &
+                New CultureInfo("ar-SA").DateTimeFormat.MonthNames(_hjCal.GetMonth(d) - 1) & " " & _hjCal.GetYear(d)
         End Function
     End Module
 End Namespace
