@@ -86,7 +86,8 @@ Public Class RTFEditorTests
         End Using
     End Sub
 
-    ' Alignment and numbering act on every paragraph the selection touches, and on no other.
+    ' Alignment and numbering act on every paragraph the selection touches, and on no other; Justify
+    ' writes the paragraph again without changing its text.
     <Fact>
     Public Sub ParagraphCommandsActOnTheSelectedParagraphs()
         Using editor As New AdvancedRTFEditor()
@@ -96,6 +97,9 @@ Public Class RTFEditorTests
             Assert.Equal(HorizontalAlignment.Center, editor.rtbText.SelectionAlignment)
             editor.btnNumbering.PerformClick()
             Assert.Equal({"first", "1. second", "2. third"}, editor.rtbText.Lines)
+            editor.rtbText.Select(editor.rtbText.TextLength, 0)
+            editor.btnJustify.PerformClick()
+            Assert.Equal("first" & vbLf & "1. second" & vbLf & "2. third", editor.rtbText.Text)
         End Using
     End Sub
 

@@ -14,6 +14,10 @@ Partial Public Class AdvancedRTFEditor
         For Each family In FontFamily.Families
             cbFonts.Items.Add(family.Name)
         Next
+        ' Mono gives a ToolStripTextBox the width of its empty text, and leaves the last buttons of the
+        ' first bar in an overflow that it never shows: keep the find box wide and lay the bar out again.
+        txtFind.Control.MinimumSize = New Size(100, 0)
+        ToolStrip1.PerformLayout()
     End Sub
 
     'UserControl overrides dispose to clean up the component list.
@@ -266,6 +270,8 @@ Partial Public Class AdvancedRTFEditor
         Dim last = rtbText.Text.IndexOf(ControlChars.Lf, rtbText.SelectionStart + rtbText.SelectionLength)
         rtbText.Select(first, If(last < 0, rtbText.TextLength, last + 1) - first)
         Dim rtf = Regex.Replace(rtbText.SelectedRtf, "\\q[lcrj](?![a-z])", "")
+        ' The last paragraph has no mark of its own to write back.
+        If last < 0 Then rtf = Regex.Replace(rtf, "\\par\s*}\s*$", "}")
         rtbText.SelectedRtf = Regex.Replace(rtf, "\\pard(?![a-z])", "\pard\qj")
     End Sub
 
@@ -310,20 +316,17 @@ Partial Public Class AdvancedRTFEditor
 
 #Region "Insert"
 
+    ''' <summary>
+    ''' The image goes in at the caret through the clipboard.
+    ''' </summary>
     Private Sub btnInsertImage_Click(sender As Object, e As EventArgs) Handles btnInsertImage.Click, InsertImageToolStripMenuItem.Click, ImageToolStripMenuItem.Click
         Using dialog As New OpenFileDialog With {.Filter = "Images|*.png;*.jpg;*.jpeg;*.gif;*.bmp"}
-            If dialog.ShowDialog() = DialogResult.OK Then InsertImage(dialog.FileName)
-        End Using
-    End Sub
-
-    ''' <summary>
-    ''' Puts the image at the caret as an RTF picture.
-    ''' </summary>
-    Private Sub InsertImage(path As String)
-        Using picture = Image.FromFile(path), png As New IO.MemoryStream()
-            picture.Save(png, Imaging.ImageFormat.Png)
-            rtbText.SelectedRtf = String.Format("{{\rtf1{{\pict\pngblip\picw{0}\pich{1}\picwgoal{2}\pichgoal{3} {4}}}}}",
-                picture.Width, picture.Height, picture.Width * 15, picture.Height * 15, BitConverter.ToString(png.ToArray()).Replace("-", ""))
+            If dialog.ShowDialog() = DialogResult.OK Then
+                Using picture = Image.FromFile(dialog.FileName)
+                    Clipboard.SetImage(picture)
+                End Using
+                rtbText.Paste(DataFormats.GetFormat(DataFormats.Bitmap))
+            End If
         End Using
     End Sub
 
