@@ -115,16 +115,16 @@ Partial Public Class MonthViewCalLittle
         ElseIf _calendarType = CalendarStyle.Hijri Then
             M1.Text = MonthViewCalLittle.HijriMonth.المحرّم.ToString
             M2.Text = MonthViewCalLittle.HijriMonth.صفر.ToString
-            M3.Text = MonthViewCalLittle.HijriMonth.Rabi.ToString
-            M4.Text = MonthViewCalLittle.HijriMonth.Rabi2.ToString
-            M5.Text = MonthViewCalLittle.HijriMonth.Jumada.ToString
-            M6.Text = MonthViewCalLittle.HijriMonth.Jumada2.ToString
+            M3.Text = MonthViewCalLittle.HijriMonth.ربيع_الاول.ToString
+            M4.Text = MonthViewCalLittle.HijriMonth.ربيع_الثانى.ToString
+            M5.Text = MonthViewCalLittle.HijriMonth.جماد_اول.ToString
+            M6.Text = MonthViewCalLittle.HijriMonth.جماد_ثاني.ToString
             M7.Text = MonthViewCalLittle.HijriMonth.رجب.ToString
             M8.Text = MonthViewCalLittle.HijriMonth.شعبان.ToString
             M9.Text = MonthViewCalLittle.HijriMonth.رمضان.ToString
             M10.Text = MonthViewCalLittle.HijriMonth.شوّال.ToString
-            M11.Text = MonthViewCalLittle.HijriMonth.Dh.ToString
-            M12.Text = MonthViewCalLittle.HijriMonth.Dh2.ToString
+            M11.Text = MonthViewCalLittle.HijriMonth.ذو_القعدة.ToString
+            M12.Text = MonthViewCalLittle.HijriMonth.ذو_الحجة.ToString
         Else
             M1.Text = MonthViewCalLittle.JalaliMonth.فروردین.ToString
             M2.Text = MonthViewCalLittle.JalaliMonth.اردیبهشت.ToString

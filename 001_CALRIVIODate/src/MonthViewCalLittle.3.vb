@@ -115,16 +115,16 @@ Partial Public Class MonthViewCalLittle
             ElseIf _calendarType = CalendarStyle.Hijri Then
                 M1.Text = HijriMonth.المحرّم.ToString
                 M2.Text = HijriMonth.صفر.ToString
-                M3.Text = HijriMonth.Rabi.ToString
-                M4.Text = HijriMonth.Rabi2.ToString
-                M5.Text = HijriMonth.Jumada.ToString
-                M6.Text = HijriMonth.Jumada2.ToString
+                M3.Text = HijriMonth.ربيع_الاول.ToString
+                M4.Text = HijriMonth.ربيع_الثانى.ToString
+                M5.Text = HijriMonth.جماد_اول.ToString
+                M6.Text = HijriMonth.جماد_ثاني.ToString
                 M7.Text = HijriMonth.رجب.ToString
                 M8.Text = HijriMonth.شعبان.ToString
                 M9.Text = HijriMonth.رمضان.ToString
                 M10.Text = HijriMonth.شوّال.ToString
-                M11.Text = HijriMonth.Dh.ToString
-                M12.Text = HijriMonth.Dh2.ToString
+                M11.Text = HijriMonth.ذو_القعدة.ToString
+                M12.Text = HijriMonth.ذو_الحجة.ToString
             Else
                 M1.Text = JalaliMonth.فروردین.ToString
                 M2.Text = JalaliMonth.اردیبهشت.ToString

@@ -12,16 +12,17 @@ Partial Public Class MonthViewCalLittle
     Private ReadOnly _arCul As New CultureInfo("ar-SA")
     Private ReadOnly _faCul As New CultureInfo("fa-IR")
     Private ReadOnly _faCal As New PersianCalendar()
+    Private ReadOnly _hjCal As New HijriCalendar()
     Private _monthDif As Integer = 0 'Difrence of Selected month and System current Month
     Private _currentMonthGr As Integer = CInt(DateTime.Now.ToString("MM", _enCul.DateTimeFormat))
-    Private _currentMonthHj As Integer = CInt(DateTime.Now.AddDays(_hijriCorrection).ToString("MM", _arCul.DateTimeFormat))
+    Private _currentMonthHj As Integer = _hjCal.GetMonth(DateTime.Now.AddDays(_hijriCorrection))
     ''' <summary>
     ''' PersianCalendar reads the Jalali month and year straight from the DateTime, with no string
     ''' round trip.
     ''' </summary>
     Private _currentMonthJa As Integer = _faCal.GetMonth(DateTime.Now)
-    Private _currentYearGr As Integer = CInt(DateTime.Now.AddDays(_hijriCorrection).ToString("yyyy", _enCul.DateTimeFormat))
-    Private _currentYearHj As Integer = CInt(DateTime.Now.ToString("yyyy", _arCul.DateTimeFormat))
+    Private _currentYearGr As Integer = CInt(DateTime.Now.ToString("yyyy", _enCul.DateTimeFormat))
+    Private _currentYearHj As Integer = _hjCal.GetYear(DateTime.Now.AddDays(_hijriCorrection))
     Private _currentYearJa As Integer = _faCal.GetYear(DateTime.Now)
 
     Private _titleType As TitleMode = TitleMode.Full
@@ -113,7 +114,7 @@ Partial Public Class MonthViewCalLittle
 
     ''' <summary>
     ''' Each case rotates the codes 1 to 7 so that D1 to D7 follow display order. Monday, for
-    ''' example, gives {2,3,4,5,6,7,1}. The codes are those DayName takes, where 1 is Saturday. An
+    ''' example, gives {3,4,5,6,7,1,2}. The codes are those DayName takes, where 1 is Saturday. An
     ''' unlisted value, such as None, leaves seven zeros, and DayName turns each one into an empty
     ''' header.
     ''' </summary>
@@ -121,19 +122,19 @@ Partial Public Class MonthViewCalLittle
         Dim codeday As Integer() = New Integer(6) {}
         Dim daysName As String()
         Select Case wfd
-            Case WeekDayGregorian.Sunday
-                codeday = New Integer() {1, 2, 3, 4, 5, 6, 7}
-            Case WeekDayGregorian.Monday
-                codeday = New Integer() {2, 3, 4, 5, 6, 7, 1}
-            Case WeekDayGregorian.Tuesday
-                codeday = New Integer() {3, 4, 5, 6, 7, 1, 2}
-            Case WeekDayGregorian.Wednesday
-                codeday = New Integer() {4, 5, 6, 7, 1, 2, 3}
-            Case WeekDayGregorian.Thursday
-                codeday = New Integer() {5, 6, 7, 1, 2, 3, 4}
-            Case WeekDayGregorian.Friday
-                codeday = New Integer() {6, 7, 1, 2, 3, 4, 5}
             Case WeekDayGregorian.Saturday
+                codeday = New Integer() {1, 2, 3, 4, 5, 6, 7}
+            Case WeekDayGregorian.Sunday
+                codeday = New Integer() {2, 3, 4, 5, 6, 7, 1}
+            Case WeekDayGregorian.Monday
+                codeday = New Integer() {3, 4, 5, 6, 7, 1, 2}
+            Case WeekDayGregorian.Tuesday
+                codeday = New Integer() {4, 5, 6, 7, 1, 2, 3}
+            Case WeekDayGregorian.Wednesday
+                codeday = New Integer() {5, 6, 7, 1, 2, 3, 4}
+            Case WeekDayGregorian.Thursday
+                codeday = New Integer() {6, 7, 1, 2, 3, 4, 5}
+            Case WeekDayGregorian.Friday
                 codeday = New Integer() {7, 1, 2, 3, 4, 5, 6}
         End Select
         daysName = ChangeCodeDay(codeday, dayKind)
@@ -347,6 +348,7 @@ Partial Public Class MonthViewCalLittle
             ' All 42 cells are cleared first, so any cell that MakeCal does not fill stays blank
             ' instead of showing the previous month.
             tblDays.Controls("DM" & i).Text = ""
+            tblDays.Controls("DM" & i).Tag = Nothing
         Next
 
         If CalenderType = CalendarStyle.Gregorian Then
@@ -364,16 +366,15 @@ Partial Public Class MonthViewCalLittle
             ' The Hijri correction shifts the first day before its weekday is read, so a nonzero
             ' correction moves the whole grid.
             Dim dA As DateTime = d.AddDays(-1 * _hijriCorrection)
-            ' With no culture given, the weekday name follows the thread's current culture, unlike
-            ' the Gregorian and Jalali branches.
-            Dim y As [String] = dA.ToString("dddd")
+            ' The weekday name is read in en-US, the names DayNumber knows.
+            Dim y As [String] = dA.ToString("dddd", _enCul.DateTimeFormat)
             Fday = DayNumber(y)
-            DaysInM = _arCul.Calendar.GetDaysInMonth(Year, Month)
+            DaysInM = _hjCal.GetDaysInMonth(Year, Month)
             MakeCal(Fday, DaysInM, Year, Month)
         Else
             Dim d As New DateTime(Year, Month, 1, _faCal)
-            ' _faCul gives the Persian weekday name, which DayNumber receives as it stands.
-            Dim y As [String] = d.ToString("dddd", _faCul.DateTimeFormat)
+            ' The weekday name is read in en-US, the names DayNumber knows.
+            Dim y As [String] = d.ToString("dddd", _enCul.DateTimeFormat)
             Fday = DayNumber(y)
             DaysInM = SunCalendar.SunCalendar.DaysInMonth(Year, Month)
             MakeCal(Fday, DaysInM, Year, Month)

@@ -163,13 +163,13 @@ Partial Public Class MonthViewCalLittle
                 End If
             Next
             ' Only the first two slash-separated parts of the result are read, year then month.
-            Dim prevMonth As String = DateCalc(year, month, -1)
+            Dim prevMonth As String = DateCalcM(year, month, -1)
             Dim sprevMonth() As String = prevMonth.Split("/"c)
             Dim DaysInPrevMonth As Integer = 0
             If CalenderType = CalendarStyle.Gregorian Then
                 DaysInPrevMonth = DateTime.DaysInMonth(CInt(sprevMonth(0)), CInt(sprevMonth(1)))
             ElseIf CalenderType = CalendarStyle.Hijri Then
-                DaysInPrevMonth = _arCul.Calendar.GetDaysInMonth(CInt(sprevMonth(0)), CInt(sprevMonth(1)))
+                DaysInPrevMonth = _hjCal.GetDaysInMonth(CInt(sprevMonth(0)), CInt(sprevMonth(1)))
             Else
                 DaysInPrevMonth = CALRIVIO.Date.SunCalendar.SunCalendar.DaysInMonth(CInt(sprevMonth(0)), CInt(sprevMonth(1)))
             End If
@@ -188,13 +188,13 @@ Partial Public Class MonthViewCalLittle
         If ShowNextMonth Then
             Dim h As Integer = 0
             ' As for the previous month, only the year and month parts of the result are read.
-            Dim nextMonth As String = DateCalc(year, month, 2)
+            Dim nextMonth As String = DateCalc(year, month, 1)
             Dim snextMonth() As String = nextMonth.Split("/"c)
             Dim DaysInNextMonth As Integer = 0
             If CalenderType = CalendarStyle.Gregorian Then
                 DaysInNextMonth = DateTime.DaysInMonth(CInt(snextMonth(0)), CInt(snextMonth(1)))
             ElseIf CalenderType = CalendarStyle.Hijri Then
-                DaysInNextMonth = _arCul.Calendar.GetDaysInMonth(CInt(snextMonth(0)), CInt(snextMonth(1)))
+                DaysInNextMonth = _hjCal.GetDaysInMonth(CInt(snextMonth(0)), CInt(snextMonth(1)))
             Else
                 DaysInNextMonth = CALRIVIO.Date.SunCalendar.SunCalendar.DaysInMonth(CInt(snextMonth(0)), CInt(snextMonth(1)))
             End If

@@ -36,16 +36,16 @@ Partial Public Class MonthViewCalLittle : Inherits System.Windows.Forms.UserCont
     Enum HijriMonth
         المحرّم = 1
         صفر = 2
-        Rabi = 3
-        Rabi2 = 4
-        Jumada = 5
-        Jumada2 = 6
+        ربيع_الاول = 3
+        ربيع_الثانى = 4
+        جماد_اول = 5
+        جماد_ثاني = 6
         رجب = 7
         شعبان = 8
         رمضان = 9
         شوّال = 10
-        Dh = 11
-        Dh2 = 12
+        ذو_القعدة = 11
+        ذو_الحجة = 12
 
     End Enum
 
@@ -144,13 +144,13 @@ Partial Public Class MonthViewCalLittle : Inherits System.Windows.Forms.UserCont
         ' Any month offset is dropped, so the view returns to the current month.
         _monthDif = 0
         _currentMonthGr = CInt(Date.Now.ToString("MM", _enCul.DateTimeFormat))
-        ' Hijri month and year come from the date shifted by _hijriCorrection days and formatted
-        ' through _arCul. The other calendars are not shifted.
-        _currentMonthHj = CInt(Date.Now.AddDays(_hijriCorrection).ToString("MM", _arCul.DateTimeFormat))
+        ' Hijri month and year come from the date shifted by _hijriCorrection days, read with
+        ' _hjCal. The other calendars are not shifted.
+        _currentMonthHj = _hjCal.GetMonth(Date.Now.AddDays(_hijriCorrection))
         _currentMonthJa = _faCal.GetMonth(Date.Now)
 
         _currentYearGr = CInt(Date.Now.ToString("yyyy", _enCul.DateTimeFormat))
-        _currentYearHj = CInt(Date.Now.AddDays(_hijriCorrection).ToString("yyyy", _arCul.DateTimeFormat))
+        _currentYearHj = _hjCal.GetYear(Date.Now.AddDays(_hijriCorrection))
         _currentYearJa = _faCal.GetYear(Date.Now)
 
         If CalenderType = CalendarStyle.Gregorian Then
