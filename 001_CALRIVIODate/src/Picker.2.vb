@@ -84,11 +84,11 @@ Partial Public Class Picker
         ' Assigning the backing field skips any logic in the SelectedDate property setter.
         Dim Str As String = sender.Tag
         _SelectedDate = Str
+        RaiseEvent DayClick(sender, e)
 
-        ' The control must sit directly inside a PopupControl.Popup. Any other parent makes this
-        ' cast throw. Closing the popup ends the pick.
-        Dim Me3 As PopupControl.Popup = CType(Parent, PopupControl.Popup)
-        Me3.Close()
+        ' Inside a PopupControl.Popup (DatePicker's), closing the popup ends the pick.
+        Dim Me3 As PopupControl.Popup = TryCast(Parent, PopupControl.Popup)
+        If Me3 IsNot Nothing Then Me3.Close()
 
 
 

@@ -8,23 +8,24 @@ Partial Public Class Picker
     Dim arCul As New CultureInfo("ar-SA")
     Dim faCul As New CultureInfo("fa-IR")
     Dim faCal As New PersianCalendar
+    Dim hjCal As New HijriCalendar
     Dim MonthDif As Integer = 0
     ''' <summary>
     ''' en-US gives Gregorian month digits that CInt can parse whatever the user's culture.
     ''' </summary>
     Dim CurrentMonthGr As Integer = CInt(DateTime.Now.ToString("MM", enCul.DateTimeFormat))
     ''' <summary>
-    ''' ar-SA formats in its own Hijri calendar, so "MM" yields the Hijri month, not the Gregorian
-    ''' one.
+    ''' HijriCalendar, the one the Hijri grid, today and month lengths use, gives the Hijri month,
+    ''' not the Gregorian one.
     ''' </summary>
-    Dim CurrentMonthHj As Integer = CInt(DateTime.Now.AddDays(_HijriCorrection).ToString("MM", arCul.DateTimeFormat))
+    Dim CurrentMonthHj As Integer = hjCal.GetMonth(DateTime.Now.AddDays(_HijriCorrection))
     ''' <summary>
     ''' PersianCalendar is used directly rather than through faCul, whose default calendar need not
     ''' be Persian.
     ''' </summary>
     Dim CurrentMonthJa As Integer = faCal.GetMonth(DateTime.Now)
-    Dim CurrentYearGr As Integer = CInt(DateTime.Now.AddDays(_HijriCorrection).ToString("yyyy", enCul.DateTimeFormat))
-    Dim CurrentYearHj As Integer = CInt(DateTime.Now.ToString("yyyy", arCul.DateTimeFormat))
+    Dim CurrentYearGr As Integer = CInt(DateTime.Now.ToString("yyyy", enCul.DateTimeFormat))
+    Dim CurrentYearHj As Integer = hjCal.GetYear(DateTime.Now.AddDays(_HijriCorrection))
     Dim CurrentYearJa As Integer = faCal.GetYear(DateTime.Now)
 
     Dim _TitleType As TitleMode = TitleMode.Full
@@ -346,6 +347,7 @@ Partial Public Class Picker
         ' this month leaves empty.
         For i As Integer = 1 To 42
             Me.tblDays.Controls("DM" & CStr(i)).Text = ""
+            Me.tblDays.Controls("DM" & CStr(i)).Tag = Nothing
         Next
 
         If CalenderType = CalendarStyle.Gregorian Then
@@ -364,16 +366,15 @@ Partial Public Class Picker
                 ' earlier, so a correction of 1 takes the weekday of the day before.
                 Dim fdMonth As New DateTime(Year, Month, 1, arCal)
                 Dim ParseMonth As Date = fdMonth.AddDays(-1 * _HijriCorrection)
-                Dim DayName As String = ParseMonth.ToString("dddd")
+                Dim DayName As String = ParseMonth.ToString("dddd", enCul.DateTimeFormat)
                 iOffset = DayNumber(DayName)
-                Dim lastMonth As Integer = arCul.Calendar.GetDaysInMonth(Year, Month)
+                Dim lastMonth As Integer = arCal.GetDaysInMonth(Year, Month)
                 MakeCal(iOffset, lastMonth, Year, Month)
             Else
                 ' Throws when Year or Month is outside PersianCalendar's range. The weekday name
-                ' comes out in fa-IR's language, so DayNumber must recognise names in each
-                ' language the three branches format with.
+                ' comes out in English, the language DayNumber reads.
                 Dim FDate As New DateTime(Year, Month, 1, faCal)
-                Dim DayName As String = FDate.ToString("dddd", faCul.DateTimeFormat)
+                Dim DayName As String = FDate.ToString("dddd", enCul.DateTimeFormat)
                 iOffset = DayNumber(DayName)
                 Dim lastMonth As Integer = SunCalendar.SunCalendar.DaysInMonth(Year, Month)
                 MakeCal(iOffset, lastMonth, Year, Month)

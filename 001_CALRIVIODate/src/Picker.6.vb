@@ -148,15 +148,15 @@ Partial Public Class Picker
             For I = 1 To 10
                 If tblDays.Controls("DM" & I).Text = "" Then cc += 1
             Next
-            ' Only the first two fields of the DateCalc result are read, as year and month. They
+            ' Only the first two fields of the DateCalcM result are read, as year and month. They
             ' reach DaysInMonth through implicit string-to-Integer conversion, so a non-numeric
             ' field throws.
-            Dim DatArray() As String = DateCalc(year, month, -1).Split("/")
+            Dim DatArray() As String = DateCalcM(year, month, -1).Split("/")
             Dim LastDays As Integer = 0
             If CalenderType = CalendarStyle.Gregorian Then
                 LastDays = System.DateTime.DaysInMonth(DatArray(0), DatArray(1))
             ElseIf CalenderType = CalendarStyle.Hijri Then
-                LastDays = arCul.Calendar.GetDaysInMonth(DatArray(0), DatArray(1))
+                LastDays = hjCal.GetDaysInMonth(DatArray(0), DatArray(1))
             Else
                 LastDays = SunCalendar.SunCalendar.DaysInMonth(DatArray(0), DatArray(1))
             End If
@@ -173,12 +173,12 @@ Partial Public Class Picker
         If ShowNextMonth = True Then
             'Complete the days of last week with first of the next months
             Dim clastWeek As Integer = 0
-            Dim DatArray2() As String = DateCalc(year, month, 2).Split("/")
+            Dim DatArray2() As String = DateCalc(year, month, 1).Split("/")
             Dim LastDays As Integer = 0
             If CalenderType = CalendarStyle.Gregorian Then
                 LastDays = System.DateTime.DaysInMonth(DatArray2(0), DatArray2(1))
             ElseIf CalenderType = CalendarStyle.Hijri Then
-                LastDays = arCul.Calendar.GetDaysInMonth(DatArray2(0), DatArray2(1))
+                LastDays = hjCal.GetDaysInMonth(DatArray2(0), DatArray2(1))
             Else
                 LastDays = SunCalendar.SunCalendar.DaysInMonth(DatArray2(0), DatArray2(1))
             End If

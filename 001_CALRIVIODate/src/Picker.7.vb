@@ -150,16 +150,16 @@ Partial Public Class Picker
     ''' </summary>
     Private Sub Now()
         MonthDif = 0
-        ' Month and year come out as text in each culture's calendar and are converted to Integer
-        ' on assignment.
+        ' Month and year come from each calendar (Gregorian through en-US text, converted to
+        ' Integer on assignment).
         CurrentMonthGr = Date.Now.ToString("MM", enCul.DateTimeFormat)
         ' The correction shifts the date by whole days before conversion. A correction of 1 on the
         ' last day of a lunar month yields the next month and possibly the next year.
-        CurrentMonthHj = Date.Now.AddDays(_HijriCorrection).ToString("MM", arCul.DateTimeFormat)
+        CurrentMonthHj = hjCal.GetMonth(Date.Now.AddDays(_HijriCorrection))
         CurrentMonthJa = faCal.GetMonth(Date.Now)
 
         CurrentYearGr = Date.Now.ToString("yyyy", enCul.DateTimeFormat)
-        CurrentYearHj = Date.Now.AddDays(_HijriCorrection).ToString("yyyy", arCul.DateTimeFormat)
+        CurrentYearHj = hjCal.GetYear(Date.Now.AddDays(_HijriCorrection))
         CurrentYearJa = faCal.GetYear(Date.Now)
 
         If Me.CalenderType = CalendarStyle.Gregorian Then

@@ -8,15 +8,16 @@ Partial Friend Class frmPicker
     Private arCul As New CultureInfo("ar-SA")
     Private faCul As New CultureInfo("fa-IR")
     Private faCal As New PersianCalendar()
+    Private hjCal As New HijriCalendar()
 
     Private MonthDif As Integer = 0
 
     ' Variables to hold current month numbers
     Dim CurrentMonthGr As Integer = CInt(DateTime.Now.ToString("MM", enCul.DateTimeFormat))
     ''' <summary>
-    ''' The month number is formatted in the ar-SA culture's calendar, not the Gregorian one.
+    ''' The month number is read from HijriCalendar, the one calendar of the Hijri grid.
     ''' </summary>
-    Dim CurrentMonthHj As Integer = CInt(DateTime.Now.AddDays(_HijriCorrection).ToString("MM", arCul.DateTimeFormat))
+    Dim CurrentMonthHj As Integer = hjCal.GetMonth(DateTime.Now.AddDays(_HijriCorrection))
 
     ''' <summary>
     ''' The Persian month is read straight from PersianCalendar.
@@ -24,8 +25,8 @@ Partial Friend Class frmPicker
     Dim CurrentMonthJa As Integer = faCal.GetMonth(DateTime.Now)
 
     ' Variables to hold Current Year in each calendar
-    Dim CurrentYearGr As Integer = CInt(DateTime.Now.AddDays(_HijriCorrection).ToString("yyyy", enCul.DateTimeFormat))
-    Dim CurrentYearHj As Integer = CInt(DateTime.Now.ToString("yyyy", arCul.DateTimeFormat))
+    Dim CurrentYearGr As Integer = CInt(DateTime.Now.ToString("yyyy", enCul.DateTimeFormat))
+    Dim CurrentYearHj As Integer = hjCal.GetYear(DateTime.Now.AddDays(_HijriCorrection))
     Dim CurrentYearJa As Integer = faCal.GetYear(DateTime.Now)
 
     ' Title mode, fonts and holiday color
@@ -316,6 +317,7 @@ Partial Friend Class frmPicker
 
         For i As Integer = 1 To 42
             tblDays.Controls("DM" & i).Text = ""
+            tblDays.Controls("DM" & i).Tag = Nothing
         Next
 
         If CalenderType = CalendarStyle.Gregorian Then
@@ -330,19 +332,17 @@ Partial Friend Class frmPicker
             hc = New HijriCalendar()
             ' The Hijri year and month are converted to a DateTime through HijriCalendar.
             HjDate = New DateTime(Year, Month, 1, hc)
-            ' The weekday is taken after shifting back by the correction. ToString without a
-            ' provider names the day in the current thread culture, so DayNumber sees that
-            ' language here.
-            HjDayName = HjDate.AddDays(-1 * _HijriCorrection).ToString("dddd")
+            ' The weekday is taken after shifting back by the correction, named in English for
+            ' DayNumber.
+            HjDayName = HjDate.AddDays(-1 * _HijriCorrection).ToString("dddd", enCul.DateTimeFormat)
             FirstDay = DayNumber(HjDayName)
-            ' The day count comes from the ar-SA culture's own calendar, not from hc.
-            DaysHj = arCul.Calendar.GetDaysInMonth(Year, Month)
+            DaysHj = hc.GetDaysInMonth(Year, Month)
             MakeCal(FirstDay, DaysHj, Year, Month)
         Else
             ' The Persian year and month are converted through PersianCalendar, and the
-            ' weekday is named in fa-IR.
+            ' weekday is named in English for DayNumber.
             JaDate = New DateTime(Year, Month, 1, faCal)
-            JaDayName = JaDate.ToString("dddd", faCul.DateTimeFormat)
+            JaDayName = JaDate.ToString("dddd", enCul.DateTimeFormat)
             FirstDay = DayNumber(JaDayName)
             DaysJa = SunCalendar.SunCalendar.DaysInMonth(Year, Month)
             MakeCal(FirstDay, DaysJa, Year, Month)

@@ -173,17 +173,16 @@ Partial Friend Class frmPicker
             Next
             ' The returned date is split on "/", and only the year (first part) and month (second
             ' part) are used.
-            Dim tDate As String = DateCalc(year, month, -1)
+            Dim tDate As String = DateCalcM(year, month, -1)
             Dim ar() As String = tDate.Split("/")
             Dim [dim] As Integer = 0
 
 
-            ' The length of the previous month comes from the selected calendar. Hijri uses arCul,
-            ' so arCul must be set before a Hijri month is drawn.
+            ' The length of the previous month comes from the selected calendar.
             If CalenderType = CalendarStyle.Gregorian Then
                 [dim] = DateTime.DaysInMonth(ar(0), ar(1))
             ElseIf CalenderType = CalendarStyle.Hijri Then
-                [dim] = arCul.Calendar.GetDaysInMonth(ar(0), ar(1))
+                [dim] = hjCal.GetDaysInMonth(ar(0), ar(1))
             Else
                 [dim] = SunCalendar.SunCalendar.DaysInMonth(ar(0), ar(1))
             End If
@@ -211,7 +210,7 @@ Partial Friend Class frmPicker
             If CalenderType = CalendarStyle.Gregorian Then
                 [dim] = DateTime.DaysInMonth(ar(0), ar(1))
             ElseIf CalenderType = CalendarStyle.Hijri Then
-                [dim] = arCul.Calendar.GetDaysInMonth(ar(0), ar(1))
+                [dim] = hjCal.GetDaysInMonth(ar(0), ar(1))
             Else
                 [dim] = SunCalendar.SunCalendar.DaysInMonth(ar(0), ar(1))
             End If

@@ -25,11 +25,11 @@ Partial Friend Class frmPicker
         MonthDif = 0
         CurrentMonthGr = CInt(DateTime.Now.ToString("MM", enCul.DateTimeFormat))
         ' Only the Hijri month and year are shifted by _HijriCorrection days. They are read
-        ' through arCul's calendar, while Gregorian uses enCul and Jalali uses faCal.
-        CurrentMonthHj = CInt(DateTime.Now.AddDays(_HijriCorrection).ToString("MM", arCul.DateTimeFormat))
+        ' through hjCal, while Gregorian uses enCul and Jalali uses faCal.
+        CurrentMonthHj = hjCal.GetMonth(DateTime.Now.AddDays(_HijriCorrection))
         CurrentMonthJa = faCal.GetMonth(Date.Now)
         CurrentYearGr = CInt(DateTime.Now.ToString("yyyy", enCul.DateTimeFormat))
-        CurrentYearHj = CInt(DateTime.Now.AddDays(_HijriCorrection).ToString("yyyy", arCul.DateTimeFormat))
+        CurrentYearHj = hjCal.GetYear(DateTime.Now.AddDays(_HijriCorrection))
         CurrentYearJa = faCal.GetYear(Date.Now)
         ' A CalenderType outside these three styles draws no month.
         If CalenderType = CalendarStyle.Gregorian Then
