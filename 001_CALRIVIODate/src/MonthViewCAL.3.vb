@@ -29,6 +29,8 @@ Partial Public Class MonthViewCAL
     ''' in the calendar currently shown.
     ''' </summary>
     Private Sub DM1_Click(sender As Object, e As EventArgs) Handles DM1.Click, DM2.Click, DM3.Click, DM4.Click, DM5.Click, DM6.Click, DM7.Click, DM8.Click, DM9.Click, DM10.Click, DM11.Click, DM12.Click, DM13.Click, DM14.Click, DM15.Click, DM16.Click, DM17.Click, DM18.Click, DM19.Click, DM20.Click, DM21.Click, DM22.Click, DM23.Click, DM24.Click, DM25.Click, DM26.Click, DM27.Click, DM28.Click, DM29.Click, DM30.Click, DM31.Click, DM32.Click, DM33.Click, DM34.Click, DM35.Click, DM36.Click, DM37.Click, DM38.Click, DM39.Click, DM40.Click, DM41.Click, DM42.Click
+        ' A blank cell (neighbour days not shown) carries no date.
+        If sender.Tag Is Nothing Then Return
         Dim selectedDate As String = sender.Tag
         Dim splitDate() As String
         Dim selDate As Date
@@ -51,10 +53,9 @@ Partial Public Class MonthViewCAL
             btnSelected.RightToLeft = System.Windows.Forms.RightToLeft.Yes
             btnSelected.Text = "التاريخ المحدد:" & vbCrLf & selectedDate
         Else
-            ' Expects exactly three "/"-separated parts (year, month, day). Any other Tag shape
-            ' throws here.
+            ' Expects exactly three "/"-separated parts (year, month, day), a Jalali date.
             splitDate = selectedDate.Split("/"c)
-            selDate = New Date(splitDate(0), splitDate(1), splitDate(2))
+            selDate = New Date(splitDate(0), splitDate(1), splitDate(2), faCal)
             btnSelected.RightToLeft = System.Windows.Forms.RightToLeft.Yes
             btnSelected.Text = "تاریخ انتخاب شده:" & vbCrLf & selectedDate
         End If

@@ -45,6 +45,15 @@ Partial Public Class MonthViewCAL
     Private _HijriCorrection As Integer = 0
 
     Public Sub New()
+        ' One Hijri calendar throughout (grid, today, Tags, conversions): ar-SA's own is UmAlQura.
+        ' Mono's setter refuses HijriCalendar for ar-SA, so the field behind it takes it; Mono's
+        ' ar-SA also has empty weekday names, and ar-EG has the same ones.
+        Try
+            arCul.DateTimeFormat.Calendar = New HijriCalendar
+        Catch ex As ArgumentOutOfRangeException
+            GetType(DateTimeFormatInfo).GetField("calendar", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(arCul.DateTimeFormat, New HijriCalendar)
+            arCul.DateTimeFormat.DayNames = New CultureInfo("ar-EG").DateTimeFormat.DayNames
+        End Try
         ' This call is required by the Windows Form Designer.
         Me.InitializeComponent()
         SetDayLabels()
@@ -267,10 +276,11 @@ Partial Public Class MonthViewCAL
         Dim FirstDayCode As Integer = -1
         Dim monthname As String
         ' The grid holds 42 cells, 6 weeks of 7 days, named DM1 to DM42. They are all cleared
-        ' first so no day numbers from the previously shown month remain. A missing cell name
-        ' makes the lookup return Nothing and the assignment fail.
+        ' first so no day numbers or dates from the previously shown month remain. A missing cell
+        ' name makes the lookup return Nothing and the assignment fail.
         For d = 1 To 42
             tblDays.Controls.Item("DM" & d).Text = ""
+            tblDays.Controls.Item("DM" & d).Tag = Nothing
         Next
         If CalenderType = CalendarStyle.Gregorian Then
             ' The year and month are parsed with en-US, so here they are read as Gregorian.
@@ -289,26 +299,19 @@ Partial Public Class MonthViewCAL
             ' The first day's weekday is taken after shifting back by the Hijri correction. A
             ' correction of 1 uses the weekday of the day before.
             Dim nd As Date = d.AddDays(-1 * _HijriCorrection)
-            monthname = nd.ToString("dddd")
+            monthname = nd.ToString("dddd", enCul)
             FirstDayCode = DayNumber(monthname)
-            Dim daysinmonth As Integer = arCul.Calendar.GetDaysInMonth(Year, Month)
+            Dim daysinmonth As Integer = frsth.GetDaysInMonth(Year, Month)
             MakeCal(FirstDayCode, daysinmonth, Year, Month)
             Conversions(Date.Now)
         Else
             ' Here Year and Month are Persian values.
             Dim ds As Date = New Date(Year, Month, 1, faCal)
-            monthname = ds.ToString("dddd", faCul.DateTimeFormat)
+            monthname = ds.ToString("dddd", enCul)
             FirstDayCode = DayNumber(monthname)
             Dim daysinmonth As Integer = SunCalendar.DaysInMonth(Year, Month)
             MakeCal(FirstDayCode, daysinmonth, Year, Month)
-            Dim d As String = Date.Now.ToString("yyyy/MM/dd", enCul)
-            Dim cal As GregorianCalendar = New GregorianCalendar
-            Dim dt = New Date(CInt(Mid(d, 1, 4)), CInt(Mid(d, 6, 2)), CInt(Mid(d, 9, 2)), cal)
-            Dim gd As String = faCal.GetYear(dt) & "/" & Format(faCal.GetMonth(dt), "00") & "/" & Format(faCal.GetDayOfMonth(dt), "00")
-            ' The resulting Date carries the Persian year, month and day as its own fields. It is
-            ' not the real Gregorian date of today.
-            Dim ndx = Date.ParseExact(gd, "yyyy/MM/dd", Globalization.CultureInfo.InvariantCulture)
-            Conversions(ndx)
+            Conversions(Date.Now)
         End If
 
         If CalenderType = CalendarStyle.Gregorian Then

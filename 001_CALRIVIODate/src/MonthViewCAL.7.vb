@@ -169,14 +169,14 @@ Partial Public Class MonthViewCAL
             Next
 
             ' The result is split on "/" and its first two parts are taken as year and month.
-            Dim strs() As String = DateCalc(year, month, -1).Split("/"c)
+            Dim strs() As String = DateCalcM(year, month, -1).Split("/"c)
 
             MonthExtra = 0
             If CalenderType = CalendarStyle.Gregorian Then
                 MonthExtra = DateTime.DaysInMonth(CInt(strs(0)), CInt(strs(1)))
 
             ElseIf CalenderType = CalendarStyle.Hijri Then
-                MonthExtra = arCul.Calendar.GetDaysInMonth(CInt(strs(0)), CInt(strs(1)))
+                MonthExtra = arCul.DateTimeFormat.Calendar.GetDaysInMonth(CInt(strs(0)), CInt(strs(1)))
 
             Else
                 MonthExtra = SunCalendar.SunCalendar.DaysInMonth(CInt(strs(0)), CInt(strs(1)))
@@ -195,14 +195,14 @@ Partial Public Class MonthViewCAL
         If ShowNextMonth Then
             Dim FirstdayShow As Integer
 
-            Dim strs() As String = DateCalc(year, month, 2).Split("/"c)
+            Dim strs() As String = DateCalc(year, month, 1).Split("/"c)
 
             MonthExtra = 0
             If CalenderType = CalendarStyle.Gregorian Then
                 MonthExtra = DateTime.DaysInMonth(CInt(strs(0)), CInt(strs(1)))
 
             ElseIf CalenderType = CalendarStyle.Hijri Then
-                MonthExtra = arCul.Calendar.GetDaysInMonth(CInt(strs(0)), CInt(strs(1)))
+                MonthExtra = arCul.DateTimeFormat.Calendar.GetDaysInMonth(CInt(strs(0)), CInt(strs(1)))
 
             Else
                 MonthExtra = SunCalendar.SunCalendar.DaysInMonth(CInt(strs(0)), CInt(strs(1)))

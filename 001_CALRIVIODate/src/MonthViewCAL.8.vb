@@ -108,12 +108,7 @@ Partial Public Class MonthViewCAL
             tblConversions.ColumnStyles(2).Width = 50
             tblConversions.ColumnStyles(3).Width = 0.0!
 
-            Dim ml As String = mdate.Year & "/" & Format(mdate.Month, "00") & "/" & Format(mdate.Day, "00")
-            Dim cal As New GregorianCalendar()
-            ' mdate's own year, month and day are passed as text to Shamsi2Miladi. The Hijri and
-            ' Gregorian buttons show its result dv, not mdate.
-            Dim jal As String = mdate.Year & "/" & Format(mdate.Month, "00") & "/" & Format(mdate.Day, "00")
-            Dim dv As Date = Shamsi2Miladi(jal)
+            Dim dv As Date = mdate
             btnHijri.Text = dv.ToString("dddd", arCul.DateTimeFormat) & dv.AddDays(_HijriCorrection).ToString(", MMMM dd, yyyy", arCul.DateTimeFormat) _
                             & vbCrLf & "(" & dv.AddDays(_HijriCorrection).ToString("yyyy/MM/dd", arCul.DateTimeFormat) & ")"
             btnGreg.Text = dv.ToString("dddd, MMMM dd, yyyy", enCul.DateTimeFormat) & vbCrLf & "(" & dv.ToString("yyyy/MM/dd", enCul.DateTimeFormat) & ")"
@@ -125,6 +120,8 @@ Partial Public Class MonthViewCAL
     ''' keep their size.
     ''' </summary>
     Private Sub OnShowConversionChanged()
+        ' Setting the value the row already shows changes nothing.
+        If (tblMain.RowStyles(1).Height > 0) = _ShowConversions Then Return
         If _ShowConversions Then
             If Me.Dock = DockStyle.Fill Then
                 tblMain.RowStyles(1).Height = 50.0!
@@ -147,6 +144,7 @@ Partial Public Class MonthViewCAL
     ''' Same scheme as OnShowConversionChanged, for row 2 and btnEvents.
     ''' </summary>
     Private Sub OnShowEventsChanged()
+        If (tblMain.RowStyles(2).Height > 0) = _ShowEvents Then Return
         If _ShowEvents Then
             If Me.Dock = DockStyle.Fill Then
                 tblMain.RowStyles(2).Height = 50.0!
