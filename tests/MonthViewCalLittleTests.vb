@@ -158,6 +158,20 @@ Public Class MonthViewCalLittleTests
         Next
     End Sub
 
+    ' Headers take DayViewType's language (Local: the calendar's own) and TitleType's length.
+    <Theory>
+    <InlineData(MonthViewCalLittle.DayType.Local, MonthViewCalLittle.TitleMode.Brief, "Su")>
+    <InlineData(MonthViewCalLittle.DayType.Jalali, MonthViewCalLittle.TitleMode.Brief, "ی")>
+    <InlineData(MonthViewCalLittle.DayType.Hijri, MonthViewCalLittle.TitleMode.Full, "الأَحَد")>
+    Public Sub HeadersTakeTheDayViewTypeAndTitleType(kind As MonthViewCalLittle.DayType, mode As MonthViewCalLittle.TitleMode, sunday As String)
+        Dim c = Open(Style.Gregorian, "2026/12", Sub(x)
+                                                     x.WeekStartDay = WeekDay.Sunday
+                                                     x.DayViewType = kind
+                                                     x.TitleType = mode
+                                                 End Sub)
+        Assert.Equal(sunday, Btn(c, "D1").Text)
+    End Sub
+
     ' Switching the calendar re-lays the grid at today's month in that calendar, with today marked,
     ' and the headers in its language; the Hijri correction moves today and the grid alike.
     <Fact>
