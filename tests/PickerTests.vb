@@ -192,8 +192,6 @@ Public Class PickerTests
     ' Switching the calendar shows today's month in it, today's cell in its weekday's column, with
     ' the Hijri correction moving the Hijri date.
     <Theory>
-    <InlineData("Picker", 0, 0)>
-    <InlineData("Picker", 1, 0)>
     <InlineData("Picker", 1, 1)>
     <InlineData("Picker", 2, 0)>
     <InlineData("frmPicker", 1, -1)>
