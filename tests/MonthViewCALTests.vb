@@ -215,6 +215,22 @@ Public Class MonthViewCALTests
         Close(c)
     End Sub
 
+    ' DayViewType Local follows the calendar, any other forces its language; Brief gives the
+    ' one- or two-letter forms.
+    <Theory>
+    <InlineData(Style.Gregorian, MonthViewCAL.DayType.Local, MonthViewCAL.TitleMode.Brief, "Sa")>
+    <InlineData(Style.Gregorian, MonthViewCAL.DayType.Jalali, MonthViewCAL.TitleMode.Full, "شنبه")>
+    <InlineData(Style.Jalali, MonthViewCAL.DayType.Hijri, MonthViewCAL.TitleMode.Brief, "س")>
+    <InlineData(Style.Hijri, MonthViewCAL.DayType.Gregorian, MonthViewCAL.TitleMode.Full, "Saturday")>
+    Public Sub DayHeadersFollowDayViewTypeAndTitleType(style As Style, dayType As MonthViewCAL.DayType, title As MonthViewCAL.TitleMode, first As String)
+        Dim c = Shown(style, Sub(m)
+                                 m.DayViewType = dayType
+                                 m.TitleType = title
+                             End Sub)
+        Assert.Equal(first, Btn(c, "D1").Text)
+        Close(c)
+    End Sub
+
     ' Month lengths and leap years come from the shown calendar, Hijri by HijriCalendar (UmAlQura,
     ' ar-SA's own, gives 1447/12 29 days and 1448/02 30).
     <Theory>
