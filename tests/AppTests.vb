@@ -1,6 +1,10 @@
 Imports System.Reflection
 Imports Xunit
 
+' The tests make WinForms controls and load resources, which Mono's WinForms does not take from
+' several threads at once: they run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 Public Class AppTests
     ' The program's start: the application object passes its licence check, then makes the
     ' splash and the main window that My.Forms names.

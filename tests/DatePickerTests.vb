@@ -34,11 +34,10 @@ Public Class DatePickerTests
                 If f IsNot c Then f.Controls.Add(c)
                 f.Show()
                 Application.DoEvents()
-                Assert.Equal(today, CStr(c.Controls.Find("DToday", True)(0).Tag))
-                Dim cells = Enumerable.Range(1, 42).Select(Function(i) CType(c.Controls.Find("DM" & i, True)(0), GlassButton)).ToList()
-                Dim marked = cells.Single(Function(b) CStr(b.Tag) = today)
+                Assert.Equal(today, CStr(Btn(c, "DToday").Tag))
+                Dim marked = Cells(c).Single(Function(b) CStr(b.Tag) = today)
                 Assert.Equal(Date.Today.ToString("dd"), marked.Text)
-                Assert.NotEqual(cells.First(Function(b) b IsNot marked AndAlso b.Text <> "").ShowBase, marked.ShowBase)
+                Assert.NotEqual(Cells(c).First(Function(b) b IsNot marked AndAlso b.Text <> "").ShowBase, marked.ShowBase)
             End Using
         Next
     End Sub

@@ -9,28 +9,6 @@ Imports WeekDay = CALRIVIO.Date.MonthViewCAL.WeekDayGregorian
 ' control sits on a shown form and is driven by clicking its own buttons; a month is reached the
 ' way a user drills down to it (title -> year view -> month cell).
 Public Class MonthViewCALTests
-    Private Shared ReadOnly Calendars As New Dictionary(Of Style, Globalization.Calendar) From {
-        {Style.Gregorian, New GregorianCalendar}, {Style.Hijri, New HijriCalendar}, {Style.Jalali, New PersianCalendar}}
-
-    Private Shared Function Btn(c As Control, name As String) As GlassButton
-        Return CType(c.Controls.Find(name, True)(0), GlassButton)
-    End Function
-
-    Private Shared Function DayCells(c As Control) As List(Of GlassButton)
-        Return Enumerable.Range(1, 42).Select(Function(i) Btn(c, "DM" & i)).ToList()
-    End Function
-
-    ' A Tag (yyyy/MM/dd in the control's calendar) as a Date.
-    Private Shared Function TagDate(style As Style, tag As Object) As Date
-        Dim p = CStr(tag).Split("/"c)
-        Return Calendars(style).ToDateTime(CInt(p(0)), CInt(p(1)), CInt(p(2)), 0, 0, 0, 0)
-    End Function
-
-    Private Shared Function InCalendar(style As Style, d As Date) As String
-        Dim cal = Calendars(style)
-        Return String.Format("{0:0000}/{1:00}/{2:00}", cal.GetYear(d), cal.GetMonth(d), cal.GetDayOfMonth(d))
-    End Function
-
     ' Column (1-7) of a weekday for a week that starts on the given day.
     Private Shared Function Column(day As DayOfWeek, start As WeekDay) As Integer
         Return ((CInt(day) + 1) Mod 7 + 1 - start + 7) Mod 7 + 1
@@ -70,21 +48,21 @@ Public Class MonthViewCALTests
     Public Sub GridPutsTheFirstUnderItsWeekdayAndTagsEveryCellWithItsDate(style As Style, year As Integer, month As Integer, firstCell As Integer, header As String, showPrev As Boolean)
         Dim c = Shown(style, Sub(m) m.ShowPrevMonth = showPrev)
         DrillTo(c, year, month)
-        Dim cells = DayCells(c)
-        Dim first = TagDate(style, String.Format("{0}/{1}/01", year, month))
-        Assert.Equal("01", cells(firstCell - 1).Text)
+        Dim grid = Cells(c)
+        Dim first = ToDate(String.Format("{0}/{1}/01", year, month), Calendars(style))
+        Assert.Equal("01", grid(firstCell - 1).Text)
         Assert.Equal(header, Btn(c, "D" & firstCell).Text)
-        Assert.Equal(first.DayOfWeek, TagDate(style, cells(firstCell - 1).Tag).DayOfWeek)
+        Assert.Equal(first.DayOfWeek, ToDate(grid(firstCell - 1).Tag, Calendars(style)).DayOfWeek)
         For i = If(showPrev, 0, firstCell - 1) To 41
-            Assert.Equal(first.AddDays(i - firstCell + 1), TagDate(style, cells(i).Tag))
-            Assert.Equal(CInt(CStr(cells(i).Tag).Substring(8)), CInt(cells(i).Text))
+            Assert.Equal(first.AddDays(i - firstCell + 1), ToDate(grid(i).Tag, Calendars(style)))
+            Assert.Equal(CInt(CStr(grid(i).Tag).Substring(8)), CInt(grid(i).Text))
         Next
         ' Without the previous month's days the leading cells are blank, carry no date, pick nothing.
-        Assert.All(cells.Take(firstCell - 1), Sub(b) Assert.Equal(showPrev, b.Text <> "" And b.Tag IsNot Nothing))
-        cells(0).PerformClick()
-        Assert.Equal(If(showPrev, cells(0).Tag, Nothing), c.SelectedDate)
+        Assert.All(grid.Take(firstCell - 1), Sub(b) Assert.Equal(showPrev, b.Text <> "" And b.Tag IsNot Nothing))
+        grid(0).PerformClick()
+        Assert.Equal(If(showPrev, grid(0).Tag, Nothing), c.SelectedDate)
         ' Sunday, the default first holiday, is column 2 of a Saturday week: all six rows.
-        Assert.All(Enumerable.Range(0, 6), Sub(r) Assert.Equal(c.HolidaysColor, cells(1 + r * 7).ForeColor))
+        Assert.All(Enumerable.Range(0, 6), Sub(r) Assert.Equal(c.HolidaysColor, grid(1 + r * 7).ForeColor))
         Close(c)
     End Sub
 
@@ -100,7 +78,7 @@ Public Class MonthViewCALTests
         DrillTo(c, year, 12)
         Btn(c, "GlassButton1").PerformClick()      ' the arrow beside DToday, after it
         Assert.EndsWith(String.Format("({0}/01)", year + 1), title.Text)
-        Assert.Equal(String.Format("{0}/01/01", year + 1), DayCells(c).First(Function(b) b.Text = "01").Tag)
+        Assert.Equal(String.Format("{0}/01/01", year + 1), Cells(c).First(Function(b) b.Text = "01").Tag)
         Btn(c, "GlassButton2").PerformClick()
         Assert.EndsWith(String.Format("({0}/12)", year), title.Text)
 
@@ -123,14 +101,14 @@ Public Class MonthViewCALTests
         Assert.Equal(MonthViewCAL.ViewMode.Month, c.CalendarViewMode)
         Assert.EndsWith(String.Format("({0}/05)", century + 10), title.Text)
 
-        Dim today = InCalendar(style, Date.Today)
+        Dim today = TagOf(Calendars(style), Date.Today)
         For Each back In {"DToday", "btnToday"}
             DrillTo(c, century + 10, 5)
             If back = "btnToday" Then title.PerformClick()
             Btn(c, back).PerformClick()
             Assert.Equal(MonthViewCAL.ViewMode.Month, c.CalendarViewMode)
             Assert.EndsWith("(" & today.Substring(0, 7) & ")", title.Text)
-            Assert.Contains(DayCells(c), Function(b) CStr(b.Tag) = today AndAlso b.ShowBase = GlassButton.MB_ShowBase.AlphaHalfbase)
+            Assert.Contains(Cells(c), Function(b) CStr(b.Tag) = today AndAlso b.ShowBase = GlassButton.MB_ShowBase.AlphaHalfbase)
         Next
         Close(c)
     End Sub
@@ -147,13 +125,13 @@ Public Class MonthViewCALTests
         Dim clicked As Object = Nothing
         AddHandler c.DayClick, Sub(s, e) clicked = s
         DrillTo(c, CInt(tag.Substring(0, 4)), CInt(tag.Substring(5, 2)))
-        Dim day = DayCells(c).First(Function(b) CStr(b.Tag) = tag)
+        Dim day = Cells(c).First(Function(b) CStr(b.Tag) = tag)
         day.PerformClick()
         Assert.Same(day, clicked)
         Assert.Equal(tag, c.SelectedDate)
         Assert.EndsWith(tag, Btn(c, "btnSelected").Text)
         Dim other = If(style = Style.Gregorian, Style.Jalali, Style.Gregorian)
-        Assert.Contains("(" & InCalendar(other, TagDate(style, tag)) & ")", Btn(c, If(other = Style.Jalali, "btnJalali", "btnGreg")).Text)
+        Assert.Contains("(" & TagOf(Calendars(other), ToDate(tag, Calendars(style))) & ")", Btn(c, If(other = Style.Jalali, "btnJalali", "btnGreg")).Text)
         Close(c)
     End Sub
 
@@ -165,7 +143,7 @@ Public Class MonthViewCALTests
     Public Sub ConversionStripShowsTheDayInTheOtherCalendars(style As Style, tag As String)
         Dim c = Shown(style)
         DrillTo(c, CInt(tag.Substring(0, 4)), CInt(tag.Substring(5, 2)))
-        DayCells(c).First(Function(b) CStr(b.Tag) = tag).PerformClick()
+        Cells(c).First(Function(b) CStr(b.Tag) = tag).PerformClick()
         Dim dates As New Dictionary(Of String, String) From {{"btnGreg", "2026/12/15"}, {"btnJalali", "1405/09/24"}, {"btnHijri", "1448/07/06"}}
         For Each kv In dates.Where(Function(d) d.Value <> tag)
             Assert.True(Btn(c, kv.Key).Visible)
@@ -211,7 +189,7 @@ Public Class MonthViewCALTests
         Assert.Equal("2026/12/01", Btn(c, "DM" & col).Tag)
         Assert.Equal("Tuesday", Btn(c, "D" & col).Text)
         Dim sunday = Column(DayOfWeek.Sunday, start)
-        Assert.All(DayCells(c), Sub(b) Assert.Equal((CInt(b.Name.Substring(2)) - 1) Mod 7 + 1 = sunday, b.ForeColor = c.HolidaysColor))
+        Assert.All(Cells(c), Sub(b) Assert.Equal((CInt(b.Name.Substring(2)) - 1) Mod 7 + 1 = sunday, b.ForeColor = c.HolidaysColor))
         Close(c)
     End Sub
 
@@ -244,7 +222,7 @@ Public Class MonthViewCALTests
         Dim c = Shown(style)
         DrillTo(c, year, month)
         Dim prefix = String.Format("{0}/{1:00}/", year, month)
-        Assert.Equal(days, DayCells(c).Where(Function(b) CStr(b.Tag).StartsWith(prefix)).Count())
+        Assert.Equal(days, Cells(c).Where(Function(b) CStr(b.Tag).StartsWith(prefix)).Count())
         Close(c)
     End Sub
 
@@ -259,9 +237,9 @@ Public Class MonthViewCALTests
     Public Sub SwitchingCalendarShowsTodayInItsWeekdayColumn(style As Style, correction As Integer)
         Dim c = Shown(Style.Jalali, Sub(m) m.HijriCorrection = correction)
         c.CalenderType = style
-        Dim today = InCalendar(style, Date.Today.AddDays(If(style = Style.Hijri, correction, 0)))
+        Dim today = TagOf(Calendars(style), Date.Today.AddDays(If(style = Style.Hijri, correction, 0)))
         Assert.Equal(today, Btn(c, "DToday").Tag)
-        Dim cell = DayCells(c).Single(Function(b) CStr(b.Tag) = today)
+        Dim cell = Cells(c).Single(Function(b) CStr(b.Tag) = today)
         Assert.Equal(GlassButton.MB_ShowBase.AlphaHalfbase, cell.ShowBase)
         Assert.Equal(Column(Date.Today.DayOfWeek, WeekDay.Saturday), (CInt(cell.Name.Substring(2)) - 1) Mod 7 + 1)
         Close(c)

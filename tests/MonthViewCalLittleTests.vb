@@ -8,32 +8,9 @@ Imports WeekDay = CALRIVIO.Date.MonthViewCalLittle.WeekDayGregorian
 ' MonthViewCalLittle (001_CALRIVIODate), driven through its own handlers. Expected dates come from
 ' GregorianCalendar, PersianCalendar and HijriCalendar; cells DM1 to DM42 run Saturday first.
 Public Class MonthViewCalLittleTests
-    Private Shared Function Cal(style As Style) As Globalization.Calendar
-        If style = Style.Hijri Then Return New HijriCalendar()
-        If style = Style.Jalali Then Return New PersianCalendar()
-        Return New GregorianCalendar()
-    End Function
-
-    Private Shared Function TagOf(k As Globalization.Calendar, d As Date) As String
-        Return k.GetYear(d) & "/" & k.GetMonth(d).ToString("00") & "/" & k.GetDayOfMonth(d).ToString("00")
-    End Function
-
     Private Shared Function FirstOf(k As Globalization.Calendar, ym As String) As Date
         Return k.ToDateTime(CInt(ym.Substring(0, 4)), CInt(ym.Substring(5, 2)), 1, 0, 0, 0, 0)
     End Function
-
-    Private Shared Function Btn(c As Control, name As String) As GlassButton
-        Return CType(c.Controls.Find(name, True)(0), GlassButton)
-    End Function
-
-    Private Shared Function Cells(c As Control) As GlassButton()
-        Return Enumerable.Range(1, 42).Select(Function(i) Btn(c, "DM" & i)).ToArray()
-    End Function
-
-    ' A click as the user makes it: the button raises Click and the control's handler runs.
-    Private Shared Sub Click(c As Control, name As String)
-        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Btn(c, name), {EventArgs.Empty})
-    End Sub
 
     ' The control opens at the month of its SelectedDate when it loads.
     Private Shared Function Open(style As Style, ym As String, Optional setUp As Action(Of MonthViewCalLittle) = Nothing) As MonthViewCalLittle
@@ -47,7 +24,7 @@ Public Class MonthViewCalLittleTests
     ' Every cell with a day carries its own date as Tag, neighbour days included; an empty cell
     ' carries none.
     Private Shared Sub AssertCellsAreTheirDates(c As MonthViewCalLittle, style As Style, ym As String, firstCell As Integer)
-        Dim k = Cal(style), first = FirstOf(k, ym)
+        Dim k = Calendars(style), first = FirstOf(k, ym)
         For Each b In Cells(c)
             Dim d = first.AddDays(CInt(b.Name.Substring(2)) - firstCell)
             If b.Text = "" Then
@@ -179,11 +156,11 @@ Public Class MonthViewCalLittleTests
         Dim c As New MonthViewCalLittle
         For Each s In {Style.Jalali, Style.Hijri, Style.Gregorian}
             c.CalenderType = s
-            Dim today = TagOf(Cal(s), Date.Today)
+            Dim today = TagOf(Calendars(s), Date.Today)
             Assert.Equal(today, CStr(Btn(c, "DToday").Tag))
             Assert.EndsWith("(" & today.Substring(0, 7) & ")", Btn(c, "DMonth").Text)
             Assert.Equal(GlassButton.MB_ShowBase.Yes, Cells(c).Single(Function(b) CStr(b.Tag) = today).ShowBase)
-            Dim first = FirstOf(Cal(s), today.Substring(0, 7))
+            Dim first = FirstOf(Calendars(s), today.Substring(0, 7))
             AssertCellsAreTheirDates(c, s, today.Substring(0, 7), (CInt(first.DayOfWeek) + 1) Mod 7 + 1)
         Next
         Assert.Equal({"شنبه", "السَّبْتْ", "Saturday"}, {Style.Jalali, Style.Hijri, Style.Gregorian}.Select(Function(s)
@@ -192,9 +169,9 @@ Public Class MonthViewCalLittleTests
                                                                                                   End Function))
         c.CalenderType = Style.Hijri
         c.HijriCorrection = 1
-        Dim shifted = TagOf(Cal(Style.Hijri), Date.Today.AddDays(1))
+        Dim shifted = TagOf(Calendars(Style.Hijri), Date.Today.AddDays(1))
         Assert.Equal(shifted, CStr(Btn(c, "DToday").Tag))
-        Dim firstShifted = FirstOf(Cal(Style.Hijri), shifted.Substring(0, 7)).AddDays(-1)
+        Dim firstShifted = FirstOf(Calendars(Style.Hijri), shifted.Substring(0, 7)).AddDays(-1)
         Assert.Equal("01", Btn(c, "DM" & (CInt(firstShifted.DayOfWeek) + 1) Mod 7 + 1).Text)
     End Sub
 
@@ -209,7 +186,7 @@ Public Class MonthViewCalLittleTests
                                     x.ShowPrevMonth = showPrev
                                     x.ShowNextMonth = showNext
                                 End Sub)
-        Dim first = FirstOf(Cal(style), ym)
+        Dim first = FirstOf(Calendars(style), ym)
         Dim firstCell = (CInt(first.DayOfWeek) + 1) Mod 7 + 1
         AssertCellsAreTheirDates(c, style, ym, firstCell)
         Assert.Equal(showPrev, Btn(c, "DM1").Text <> "")

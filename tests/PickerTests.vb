@@ -6,8 +6,6 @@ Imports Xunit
 ' Picker and frmPicker (001_CALRIVIODate) driven through their own click handlers, and DatePicker's
 ' settings. Expected dates come from .NET's calendars: CalendarStyle 0 Gregorian, 1 Hijri, 2 Jalali.
 Public Class PickerTests
-    Private Shared ReadOnly Cals As Globalization.Calendar() = {New GregorianCalendar, New HijriCalendar, New PersianCalendar}
-
     Private Shared Function Make(kind As String) As Object
         If kind = "Picker" Then Return New Picker
         Return Activator.CreateInstance(GetType(Picker).Assembly.GetType("CALRIVIO.Date.frmPicker"), True)
@@ -20,30 +18,12 @@ Public Class PickerTests
         Return f
     End Function
 
-    Private Shared Function Btn(c As Control, name As String) As GlassButton
-        Return CType(c.Controls.Find(name, True)(0), GlassButton)
-    End Function
-
-    ' Raises the button's Click as a user's click does, so the control's own handler runs.
-    Private Shared Sub Click(c As Control, name As String)
-        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Btn(c, name), {EventArgs.Empty})
-    End Sub
-
     ' The month view's way to a month: month title, year typed in the year title, month cell.
     Private Shared Sub ShowMonth(c As Control, year As Integer, month As Integer)
         Click(c, "DMonth")
         Btn(c, "btnT").Text = CStr(year)
         Click(c, "M" & month)
     End Sub
-
-    Private Shared Function ToDate(tag As Object, cal As Globalization.Calendar) As Date
-        Dim p = CStr(tag).Split("/"c)
-        Return cal.ToDateTime(CInt(p(0)), CInt(p(1)), CInt(p(2)), 0, 0, 0, 0)
-    End Function
-
-    Private Shared Function Cells(c As Control) As GlassButton()
-        Return Enumerable.Range(1, 42).Select(Function(i) Btn(c, "DM" & i)).ToArray()
-    End Function
 
     ' ----- one test per job -----
 
@@ -176,12 +156,12 @@ Public Class PickerTests
             Dim cs = Cells(c)
             Assert.Equal(String.Format("{0}/{1:00}/01", year, month), CStr(cs(column - 1).Tag))
             Assert.Equal(length.ToString("00"), cs(column + length - 2).Text)
-            Dim first = ToDate(cs(column - 1).Tag, Cals(calendar)).AddDays(1 - column)
+            Dim first = ToDate(cs(column - 1).Tag, Calendars(calendar)).AddDays(1 - column)
             Assert.Equal((weekStart + 5) Mod 7, CInt(first.DayOfWeek))
             For i = 0 To 41
                 If showNeighbours OrElse (i >= column - 1 AndAlso i < column - 1 + length) Then
-                    Assert.Equal(first.AddDays(i), ToDate(cs(i).Tag, Cals(calendar)))
-                    Assert.Equal(Cals(calendar).GetDayOfMonth(first.AddDays(i)), CInt(cs(i).Text))
+                    Assert.Equal(first.AddDays(i), ToDate(cs(i).Tag, Calendars(calendar)))
+                    Assert.Equal(Calendars(calendar).GetDayOfMonth(first.AddDays(i)), CInt(cs(i).Text))
                 Else
                     Assert.Equal("", cs(i).Text) : Assert.Null(cs(i).Tag)
                 End If
@@ -202,10 +182,10 @@ Public Class PickerTests
             c.HijriCorrection = correction
             c.CalenderType = calendar
             Dim shown = If(calendar = 1, Date.Today.AddDays(correction), Date.Today)
-            Dim today = String.Format("{0}/{1:00}/{2:00}", Cals(calendar).GetYear(shown), Cals(calendar).GetMonth(shown), Cals(calendar).GetDayOfMonth(shown))
+            Dim today = TagOf(Calendars(calendar), shown)
             Assert.Equal(today, CStr(Btn(c, "DToday").Tag))
             Dim i = Array.FindIndex(Cells(c), Function(b) CStr(b.Tag) = today)
-            Assert.Equal(Cals(calendar).GetDayOfMonth(shown), CInt(Cells(c)(i).Text))
+            Assert.Equal(Calendars(calendar).GetDayOfMonth(shown), CInt(Cells(c)(i).Text))
             Assert.Equal((CInt(Date.Today.DayOfWeek) + 1) Mod 7, i Mod 7)
         End Using
     End Sub

@@ -50,7 +50,7 @@ Public Class ShellExtensionTests
         Dim exe = Path.Combine(_Root, "swgde")
         File.Copy("/bin/sleep", exe)
         _Swgde = Process.Start(New ProcessStartInfo(exe, "100") With {.UseShellExecute = False})
-        Assert.NotEmpty(Process.GetProcessesByName("swgde"))
+        Assert.True(Threading.SpinWait.SpinUntil(Function() Process.GetProcessesByName("swgde").Any(), 5000))
     End Sub
 
     Private Shared Function Decoded(cmd As String) As String
