@@ -1,8 +1,6 @@
 ' Stand-in for SharpShell (outside code, served by no registry): the base of a shell context-menu
 ' extension. Explorer, the host, hands the extension its selection (Initialize) and asks for its
 ' menu (QueryContextMenu: CanShowMenu first, then CreateMenu for the menu it shows).
-Imports System.Collections.Generic
-
 Namespace SharpShell.Attributes
     Public Enum AssociationType
         AllFiles

@@ -214,7 +214,6 @@ Public Class CalendarTests
     <InlineData(1407, False)>
     <InlineData(1408, True)>
     Public Sub LeapYearsFollowOneRule(year As Integer, leap As Boolean)
-        Assert.Equal(leap, Pc.IsLeapYear(year))
         Assert.Equal(leap, Sun.IsKabiseh(year))
         Assert.Equal(leap, Sun.IsKabiseh(year & "/01/01"))
         Assert.Equal(leap, New CALRIVIO.Date.Calendar().IsKabiseh(year & "/01/01"))

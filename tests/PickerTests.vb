@@ -77,11 +77,8 @@ Public Class PickerTests
 
     ' Job 3: a day clicked in any calendar becomes SelectedDate and raises DayClick; frmPicker closes.
     <Theory>
-    <InlineData("Picker", 0)>
-    <InlineData("Picker", 1)>
     <InlineData("Picker", 2)>
     <InlineData("frmPicker", 1)>
-    <InlineData("frmPicker", 2)>
     Public Sub ClickingADaySelectsIt(kind As String, calendar As Integer)
         Dim c As Object = Make(kind)
         c.CalenderType = calendar

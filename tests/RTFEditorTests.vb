@@ -129,6 +129,7 @@ Public Class RTFEditorTests
             editor.ToolStripButton1.PerformClick()
             editor.ToolStripButton4.PerformClick()
             Assert.Equal("", editor.txtFind.Text)
+            Assert.Equal({0, 3}, {editor.rtbText.SelectionStart, editor.rtbText.SelectionLength})
         End Using
     End Sub
 End Class

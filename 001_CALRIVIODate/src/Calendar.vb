@@ -60,16 +60,8 @@ Public Class Calendar
         arCal = New HijriCalendar()
         enCal = New GregorianCalendar(GregorianCalendarTypes.USEnglish)
         faCal = New PersianCalendar()
-        Try
-            faCul.DateTimeFormat.Calendar = faCal
-            arCul.DateTimeFormat.Calendar = arCal
-        Catch ex As ArgumentOutOfRangeException
-            ' Mono lists neither calendar for fa-IR or ar-SA and its setter refuses them, so the
-            ' field behind the setter takes them.
-            Dim calField = GetType(DateTimeFormatInfo).GetField("calendar", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
-            calField.SetValue(faCul.DateTimeFormat, faCal)
-            calField.SetValue(arCul.DateTimeFormat, arCal)
-        End Try
+        Hijri.Dates.UseCalendar(faCul, faCal)
+        Hijri.Dates.UseCalendar(arCul, arCal)
     End Sub
 
 #End Region

@@ -9,8 +9,9 @@ Public Class GlassButton
     Inherits Button
 
     ''' <summary>
-    ''' The names the calendars use. Base: the base shows in BaseColor; None: it shows only under the
-    ''' mouse; Hot: it shows in OnColor, as under the mouse.
+    ''' The names the calendars use, in three groups: Yes to MB_Shadow (0), the base shows in
+    ''' BaseColor; No to AlphaNoBase (1), it shows only under the mouse; OnThemeEnable to
+    ''' TransparentColor (2), it shows in OnColor, as under the mouse.
     ''' </summary>
     Public Enum MB_ShowBase
         Yes = 0

@@ -14,6 +14,19 @@ Namespace Hijri
             Return _hjCal.GetYear(d) & "/" & Format(_hjCal.GetMonth(d), "00") & "/" & Format(_hjCal.GetDayOfMonth(d), "00")
         End Function
 
+        ''' <summary>
+        ''' Makes the culture format and parse in the given calendar. Mono's setter refuses the
+        ''' calendars its data doesn't list for a culture (Persian for fa-IR, Hijri for ar-SA), so
+        ''' there the field behind the setter takes it.
+        ''' </summary>
+        Friend Sub UseCalendar(ByVal culture As CultureInfo, ByVal cal As System.Globalization.Calendar)
+            Try
+                culture.DateTimeFormat.Calendar = cal
+            Catch ex As ArgumentOutOfRangeException
+                GetType(DateTimeFormatInfo).GetField("calendar", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(culture.DateTimeFormat, cal)
+            End Try
+        End Sub
+
         ''' <summary>Today written out in Arabic: weekday, day, Hijri month name, year.</summary>
         Public Function HDateNowLong(ByVal correction As Integer) As String
             Dim d As Date = Date.Now.AddDays(correction)

@@ -46,14 +46,9 @@ Partial Public Class MonthViewCAL
 
     Public Sub New()
         ' One Hijri calendar throughout (grid, today, Tags, conversions): ar-SA's own is UmAlQura.
-        ' Mono's setter refuses HijriCalendar for ar-SA, so the field behind it takes it; Mono's
-        ' ar-SA also has empty weekday names, and ar-EG has the same ones.
-        Try
-            arCul.DateTimeFormat.Calendar = New HijriCalendar
-        Catch ex As ArgumentOutOfRangeException
-            GetType(DateTimeFormatInfo).GetField("calendar", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(arCul.DateTimeFormat, New HijriCalendar)
-            arCul.DateTimeFormat.DayNames = New CultureInfo("ar-EG").DateTimeFormat.DayNames
-        End Try
+        Hijri.Dates.UseCalendar(arCul, New HijriCalendar)
+        ' Mono's ar-SA has empty weekday names; ar-EG has the same ones.
+        If arCul.DateTimeFormat.DayNames(0) = "" Then arCul.DateTimeFormat.DayNames = New CultureInfo("ar-EG").DateTimeFormat.DayNames
         ' This call is required by the Windows Form Designer.
         Me.InitializeComponent()
         SetDayLabels()
@@ -131,7 +126,7 @@ Partial Public Class MonthViewCAL
     End Function
     Private Function DayName(ByVal DayNum As Integer, ByVal daytype As DayType) As String
         ' The Full mode shows enum member names as the label text, so renaming a weekday member
-        ' changes what is displayed. For example, the underscore in سه_شنبه appears on screen.
+        ' changes what is displayed. For example, سهشنبه appears on screen as it is spelled.
         If TitleType = TitleMode.Full Then
             If daytype = DayType.Gregorian Then
                 Select Case DayNum

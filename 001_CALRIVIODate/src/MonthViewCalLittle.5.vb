@@ -13,6 +13,10 @@ Partial Public Class MonthViewCalLittle
     Private ReadOnly _faCul As New CultureInfo("fa-IR")
     Private ReadOnly _faCal As New PersianCalendar()
     Private ReadOnly _hjCal As New HijriCalendar()
+    ''' <summary>
+    ''' Month and year are kept separately for each reckoning, so each must be updated whenever the
+    ''' shown month changes.
+    ''' </summary>
     Private _monthDif As Integer = 0 'Difrence of Selected month and System current Month
     Private _currentMonthGr As Integer = CInt(DateTime.Now.ToString("MM", _enCul.DateTimeFormat))
     Private _currentMonthHj As Integer = _hjCal.GetMonth(DateTime.Now.AddDays(_hijriCorrection))

@@ -324,8 +324,8 @@ Partial Public Class AdvancedRTFEditor
             If dialog.ShowDialog() = DialogResult.OK Then
                 Using picture = Image.FromFile(dialog.FileName)
                     Clipboard.SetImage(picture)
+                    rtbText.Paste(DataFormats.GetFormat(DataFormats.Bitmap))
                 End Using
-                rtbText.Paste(DataFormats.GetFormat(DataFormats.Bitmap))
             End If
         End Using
     End Sub
