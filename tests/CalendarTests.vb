@@ -45,7 +45,9 @@ Public Class CalendarTests
     <Theory>
     <InlineData("FormatJalali", "1403/1/1", "yyyy-MM-dd", "1403-01-01")>
     <InlineData("FormatJalali", "01/01/1403", "dddd", "چهارشنبه")>
+    <InlineData("FormatJalali", "1405/09/24", "MMMM", "آذر")>
     <InlineData("FormatHijri", "1445/9/11", "dd/MM/yyyy", "11/09/1445")>
+    <InlineData("FormatHijri", "1448/07/06", "dddd", "الثلاثاء")>
     <InlineData("FormatGregorian", "20/3/2024", "yyyy/MM/dd", "2024/03/20")>
     Public Sub CalendarFormatsADateInItsOwnCalendar(method As String, text As String, format As String, expected As String)
         Assert.Equal(expected, CStr(CallByName(New CALRIVIO.Date.Calendar(), method, CallType.Method, text, format)))
@@ -59,6 +61,12 @@ Public Class CalendarTests
         Assert.Equal("1403/01/01", cal.GregorianToJalali("2024/03/20"))
         Assert.Equal("2024/03/20", cal.JalaliToGregorian("1403/01/01"))
         Assert.Equal(hijri, cal.JalaliToHijri("1403/01/01"))
+        ' Every layout that the parse takes, padded or not.
+        For Each jalali In {"1405/9/24", "24/09/1405", "1405 9 24", "1405-9-24"}
+            Assert.Equal("2026/12/15", cal.JalaliToGregorian(jalali))
+        Next
+        Assert.Equal("1448/07/06", cal.JalaliToHijri("1405-9-24"))
+        Assert.Equal("1448/06/12", cal.JalaliToHijri("1405/9/1"))
         Assert.Equal("1403/01/01", cal.HijriToJalali(hijri))
         Assert.Equal("2024/03/20", cal.HijriToGregorian(hijri))
     End Sub
@@ -137,14 +145,15 @@ Public Class CalendarTests
         Assert.Equal("آذر", Sun.ShamsiMonthName(9L))
         Assert.Equal("سه شنبه", Sun.ShamsiWeekDay("1405/09/24"))
         Assert.Equal("سه شنبه", Sun.FirstDayNameOfMonth("1405/10/15"))
-        Assert.Equal(4, Sun.ShamsiWeekDay_number("1405/10/15"))
+        Assert.Equal(4, Sun.ShamsiWeekDay_number("1405/09/24"))
+        Assert.Equal(WeekDayNumber(Date.Today), Sun.ShamsiCurrentWeekDay())
         Assert.Equal("سه شنبه  24 آذر 1405", Sun.ShamsiForamt("1405/09/24", Sun.DateFormat.LongDate))
     End Sub
 
     <Fact>
     Public Sub SunCalendarConvertsMiladiAndShamsi()
         Assert.Equal("1405/09/24", Sun.Miladi2Shamsi("2026/12/15"))
-        Assert.Equal("1405/09/24", Sun.Miladi2ShamsiLong("2026/12/15"))
+        Assert.Equal("سه شنبه  24 آذر 1405", Sun.Miladi2ShamsiLong("2026/12/15"))
         Assert.Equal(New Date(2026, 12, 15), CDate(Sun.Shamsi2Miladi("1405/09/24")))
         Assert.Equal("", Sun.Shamsi2Miladi("1405/9/24"))
         Assert.Equal((New Date(2026, 12, 15) - New Date(1952, 3, 20)).Days, CInt(Sun.Shamsi2Day("1405/09/24")))
@@ -268,7 +277,7 @@ Public Class CalendarTests
         Assert.Equal(WeekDayNames(n - 1), Sun.ShamsiWeekDay(sh))
         Assert.StartsWith(EnumDayNames(n - 1) & "  ", Sun.ShamsiForamt(sh, Sun.DateFormat.LongDate))
         Dim first = WeekDayNumber(ToDate(sh.Substring(0, 8) & "01"))
-        Assert.Equal(first, Sun.ShamsiWeekDay_number(sh))
+        Assert.Equal(n, Sun.ShamsiWeekDay_number(sh))
         Assert.Equal(EnumDayNames(first - 1), Sun.FirstDayNameOfMonth(sh))
     End Sub
 End Class

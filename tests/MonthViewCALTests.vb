@@ -154,7 +154,8 @@ Public Class MonthViewCALTests
         Close(c)
     End Sub
 
-    ' ShowConversions/ShowEvents hide or show their rows; setting a value twice changes the size once.
+    ' ShowConversions/ShowEvents start as shown and hide or show their rows; setting a value twice
+    ' changes the size once.
     <Theory>
     <InlineData("ShowConversions", "tblConversions")>
     <InlineData("ShowEvents", "btnEvents")>
@@ -162,6 +163,7 @@ Public Class MonthViewCALTests
         Dim c = Shown()
         Dim h = c.Height
         Dim part = c.Controls.Find(row, True)(0)
+        Assert.True(CBool(CallByName(c, prop, CallType.Get)))
         For Each value In {False, False, True, True, False}
             CallByName(c, prop, CallType.Let, value)
             Assert.Equal(value, part.Visible)

@@ -247,13 +247,7 @@ Public Class Calendar
         Try
             Dim dgr As DateTime = DateTime.ParseExact([Date], allFormats, faCul.DateTimeFormat, DateTimeStyles.AllowWhiteSpaces)
 
-            Dim ddiff As DateTime = System.DateTime.Parse("1952/03/20", New System.Globalization.CultureInfo("en-US"))
-
-            Dim days As Double = Shamsi2Day([Date])
-
-            ddiff = DateAdd(DateInterval.Day, days, ddiff)
-
-            Dim res As String = ddiff.ToString("yyyy/MM/dd", enCul.DateTimeFormat)
+            Dim res As String = dgr.ToString("yyyy/MM/dd", enCul.DateTimeFormat)
             Return res
 
         Catch ex As Exception
@@ -268,13 +262,7 @@ Public Class Calendar
 
         Try
             Dim dgr As DateTime = DateTime.ParseExact([Date], allFormats, faCul.DateTimeFormat, DateTimeStyles.AllowWhiteSpaces)
-            Dim ddiff As DateTime = System.DateTime.Parse("1952/03/20", New System.Globalization.CultureInfo("en-US"))
-
-            ' The day count from Shamsi2Day is added to a fixed en-US base date, and that sum
-            ' gives the result.
-            Dim days As Double = Shamsi2Day([Date])
-
-            ddiff = DateAdd(DateInterval.Day, days, ddiff)
+            Dim ddiff As DateTime = dgr
 
             'Adjust Hijri
             If _HijriDiff <> 0 Then

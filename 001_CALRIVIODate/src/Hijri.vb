@@ -17,13 +17,19 @@ Namespace Hijri
         ''' <summary>
         ''' Makes the culture format and parse in the given calendar. Mono's setter refuses the
         ''' calendars its data doesn't list for a culture (Persian for fa-IR, Hijri for ar-SA), so
-        ''' there the field behind the setter takes it.
+        ''' there the field behind the setter takes it, and the names Mono lacks are filled in:
+        ''' fa-IR has only Gregorian month names, ar-SA empty weekday names (ar-EG has the same ones).
         ''' </summary>
         Friend Sub UseCalendar(ByVal culture As CultureInfo, ByVal cal As System.Globalization.Calendar)
             Try
                 culture.DateTimeFormat.Calendar = cal
             Catch ex As ArgumentOutOfRangeException
                 GetType(DateTimeFormatInfo).GetField("calendar", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(culture.DateTimeFormat, cal)
+                If TypeOf cal Is PersianCalendar Then
+                    culture.DateTimeFormat.MonthNames = [Enum].GetNames(GetType(SunCalendar.MonthName)).Concat({""}).ToArray()
+                    culture.DateTimeFormat.MonthGenitiveNames = culture.DateTimeFormat.MonthNames
+                End If
+                If culture.DateTimeFormat.DayNames(0) = "" Then culture.DateTimeFormat.DayNames = New CultureInfo("ar-EG").DateTimeFormat.DayNames
             End Try
         End Sub
 

@@ -47,8 +47,6 @@ Partial Public Class MonthViewCAL
     Public Sub New()
         ' One Hijri calendar throughout (grid, today, Tags, conversions): ar-SA's own is UmAlQura.
         Hijri.Dates.UseCalendar(arCul, New HijriCalendar)
-        ' Mono's ar-SA has empty weekday names; ar-EG has the same ones.
-        If arCul.DateTimeFormat.DayNames(0) = "" Then arCul.DateTimeFormat.DayNames = New CultureInfo("ar-EG").DateTimeFormat.DayNames
         ' This call is required by the Windows Form Designer.
         Me.InitializeComponent()
         SetDayLabels()

@@ -68,8 +68,8 @@ Partial Public Class MonthViewCAL
     Private _LastMonthDaysColor As Color
     Private _NextMonthDaysColor As Color
 
-    Private _ShowConversions As Boolean
-    Private _ShowEvents As Boolean
+    Private _ShowConversions As Boolean = True
+    Private _ShowEvents As Boolean = True
     Private _CalendarViewMode As ViewMode
     Private _SelectedDate As String
 

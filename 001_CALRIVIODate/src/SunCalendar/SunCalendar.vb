@@ -414,11 +414,10 @@ Public Module SunCalendar
 
     'اين تابع مشخص مي کند که روز جاری هفته چندشنبيه است و بر اين مبنا عدد آن را برمي گرداند
     Function ShamsiCurrentWeekDay() As Integer
-        ' Numbering is System.DayOfWeek plus one (Sunday 1, Saturday 7), not the DayName numbering
-        ' where 1 is شنبه.
-        If CInt(Date.Now.DayOfWeek + 1) < 8 _
+        ' The DayName numbering: System.DayOfWeek plus two (Sunday 2, Friday 7), Saturday wraps to 1.
+        If CInt(Date.Now.DayOfWeek + 2) < 8 _
         Then _
-        Return CInt(Date.Now.DayOfWeek + 1) _
+        Return CInt(Date.Now.DayOfWeek + 2) _
         Else _
         Return 1
     End Function
@@ -576,7 +575,7 @@ Public Module SunCalendar
         Dim FinalDayNumber As String = ""
         Dim shdate As String
         If IsDate(mdate) Then
-            ' The body is identical to Miladi2Shamsi, so this also returns the yyyy/mm/dd text.
+            ' The same steps as Miladi2Shamsi give yyyy/mm/dd, which ShamsiForamt writes out long.
             FinalDay = DateDiff("d", "1952/03/20", mdate)
             Do While FinalDay > 365
                 FinalDay -= 365
@@ -624,7 +623,7 @@ Public Module SunCalendar
             If Val(FinalString) <= 9 Then FinalString = "0" & FinalString
             If Val(FinalMonth) <= 9 Then FinalMonth = "0" & FinalMonth
             shdate = Year & "/" & FinalString & "/" & FinalMonth
-            Miladi2ShamsiLong = shdate
+            Miladi2ShamsiLong = ShamsiForamt(shdate, DateFormat.LongDate)
         Else
             MsgBox(mdate & " is not a valid Hijri Miladi date.", MsgBoxStyle.Critical, "Shamsi")
             Return ""
@@ -826,10 +825,7 @@ Public Module SunCalendar
 
     'اين تابع روز هفته يک تاريخ هجری شمسی را به صورت عدد برگشت مي دهد)1 به معنای شنبه و 7 به معنای جمعه(
     Function ShamsiWeekDay_number(ByVal shdate As String) As Integer
-        ' The day part is replaced with 01 first, so every date in a month returns the weekday of
-        ' that month's first day. Invalid input becomes "//01", which shows a message box and
-        ' returns 0.
-        shdate = ShamsiYear(shdate) & "/" & ShamsiMonth(shdate) & "/01"
+        ' Invalid input shows a message box and returns 0.
         Dim num, add_days, s, y1, m, d As Double
         Dim rtn As Integer
         If IsShamsiStyle(shdate) = True Then
