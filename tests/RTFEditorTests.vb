@@ -86,8 +86,8 @@ Public Class RTFEditorTests
         End Using
     End Sub
 
-    ' Alignment and numbering act on every paragraph the selection touches, and on no other; Justify
-    ' writes the paragraph again without changing its text.
+    ' Alignment and numbering act on every paragraph the selection holds characters of, and on no other
+    ' (Mono counts each line break of a selection twice); Justify keeps the text, its breaks and its bold.
     <Fact>
     Public Sub ParagraphCommandsActOnTheSelectedParagraphs()
         Using editor As New AdvancedRTFEditor()
@@ -100,6 +100,29 @@ Public Class RTFEditorTests
             editor.rtbText.Select(editor.rtbText.TextLength, 0)
             editor.btnJustify.PerformClick()
             Assert.Equal("first" & vbLf & "1. second" & vbLf & "2. third", editor.rtbText.Text)
+            Dim paragraphs = String.Join(vbLf, "First para", "Second para", "Third para")
+            Dim reset = Sub(start As Integer, length As Integer)
+                            editor.rtbText.Text = paragraphs
+                            editor.rtbText.Select(11, 6)
+                            editor.rtbText.SelectionFont = New Font(editor.rtbText.Font, FontStyle.Bold)
+                            editor.rtbText.Select(start, length)
+                        End Sub
+            ' "First para" with its line end, as Shift+Down selects it; then Select All.
+            reset(0, 11)
+            editor.btnNumbering.PerformClick()
+            Assert.Equal({"1. First para", "Second para", "Third para"}, editor.rtbText.Lines)
+            reset(0, 0)
+            editor.SelectAllToolStripMenuItem.PerformClick()
+            editor.NumberListToolStripMenuItem.PerformClick()
+            Assert.Equal({"1. First para", "2. Second para", "3. Third para"}, editor.rtbText.Lines)
+            ' Justify on that line, with the caret in the middle paragraph, and on all.
+            For Each selection In {(0, 11), (14, 0), (0, 33)}
+                reset(selection.Item1, selection.Item2)
+                editor.JustifyToolStripMenuItem.PerformClick()
+                Assert.Equal(paragraphs, editor.rtbText.Text)
+                editor.rtbText.Select(12, 4)
+                Assert.True(editor.rtbText.SelectionFont.Bold)
+            Next
         End Using
     End Sub
 

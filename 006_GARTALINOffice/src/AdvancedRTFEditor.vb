@@ -263,16 +263,23 @@ Partial Public Class AdvancedRTFEditor
     End Sub
 
     ''' <summary>
-    ''' HorizontalAlignment has no justify: the selected paragraphs are written again with RTF's \qj.
+    ''' HorizontalAlignment has no justify: the whole document is written again with RTF's \qj on the
+    ''' selected paragraphs (Mono loses the line breaks of a SelectedRtf that holds them).
     ''' </summary>
     Private Sub btnJustify_Click(sender As Object, e As EventArgs) Handles btnJustify.Click, JustifyToolStripMenuItem.Click, JustifyToolStripMenuItem1.Click
-        Dim first = SelectedParagraphStarts().Last()
-        Dim last = rtbText.Text.IndexOf(ControlChars.Lf, rtbText.SelectionStart + rtbText.SelectionLength)
-        rtbText.Select(first, If(last < 0, rtbText.TextLength, last + 1) - first)
-        Dim rtf = Regex.Replace(rtbText.SelectedRtf, "\\q[lcrj](?![a-z])", "")
-        ' The last paragraph has no mark of its own to write back.
-        If last < 0 Then rtf = Regex.Replace(rtf, "\\par\s*}\s*$", "}")
-        rtbText.SelectedRtf = Regex.Replace(rtf, "\\pard(?![a-z])", "\pard\qj")
+        Dim starts = SelectedParagraphStarts(), start = rtbText.SelectionStart, length = rtbText.SelectedText.Length
+        Dim first = rtbText.Text.Take(starts.Last()).Count(Function(c) c = ControlChars.Lf)
+        Dim after = first + starts.Count, paragraph = -1, alignment = "\ql"
+        ' Each \par ends a paragraph: the selected ones end justified, the one after them as it was.
+        Dim rtf = Regex.Replace(rtbText.Rtf, "\\(pard|q[lcrj]|par)(?![a-z])",
+            Function(m)
+                If m.Value = "\par" Then paragraph += 1 Else alignment = If(m.Value = "\pard", "\ql", m.Value)
+                If m.Value <> "\par" OrElse paragraph < first OrElse paragraph > after Then Return m.Value
+                Return If(paragraph = after, alignment, "\qj") & m.Value
+            End Function)
+        ' Mono reads the last paragraph's mark as one more line.
+        rtbText.Rtf = Regex.Replace(rtf, "\\par\s*}\s*$", "}")
+        rtbText.Select(start, length)
     End Sub
 
     Private Sub btnIndent_Click(sender As Object, e As EventArgs) Handles btnIndent.Click, IndentToolStripMenuItem.Click
@@ -299,11 +306,11 @@ Partial Public Class AdvancedRTFEditor
     End Sub
 
     ''' <summary>
-    ''' Where each paragraph that the selection touches begins, the last paragraph first.
+    ''' Where each paragraph that the selection holds characters of (or the caret is in) begins, the last first.
     ''' </summary>
     Private Function SelectedParagraphStarts() As List(Of Integer)
         Dim starts As New List(Of Integer)
-        Dim p = rtbText.SelectionStart + rtbText.SelectionLength
+        Dim p = rtbText.SelectionStart + Math.Max(rtbText.SelectedText.Length - 1, 0)
         Do
             p = If(p > 0, rtbText.Text.LastIndexOf(ControlChars.Lf, p - 1) + 1, 0)
             starts.Add(p)
@@ -323,7 +330,8 @@ Partial Public Class AdvancedRTFEditor
         Using dialog As New OpenFileDialog With {.Filter = "Images|*.png;*.jpg;*.jpeg;*.gif;*.bmp"}
             If dialog.ShowDialog() = DialogResult.OK Then
                 Using picture = Image.FromFile(dialog.FileName)
-                    Clipboard.SetImage(picture)
+                    ' Mono's clipboard keeps the very image it is given, past this Using: it gets a copy.
+                    Clipboard.SetImage(New Bitmap(picture))
                     rtbText.Paste(DataFormats.GetFormat(DataFormats.Bitmap))
                 End Using
             End If
@@ -332,6 +340,7 @@ Partial Public Class AdvancedRTFEditor
 
     Private Sub btnTable_Click(sender As Object, e As EventArgs) Handles btnTable.Click, InsertTableToolStripMenuItem.Click, TableToolStripMenuItem1.Click
         Dim rows = CInt(Val(InputBox("Rows:", "Insert Table", "2")))
+        If rows <= 0 Then Return
         Dim columns = CInt(Val(InputBox("Columns:", "Insert Table", "2")))
         If rows > 0 AndAlso columns > 0 Then InsertTable(rows, columns)
     End Sub
