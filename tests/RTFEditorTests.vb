@@ -63,6 +63,27 @@ Public Class RTFEditorTests
             Assert.Equal("", editor.rtbText.Text)
             editor.PasteToolStripMenuItem.PerformClick()
             Assert.Equal("typed text", editor.rtbText.Text.TrimEnd())
+            ' Insert Image leaves a picture on the clipboard that a later Paste can still take; a
+            ' timer on the same thread picks the file in the open dialog, as a user does.
+            Dim picture = IO.Path.GetTempFileName() & ".png"
+            Using b As New Bitmap(8, 8)
+                b.Save(picture, Imaging.ImageFormat.Png)
+            End Using
+            Dim answer As New Timer With {.Interval = 100}
+            AddHandler answer.Tick,
+                Sub()
+                    For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList()
+                        answer.Stop()
+                        box.Controls.OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.Text = "").Text = picture
+                        box.Controls.OfType(Of Button).First(Function(c) c.Text = "Open").PerformClick()
+                    Next
+                End Sub
+            answer.Start()
+            editor.InsertImageToolStripMenuItem.PerformClick()
+            editor.PasteToolStripMenuItem.PerformClick()
+            Assert.True(Clipboard.ContainsImage())
+            Assert.Equal("typed text", editor.rtbText.Text.TrimEnd())
+            IO.File.Delete(picture)
         End Using
     End Sub
 
