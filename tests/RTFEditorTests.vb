@@ -64,8 +64,11 @@ Public Class RTFEditorTests
             editor.PasteToolStripMenuItem.PerformClick()
             Assert.Equal("typed text", editor.rtbText.Text.TrimEnd())
             ' Insert Image leaves a picture on the clipboard that a later Paste can still take; a
-            ' timer on the same thread picks the file in the open dialog, as a user does.
-            Dim picture = IO.Path.GetTempFileName() & ".png"
+            ' timer on the same thread picks the file in the open dialog, as a user does: its folder,
+            ' then its name (Mono's dialog may start in a folder that no longer is). The folder holds
+            ' no file that the dialog would make a thumbnail of (its thread outlives the dialog).
+            Dim folder = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())).FullName
+            Dim picture = IO.Path.Combine(folder, "picture.tmp")
             Using b As New Bitmap(8, 8)
                 b.Save(picture, Imaging.ImageFormat.Png)
             End Using
@@ -74,8 +77,11 @@ Public Class RTFEditorTests
                 Sub()
                     For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList()
                         answer.Stop()
-                        box.Controls.OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.Text = "").Text = picture
-                        box.Controls.OfType(Of Button).First(Function(c) c.Text = "Open").PerformClick()
+                        Dim name = box.Controls.OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.Text = "")
+                        For Each part In {IO.Path.GetDirectoryName(picture), IO.Path.GetFileName(picture)}
+                            name.Text = part
+                            box.Controls.OfType(Of Button).First(Function(c) c.Text = "Open").PerformClick()
+                        Next
                     Next
                 End Sub
             answer.Start()
@@ -83,7 +89,7 @@ Public Class RTFEditorTests
             editor.PasteToolStripMenuItem.PerformClick()
             Assert.True(Clipboard.ContainsImage())
             Assert.Equal("typed text", editor.rtbText.Text.TrimEnd())
-            IO.File.Delete(picture)
+            IO.Directory.Delete(folder, True)
         End Using
     End Sub
 
