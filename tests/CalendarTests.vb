@@ -145,7 +145,7 @@ Public Class CalendarTests
         Assert.Equal("آذر", Sun.ShamsiMonthName(9L))
         Assert.Equal("سه شنبه", Sun.ShamsiWeekDay("1405/09/24"))
         Assert.Equal("سه شنبه", Sun.FirstDayNameOfMonth("1405/10/15"))
-        Assert.Equal(4, Sun.ShamsiWeekDay_number("1405/09/24"))
+        Assert.Equal(4, Sun.ShamsiWeekDay_number("1405/10/15"))
         Assert.Equal(WeekDayNumber(Date.Today), Sun.ShamsiCurrentWeekDay())
         Assert.Equal("سه شنبه  24 آذر 1405", Sun.ShamsiForamt("1405/09/24", Sun.DateFormat.LongDate))
     End Sub
