@@ -298,8 +298,8 @@ Partial Public Class MonthViewCAL
     ''' <returns>Returns the month and year of moving by n months</returns>
     ''' <remarks></remarks>
     Private Function DateCalcM(ByVal Year As Integer, ByVal Month As Integer, ByVal Diffs As Integer) As String
-        ' Unlike DateCalc, the arguments are ByVal and stay untouched. Only sums below 1 wrap into
-        ' an earlier year; a sum above 12 is returned as is. For example, 1402/1 with Diffs -3
+        ' Unlike DateCalc, the arguments are ByVal and stay untouched. Sums below 1 wrap into an
+        ' earlier year and sums above 12 into a later one. For example, 1402/1 with Diffs -3
         ' gives "1401/10".
         Dim tmpMonth As Integer = 0
         Dim tmpYear As Integer = 0
@@ -310,12 +310,12 @@ Partial Public Class MonthViewCAL
             Else
                 ' Mod binds before the subtraction, so this is 12 - (|Month+Diffs| Mod 12).
                 tmpMonth = 12 - Math.Abs(Month + Diffs) Mod 12
-                tmpYear = CInt(Year + Math.Floor((Month + Diffs) / 12))
+                tmpYear = CInt(Year + Math.Floor((Month + Diffs - 1) / 12))
             End If
 
         Else
-            tmpMonth = Month + Diffs
-            tmpYear = Year
+            tmpMonth = ((Month + Diffs - 1) Mod 12) + 1
+            tmpYear = Year + (Month + Diffs - 1) \ 12
         End If
 
         Return tmpYear & "/" & tmpMonth
