@@ -193,7 +193,7 @@ Partial Public Class MonthViewCalLittle : Inherits System.Windows.Forms.UserCont
             Return 4
         ElseIf dayname = "Wednesday" Or dayname = "الاربعاء" Then
             Return 5
-        ElseIf dayname = "Thursday" Or dayname = "الخمیس" Then
+        ElseIf dayname = "Thursday" Or dayname = "الخميس" Then
             Return 6
         ElseIf dayname = "Friday" Or dayname = "الجمعة" Then
             Return 7
@@ -276,8 +276,8 @@ Partial Public Class MonthViewCalLittle : Inherits System.Windows.Forms.UserCont
                 m = 12 - Math.Abs((Month + Diffs)) Mod 12
                 y = CInt(Year + Math.Floor((Month + Diffs - 1) / 12))
             End If
-        Else : m = Month + Diffs
-            y = Year
+        Else : m = ((Month + Diffs - 1) Mod 12) + 1
+            y = Year + (Month + Diffs - 1) \ 12
         End If
         Return y & "/" & m
     End Function
