@@ -206,7 +206,7 @@ Partial Public Class Picker
             Return 4
         ElseIf dayname = "Wednesday" Or dayname = "الاربعاء" Then
             Return 5
-        ElseIf dayname = "Thursday" Or dayname = "الخمیس" Then
+        ElseIf dayname = "Thursday" Or dayname = "الخمیس" Or dayname = "الخميس" Then
             Return 6
         ElseIf dayname = "Friday" Or dayname = "الجمعة" Then
             Return 7
@@ -283,11 +283,11 @@ Partial Public Class Picker
             Else
                 ' Example: Month 3, Diffs -5 sums to -2, giving m 10 and y Year-1.
                 m = 12 - (Math.Abs(Month + Diffs) Mod 12)
-                y = Year + (Math.Floor((Month + Diffs) / 12))
+                y = Year + (Math.Floor((Month + Diffs - 1) / 12))
             End If
         Else
-            m = Month + Diffs
-            y = Year
+            m = ((Month + Diffs - 1) Mod 12) + 1
+            y = Year + (Month + Diffs - 1) \ 12
 
         End If
         Return y & "/" & m
