@@ -74,7 +74,7 @@ Partial Friend Class frmPicker
             DayNumber = 4
         ElseIf dayname = "Wednesday" Or dayname = "الاربعاء" Then
             DayNumber = 5
-        ElseIf dayname = "Thursday" Or dayname = "الخمیس" Then
+        ElseIf dayname = "Thursday" Or dayname = "الخميس" Then
             DayNumber = 6
         ElseIf dayname = "Friday" Or dayname = "الجمعة" Then
             DayNumber = 7
@@ -159,11 +159,11 @@ Partial Friend Class frmPicker
                 ' Unlike DateCalc, Year and Month are passed by value and are not updated.
                 ' Example: month 3 minus 5 gives month 10 of year - 1.
                 ResultMonth = 12 - (Math.Abs(Month + Diffs) Mod 12)
-                ResultYear = Year + Math.Floor((Month + Diffs) / 12)
+                ResultYear = Year + Math.Floor((Month + Diffs - 1) / 12)
             End If
         Else
-            ResultMonth = Month + Diffs
-            ResultYear = Year
+            ResultMonth = ((Month + Diffs - 1) Mod 12) + 1
+            ResultYear = Year + (Month + Diffs - 1) \ 12
         End If
 
         Return ResultYear & "/" & ResultMonth
