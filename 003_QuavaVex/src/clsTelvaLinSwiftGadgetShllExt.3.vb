@@ -235,10 +235,15 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
                 If _ItemAttributes.HasFlag(FileAttributes.Directory) Then
                     ' A drive root has no parent, so Parent is Nothing when the first item is a
                     ' root such as C:\.
-                    Dim _Parent As String =
-                        FileIO.FileSystem.GetDirectoryInfo(SelectedItemPaths.First).Parent.FullName
-                    _GetDirectory =
-                        FileIO.FileSystem.GetDirectories(_Parent)
+                    Dim _ParentDir As DirectoryInfo =
+                        FileIO.FileSystem.GetDirectoryInfo(SelectedItemPaths.First).Parent
+                    If _ParentDir Is Nothing Then
+                        _GetDirectory = New ReadOnlyCollection(Of String)(New List(Of String))
+                    Else
+                        Dim _Parent As String = _ParentDir.FullName
+                        _GetDirectory =
+                            FileIO.FileSystem.GetDirectories(_Parent)
+                    End If
                 Else
                     Dim _Parent As String =
                         FileIO.FileSystem.GetFileInfo(SelectedItemPaths.First).DirectoryName
@@ -290,10 +295,15 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
                     File.GetAttributes(SelectedItemPaths.First)
 
                 If _ItemAttributes.HasFlag(FileAttributes.Directory) Then
-                    Dim _Parent As String =
-                        FileIO.FileSystem.GetDirectoryInfo(SelectedItemPaths.First).Parent.FullName
-                    _GetDirectory =
-                        FileIO.FileSystem.GetDirectories(_Parent)
+                    Dim _ParentDir As DirectoryInfo =
+                        FileIO.FileSystem.GetDirectoryInfo(SelectedItemPaths.First).Parent
+                    If _ParentDir Is Nothing Then
+                        _GetDirectory = New ReadOnlyCollection(Of String)(New List(Of String))
+                    Else
+                        Dim _Parent As String = _ParentDir.FullName
+                        _GetDirectory =
+                            FileIO.FileSystem.GetDirectories(_Parent)
+                    End If
                 Else
                     Dim _Parent As String =
                         FileIO.FileSystem.GetFileInfo(SelectedItemPaths.First).DirectoryName
