@@ -67,7 +67,10 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
         Catch ex As Exception
             ' Passing False overwrites the log, so only the latest error is kept. The partly built
             ' menu is still returned.
-            FileIO.FileSystem.WriteAllText("e:\error.txt", ex.ToString, False)
+            Try
+                FileIO.FileSystem.WriteAllText("e:\error.txt", ex.ToString, False)
+            Catch
+            End Try
         End Try
         Return _Dir_mnu
     End Function
@@ -129,7 +132,10 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
                 _mnu = Nothing
             End With
         Catch ex As Exception
-            FileIO.FileSystem.WriteAllText("e:\error.txt", ex.ToString, False)
+            Try
+                FileIO.FileSystem.WriteAllText("e:\error.txt", ex.ToString, False)
+            Catch
+            End Try
         End Try
         Return _File_mnu
     End Function
@@ -168,7 +174,7 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
                     ' indexes used below.
                     .Add("-")
                     Dim _val01 As Integer = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", "Hidden", _val01)
-                    If _val01 = 2 Then
+                    If _val01 <> 1 Then
                         Try
                             .Add("Don't show hidden files && folders", My.Resources.Checked_16px, AddressOf ShowHidden)
                             .Add("Show hidden files && folders", Nothing, AddressOf ShowHidden)
@@ -177,10 +183,9 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
 
                         End Try
                     ElseIf _val01 = 1 Then
-                        ' _val01 is 1 at this point and serves as the default, so a missing
-                        ' ShowSuperHidden value reads as 1 and the hidden + system option is
-                        ' checked.
-                        If My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", "ShowSuperHidden", _val01) = 0 Then
+                        ' A missing ShowSuperHidden value reads as 0, so the hidden + system
+                        ' option is not checked.
+                        If My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", "ShowSuperHidden", 0) = 0 Then
                             .Add("Don't show hidden files && folders", Nothing, AddressOf ShowHidden)
                             .Add("Show hidden files && folders", My.Resources.Checked_16px, AddressOf ShowHidden)
                             .Add("Show hidden + system files && folders", Nothing, AddressOf ShowHidden)
@@ -191,10 +196,9 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
                         End If
                     End If
                     ' These indexes assume item 0 is the extension toggle, item 1 the separator
-                    ' and items 2 to 4 the three hidden-file options. If Hidden is neither 1 nor
-                    ' 2, only two items exist here, so Item(2) throws and the outer Catch returns
-                    ' Nothing for the whole submenu. The tags 0, 1 and 2 follow the order in which
-                    ' the three options were added.
+                    ' and items 2 to 4 the three hidden-file options. Any Hidden value other than
+                    ' 1 is treated as 2, so the three options always exist here. The tags 0, 1
+                    ' and 2 follow the order in which the three options were added.
                     .Item(2).Tag = 0
                     .Item(3).Tag = 1
                     .Item(4).Tag = 2
@@ -234,7 +238,7 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
                     .Add(_ShowExtMnu)
                     .Add("-")
                     Dim _val01 As Integer = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", "Hidden", _val01)
-                    If _val01 = 2 Then
+                    If _val01 <> 1 Then
                         Try
                             .Add("عدم نمایش فایل های مخفی", My.Resources.Checked_16px, AddressOf ShowHidden)
                             .Add("نمایش فایل های مخفی", Nothing, AddressOf ShowHidden)
@@ -243,7 +247,7 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
 
                         End Try
                     ElseIf _val01 = 1 Then
-                        If My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", "ShowSuperHidden", _val01) = 0 Then
+                        If My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", "ShowSuperHidden", 0) = 0 Then
                             .Add("عدم نمایش فایل های مخفی", Nothing, AddressOf ShowHidden)
                             .Add("نمایش فایل های مخفی", My.Resources.Checked_16px, AddressOf ShowHidden)
                             .Add("نمایش فایل های مخفی و سیستمی", Nothing, AddressOf ShowHidden)
@@ -253,8 +257,7 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
                             .Add("نمایش فایل های مخفی و سیستمی", My.Resources.Checked_16px, AddressOf ShowHidden)
                         End If
                     End If
-                    ' This block uses the same index layout as the English branch and fails the
-                    ' same way when Hidden is neither 1 nor 2.
+                    ' This block uses the same index layout as the English branch.
                     .Item(2).Tag = 0
                     .Item(3).Tag = 1
                     .Item(4).Tag = 2
