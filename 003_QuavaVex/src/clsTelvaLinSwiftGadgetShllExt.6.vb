@@ -58,6 +58,8 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
 
         Catch ex As Exception
 
+            FileIO.FileSystem.WriteAllText(BasePath & "log.txt", "======> " & Now.ToString("yyyy/MM/dd   HH:mm:ss") & vbNewLine & ex.ToString & vbNewLine, True)
+
         End Try
 
     End Sub
@@ -170,6 +172,8 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
             _MainContainer.Dispose()
 
         Catch ex As Exception
+
+            FileIO.FileSystem.WriteAllText(BasePath & "log.txt", "======> " & Now.ToString("yyyy/MM/dd   HH:mm:ss") & vbNewLine & ex.ToString & vbNewLine, True)
 
         End Try
 
@@ -434,6 +438,8 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
 
         Catch ex As Exception
 
+            FileIO.FileSystem.WriteAllText(BasePath & "log.txt", "======> " & Now.ToString("yyyy/MM/dd   HH:mm:ss") & vbNewLine & ex.ToString & vbNewLine, True)
+
         End Try
 
 
@@ -510,7 +516,7 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
         ' Keep this extension list in step with IsAudioIncluded.
         Dim ValidExt = {".mp3", ".wma", ".m4a", ".wav", ".aac", ".flac", ".m4b", ".ogg", ".oga", ".ra", ".rm"}
         For index As Integer = 0 To SelectedItemPaths.Count - 1
-            If FileIO.FileSystem.FileExists(SelectedItemPaths(index)) Then
+            If FileIO.FileSystem.FileExists(_path) Then
                 Dim _Ext As String = FileIO.FileSystem.GetFileInfo(_path).Extension.ToLower
                 If ValidExt.Contains(_Ext) Then
                     Return True
@@ -524,7 +530,7 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
         ' Matches on extension only; the content is not read.
         Dim ValidExt = {".zip", ".rar", ".7zp", ".bzip2", ".gzip", ".tar", ".lzip", ".xz"}
         For index As Integer = 0 To SelectedItemPaths.Count - 1
-            If FileIO.FileSystem.FileExists(SelectedItemPaths(index)) Then
+            If FileIO.FileSystem.FileExists(_path) Then
                 Dim _Ext As String = FileIO.FileSystem.GetFileInfo(_path).Extension.ToLower
                 If ValidExt.Contains(_Ext) Then
                     Return True
@@ -641,11 +647,13 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
         Try
 
             ' Only the first selected item sets the target directory. For a folder it is the
-            ' folder's parent, and for a file it is the file's own folder, so the archive lands
-            ' beside the selection.
+            ' folder's parent (a drive root has none, so the root itself is used), and for a file
+            ' it is the file's own folder, so the archive lands beside the selection.
             If File.GetAttributes(SelectedItemPaths.First).HasFlag(FileAttributes.Directory) Then
 
-                Command(SelectedItemPaths, FileIO.FileSystem.GetDirectoryInfo(SelectedItemPaths.First).Parent.FullName, Sections.CreateZipFile)
+                Dim _Dir = FileIO.FileSystem.GetDirectoryInfo(SelectedItemPaths.First)
+
+                Command(SelectedItemPaths, If(_Dir.Parent Is Nothing, _Dir.FullName, _Dir.Parent.FullName), Sections.CreateZipFile)
 
             Else
 
@@ -659,6 +667,8 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
 
         Catch ex As Exception
 
+            FileIO.FileSystem.WriteAllText(BasePath & "log.txt", "======> " & Now.ToString("yyyy/MM/dd   HH:mm:ss") & vbNewLine & ex.ToString & vbNewLine, True)
+
         End Try
 
     End Sub
@@ -670,7 +680,9 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
 
             If File.GetAttributes(SelectedItemPaths.First).HasFlag(FileAttributes.Directory) Then
 
-                Command(SelectedItemPaths, FileIO.FileSystem.GetDirectoryInfo(SelectedItemPaths.First).Parent.FullName, Sections.CreateAdvacnedZip)
+                Dim _Dir = FileIO.FileSystem.GetDirectoryInfo(SelectedItemPaths.First)
+
+                Command(SelectedItemPaths, If(_Dir.Parent Is Nothing, _Dir.FullName, _Dir.Parent.FullName), Sections.CreateAdvacnedZip)
 
             Else
 
