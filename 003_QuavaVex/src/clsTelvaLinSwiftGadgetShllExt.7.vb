@@ -373,8 +373,11 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
                     ' redirection is switched back on right after the start so the rest of the
                     ' host process sees the normal view of System32.
                     If Wow64DisableWow64FsRedirection(OldValue) Then
-                        System.Diagnostics.Process.Start(_Path & "\" & _File)
-                        Wow64EnableWow64FsRedirection(OldValue)
+                        Try
+                            System.Diagnostics.Process.Start(_Path & "\" & _File)
+                        Finally
+                            Wow64EnableWow64FsRedirection(OldValue)
+                        End Try
                     End If
 
                 Else
@@ -384,7 +387,7 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
             Catch exc As Exception
                 ' Only a failure of the retry reaches the log; a first attempt that fails and a
                 ' retry that succeeds leave no trace.
-                My.Computer.FileSystem.WriteAllText(mduPublicCodes.BasePath & "log.txt", "======> " & Now.ToString("yyyy/MM/dd   HH:mm:ss") & vbCrLf & ex.ToString & vbCrLf, True)
+                My.Computer.FileSystem.WriteAllText(mduPublicCodes.BasePath & "log.txt", "======> " & Now.ToString("yyyy/MM/dd   HH:mm:ss") & vbCrLf & exc.ToString & vbCrLf, True)
             End Try
         End Try
     End Sub
