@@ -23,46 +23,49 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
                 Dim _Name As String = FileSystem.GetFileInfo(SelectedItemPaths(I)).Name
                 Dim Mybitmap As Image = _I_ImageFromByte(_File)
                 Dim Myresized As Image = Nothing
+                Try
 
-                With _ToolStripMenuItem
-                    ' The size is chosen by exact menu text, so a menu label must match one of
-                    ' these strings character for character.
-                    If .Text = "16 x 16" Then
-                        Myresized = ResizeImage(Mybitmap, New Size(16, 16), True)
-                    ElseIf .Text = "20 x 20" Then
-                        Myresized = ResizeImage(Mybitmap, New Size(20, 20), True)
-                    ElseIf .Text = "22 x 22" Then
-                        Myresized = ResizeImage(Mybitmap, New Size(22, 22), True)
-                    ElseIf .Text = "24 x 24" Then
-                        Myresized = ResizeImage(Mybitmap, New Size(24, 24), True)
-                    ElseIf .Text = "32 x 32" Then
-                        Myresized = ResizeImage(Mybitmap, New Size(32, 32), True)
-                    ElseIf .Text = "48 x 48" Then
-                        Myresized = ResizeImage(Mybitmap, New Size(48, 48), True)
-                    ElseIf .Text = "64 x 64" Then
-                        Myresized = ResizeImage(Mybitmap, New Size(64, 64), True)
-                    ElseIf .Text = "72 x 72" Then
-                        Myresized = ResizeImage(Mybitmap, New Size(72, 72), True)
-                    ElseIf .Text = "80 x 80" Then
-                        Myresized = ResizeImage(Mybitmap, New Size(80, 80), True)
-                    ElseIf .Text = "96 x 96" Then
-                        Myresized = ResizeImage(Mybitmap, New Size(96, 96), True)
-                    ElseIf .Text = "128 x 128" Then
-                        Myresized = ResizeImage(Mybitmap, New Size(128, 128), True)
-                    ElseIf .Text = "256 x 256" Then
-                        Myresized = ResizeImage(Mybitmap, New Size(256, 256), True)
-                    ElseIf .Text = "512 x 512" Then
-                        Myresized = ResizeImage(Mybitmap, New Size(512, 512), True)
-                    ElseIf .Text = "1024 x 1024" Then
-                        Myresized = ResizeImage(Mybitmap, New Size(1024, 1024), True)
-                    End If
-                End With
+                    With _ToolStripMenuItem
+                        ' The size is chosen by exact menu text, so a menu label must match one of
+                        ' these strings character for character.
+                        If .Text = "16 x 16" Then
+                            Myresized = ResizeImage(Mybitmap, New Size(16, 16), True)
+                        ElseIf .Text = "20 x 20" Then
+                            Myresized = ResizeImage(Mybitmap, New Size(20, 20), True)
+                        ElseIf .Text = "22 x 22" Then
+                            Myresized = ResizeImage(Mybitmap, New Size(22, 22), True)
+                        ElseIf .Text = "24 x 24" Then
+                            Myresized = ResizeImage(Mybitmap, New Size(24, 24), True)
+                        ElseIf .Text = "32 x 32" Then
+                            Myresized = ResizeImage(Mybitmap, New Size(32, 32), True)
+                        ElseIf .Text = "48 x 48" Then
+                            Myresized = ResizeImage(Mybitmap, New Size(48, 48), True)
+                        ElseIf .Text = "64 x 64" Then
+                            Myresized = ResizeImage(Mybitmap, New Size(64, 64), True)
+                        ElseIf .Text = "72 x 72" Then
+                            Myresized = ResizeImage(Mybitmap, New Size(72, 72), True)
+                        ElseIf .Text = "80 x 80" Then
+                            Myresized = ResizeImage(Mybitmap, New Size(80, 80), True)
+                        ElseIf .Text = "96 x 96" Then
+                            Myresized = ResizeImage(Mybitmap, New Size(96, 96), True)
+                        ElseIf .Text = "128 x 128" Then
+                            Myresized = ResizeImage(Mybitmap, New Size(128, 128), True)
+                        ElseIf .Text = "256 x 256" Then
+                            Myresized = ResizeImage(Mybitmap, New Size(256, 256), True)
+                        ElseIf .Text = "512 x 512" Then
+                            Myresized = ResizeImage(Mybitmap, New Size(512, 512), True)
+                        ElseIf .Text = "1024 x 1024" Then
+                            Myresized = ResizeImage(Mybitmap, New Size(1024, 1024), True)
+                        End If
+                    End With
 
-                Mybitmap.Dispose()
-                ' Output goes next to the source with the menu text, spaces removed, as a prefix.
-                ' For example "C:\Pics\cat.png" with "32 x 32" gives "C:\Pics\_32x32_cat.png".
-                Myresized.Save(_Path + "\_" + _ToolStripMenuItem.Text.Replace(" ", "") + "_" + _Name)
-                Myresized.Dispose()
+                    ' Output goes next to the source with the menu text, spaces removed, as a prefix.
+                    ' For example "C:\Pics\cat.png" with "32 x 32" gives "C:\Pics\_32x32_cat.png".
+                    Myresized.Save(_Path + "\_" + _ToolStripMenuItem.Text.Replace(" ", "") + "_" + _Name)
+                Finally
+                    Mybitmap.Dispose()
+                    If Myresized IsNot Nothing Then Myresized.Dispose()
+                End Try
 
             Catch ex As Exception
                 ' BasePath is joined to "log.txt" directly, so it has to end with a separator. The
@@ -82,7 +85,7 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
             Call Command(CType(SelectedItemPaths, List(Of String)), "", Sections.PasteImage)
 
         Catch ex As Exception
-
+            FileSystem.WriteAllText(BasePath + "log.txt", "======> " + Now.ToString("yyyy/MM/dd   HH:mm:ss") + vbCrLf + ex.ToString + vbCrLf, True)
         End Try
         _MainContainer.Dispose()
         _MainMenu.Dispose()
@@ -145,7 +148,7 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
             Else
                 ' Directories keep their full name. For files the extension is cut and then every
                 ' remaining dot removed, e.g. "my.photo.jpg" becomes "myphoto".
-                Return FileSystem.GetName(_Path).Replace(FileSystem.GetFileInfo(_Path).Extension, "").Replace(".", "")
+                Return If(FileSystem.GetFileInfo(_Path).Extension = "", FileSystem.GetName(_Path), FileSystem.GetName(_Path).Replace(FileSystem.GetFileInfo(_Path).Extension, "")).Replace(".", "")
 
             End If
 
@@ -328,7 +331,7 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
             _MainMenu.Dispose()
 
         Catch ex As Exception
-
+            FileSystem.WriteAllText(BasePath + "log.txt", "======> " + Now.ToString("yyyy/MM/dd   HH:mm:ss") + vbCrLf + ex.ToString + vbCrLf, True)
         End Try
 
     End Sub
@@ -385,7 +388,7 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
             _MainMenu.Dispose()
 
         Catch ex As Exception
-
+            FileSystem.WriteAllText(BasePath + "log.txt", "======> " + Now.ToString("yyyy/MM/dd   HH:mm:ss") + vbCrLf + ex.ToString + vbCrLf, True)
         End Try
 
     End Sub
@@ -506,7 +509,9 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
             IO.Directory.CreateDirectory(_CmdPath)
         End If
         Try
-            FileSystem.DeleteFile(_CmdPath + "Cmd.dll", UIOption.OnlyErrorDialogs, RecycleOption.DeletePermanently)
+            If FileSystem.FileExists(_CmdPath + "Cmd.dll") Then
+                FileSystem.DeleteFile(_CmdPath + "Cmd.dll", UIOption.OnlyErrorDialogs, RecycleOption.DeletePermanently)
+            End If
         Catch ex As System.Exception
             MsgBox(ex.Message)
         End Try
@@ -526,7 +531,7 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
         ' The pass text is built only from the section number and the entry count. List.dll and
         ' Path.dll must describe the same command, or the count no longer matches the list.
         Dim _Pass As String = o.EncryptTextU(_Num, _List.Count)
-        MsgBox(Join((_List.ToArray), vbCrLf) & vbCrLf & _Num & vbCrLf & _Pass)
+        System.Diagnostics.Debug.WriteLine(Join((_List.ToArray), vbCrLf) & vbCrLf & _Num)
         ' Keeps retrying until Cmd.dll is written; the loop leaves only through the successful
         ' write.
         Do
