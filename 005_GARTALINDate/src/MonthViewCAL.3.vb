@@ -3,14 +3,19 @@ Imports System.Globalization
 Partial Public Class MonthViewCAL
     Inherits UserControl
 
+    Private _titlesFontCreated As Font
+
     ''' <summary>
     ''' This fills the 42-cell grid for one month, then adds the neighbouring-month days, the
     ''' holiday colours and the today mark, in that order. Here days is the length of the month, and
     ''' year and month are used only to build the Tags.
     ''' </summary>
     Private Sub MakeCal(ByVal fd As Integer, ByVal days As Integer, ByVal year As Integer, ByVal month As Integer)
-        ' One bold Font is shared by all seven title buttons. A new one is created on every call.
+        ' One bold Font is shared by all seven title buttons. A new one is created on every call,
+        ' and the one from the previous call is disposed once it is no longer in use.
+        Dim fntOldTitles As Font = Me._titlesFontCreated
         Dim fntTitles As New Font(Me._DaysFont.FontFamily, Me._DaysFont.Size, FontStyle.Bold)
+        Me._titlesFontCreated = fntTitles
         Me.D1.Font = fntTitles
         Me.D2.Font = fntTitles
         Me.D3.Font = fntTitles
@@ -18,6 +23,7 @@ Partial Public Class MonthViewCAL
         Me.D5.Font = fntTitles
         Me.D6.Font = fntTitles
         Me.D7.Font = fntTitles
+        If fntOldTitles IsNot Nothing Then fntOldTitles.Dispose()
 
         Me.D1.ColorFillSolid = Me._DaysTitleBackColor
         Me.D2.ColorFillSolid = Me._DaysTitleBackColor
@@ -230,10 +236,10 @@ Partial Public Class MonthViewCAL
             For n = 1 To 10
                 If Me.tblDays.Controls("DM" & n).Text = "" Then add += 1
             Next
-            ' The DateCalc result is read as year, then month, split on "/". Both parts are
+            ' The DateCalcM result is read as year, then month, split on "/". Both parts are
             ' converted implicitly to Integer below, so a non-numeric part throws
             ' InvalidCastException.
-            Dim colres() As String = DateCalc(year, month, -1).Split("/")
+            Dim colres() As String = DateCalcM(year, month, -1).Split("/")
             Dim dys As Integer = 0
             If CalenderType = CalendarStyle.Gregorian Then
                 dys = System.DateTime.DaysInMonth(colres(0), colres(1))
@@ -256,7 +262,7 @@ Partial Public Class MonthViewCAL
         If Me.ShowNextMonth = True Then
             Dim add As Integer = 0
             Dim colres() As String
-            colres = DateCalc(year, month, 2).Split("/")
+            colres = DateCalc(year, month, 1).Split("/")
 
             Dim dys As Integer = 0
             If CalenderType = CalendarStyle.Gregorian Then
