@@ -66,7 +66,7 @@ Partial Public Class Picker
             Dim dtm As New DateTime(Year, Month, 1, HC)
             ' The weekday is read from the date moved back by _HijriCorrection days, so the grid's
             ' first column matches the corrected date that Today shows.
-            Dim DayNm As String = dtm.AddDays((-1 * _HijriCorrection)).ToString("dddd")
+            Dim DayNm As String = dtm.AddDays((-1 * _HijriCorrection)).ToString("dddd", enCul.DateTimeFormat)
             Fd = DayNumber(DayNm)
 
             Dim CountDay As Integer
