@@ -21,7 +21,7 @@ Partial Public Class Picker
             Return 4
         ElseIf dayname = "Wednesday" Or dayname = "الاربعاء" Then
             Return 5
-        ElseIf dayname = "Thursday" Or dayname = "الخمیس" Then
+        ElseIf dayname = "Thursday" Or dayname = "الخمیس" Or dayname = "الخميس" Then
             Return 6
         ElseIf dayname = "Friday" Or dayname = "الجمعة" Then
             Return 7
@@ -103,8 +103,8 @@ Partial Public Class Picker
                 ResYear = CInt(Year + Math.Floor((Month + Diffs - 1) / 12))
             End If
         Else
-            ResMonth = Month + Diffs
-            ResYear = Year
+            ResMonth = ((Month + Diffs - 1) Mod 12) + 1
+            ResYear = Year + (Month + Diffs - 1) \ 12
         End If
         Return ResYear & "/" & ResMonth
     End Function
