@@ -145,8 +145,9 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
                     ' Both branches name the archive after the folder that contains that item.
                     If GetAttr(SelectedItemPaths.First).HasFlag(FileAttribute.Directory) Then
                         ' For a selected folder C:\Work\Photos, the parent is C:\Work, giving "Add
-                        ' to Archive Work.zip".
-                        Dim FolderParentName As String = FileIO.FileSystem.GetDirectoryInfo(SelectedItemPaths.First).Parent.FullName
+                        ' to Archive Work.zip". A drive root has no parent, so the root itself is used.
+                        Dim _Dir = FileIO.FileSystem.GetDirectoryInfo(SelectedItemPaths.First)
+                        Dim FolderParentName As String = If(_Dir.Parent Is Nothing, _Dir.FullName, _Dir.Parent.FullName)
                         .Add("Add to Archive " & FileIO.FileSystem.GetName(FolderParentName) & ".zip", My.Resources.Archive_16px, AddressOf _SimpleZip)
                     Else
                         ' For a selected file C:\Docs\a.txt, DirectoryName is C:\Docs, giving "Add
