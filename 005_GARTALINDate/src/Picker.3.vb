@@ -164,7 +164,7 @@ Partial Public Class Picker
             For i = 1 To 10
                 If tblDays.Controls("DM" & i).Text = "" Then d += 1
             Next
-            Dim lastm() As String = DateCalc(year, month, -1).Split("/")
+            Dim lastm() As String = DateCalcM(year, month, -1).Split("/")
             Dim dc As Integer = 0
 
             If CalenderType = CalendarStyle.Gregorian Then
@@ -188,7 +188,7 @@ Partial Public Class Picker
 
         If ShowNextMonth Then
             Dim d As Integer = 0
-            Dim nextm() As String = DateCalc(year, month, 2).Split("/")
+            Dim nextm() As String = DateCalc(year, month, 1).Split("/")
             Dim dc As Integer = 0
             If CalenderType = CalendarStyle.Gregorian Then
                 dc = System.DateTime.DaysInMonth(nextm(0), nextm(1))
