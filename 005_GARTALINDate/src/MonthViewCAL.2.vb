@@ -54,7 +54,7 @@ Partial Public Class MonthViewCAL
             mDate = New Date(Year, Month, 1, cc)
             ' Step back by the Hijri correction so the weekday the grid starts on matches the
             ' corrected dates shown for today.
-            Dim strDate As String = mDate.AddDays(-1 * _HijriCorrection).ToString("dddd")
+            Dim strDate As String = mDate.AddDays(-1 * _HijriCorrection).ToString("dddd", enCul.DateTimeFormat)
             day1 = DayNumber(strDate)
             Dim DaysinMonth As Integer = arCul.Calendar.GetDaysInMonth(Year, Month)
             MakeCal(day1, DaysinMonth, Year, Month)
