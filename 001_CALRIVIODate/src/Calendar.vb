@@ -138,8 +138,7 @@ Public Class Calendar
         Try
             ' An invalid format string raises FormatException, which is caught, so the method
             ' returns "".
-            Dim res As String = DateTime.ParseExact([date], allFormats, arCul.DateTimeFormat, DateTimeStyles.AllowWhiteSpaces).ToString(format, arCul.DateTimeFormat)
-            Return res
+            Return DateTime.ParseExact([date], allFormats, arCul.DateTimeFormat, DateTimeStyles.AllowWhiteSpaces).ToString(format, arCul.DateTimeFormat)
         Catch ex As Exception
             Return ""
         End Try
@@ -151,8 +150,7 @@ Public Class Calendar
         If [date].Length <= 0 Then Return ""
 
         Try
-            Dim res As String = DateTime.ParseExact([date], allFormats, enCul.DateTimeFormat, DateTimeStyles.AllowWhiteSpaces).ToString(format, enCul.DateTimeFormat)
-            Return res
+            Return DateTime.ParseExact([date], allFormats, enCul.DateTimeFormat, DateTimeStyles.AllowWhiteSpaces).ToString(format, enCul.DateTimeFormat)
         Catch ex As Exception
             Return ""
         End Try
@@ -164,8 +162,7 @@ Public Class Calendar
         If [date].Length <= 0 Then Return ""
 
         Try
-            Dim res As String = DateTime.ParseExact([date], allFormats, faCul.DateTimeFormat, DateTimeStyles.AllowWhiteSpaces).ToString(format, faCul.DateTimeFormat)
-            Return res
+            Return DateTime.ParseExact([date], allFormats, faCul.DateTimeFormat, DateTimeStyles.AllowWhiteSpaces).ToString(format, faCul.DateTimeFormat)
         Catch ex As Exception
             Return ""
         End Try
@@ -184,8 +181,7 @@ Public Class Calendar
             ' The shift is applied before formatting in ar-SA. With HijriDiff = 1, the Gregorian
             ' date 2020/01/01 yields the Hijri date of 2020/01/02.
             dt = dt.AddDays(_HijriDiff)
-            Dim res As String = dt.ToString("yyyy/MM/dd", arCul.DateTimeFormat)
-            Return res
+            Return dt.ToString("yyyy/MM/dd", arCul.DateTimeFormat)
         Catch ex As Exception
             Return ""
         End Try
@@ -199,8 +195,7 @@ Public Class Calendar
         Try
             Dim dt As DateTime = DateTime.ParseExact([Date], allFormats, enCul.DateTimeFormat, DateTimeStyles.AllowWhiteSpaces)
             ' The month and day are zero-padded, but the year is not.
-            Dim res As String = CStr(faCal.GetYear(dt)) & "/" & Format(faCal.GetMonth(dt), "00") & "/" & Format(faCal.GetDayOfMonth(dt), "00")
-            Return res
+            Return CStr(faCal.GetYear(dt)) & "/" & Format(faCal.GetMonth(dt), "00") & "/" & Format(faCal.GetDayOfMonth(dt), "00")
         Catch ex As Exception
             Return ""
         End Try
@@ -216,8 +211,7 @@ Public Class Calendar
             ' This reverses the shift added in GregorianToHijri, so a round trip returns the
             ' starting date.
             dt = dt.AddDays(_HijriDiff * (-1))
-            Dim res As String = dt.ToString("yyyy/MM/dd", enCul.DateTimeFormat)
-            Return res
+            Return dt.ToString("yyyy/MM/dd", enCul.DateTimeFormat)
         Catch ex As Exception
             Return ""
         End Try
@@ -232,8 +226,7 @@ Public Class Calendar
             Dim dt As DateTime = DateTime.ParseExact([Date], allFormats, arCul.DateTimeFormat, DateTimeStyles.AllowWhiteSpaces)
             dt = dt.AddDays(_HijriDiff * (-1))
 
-            Dim res As String = CStr(faCal.GetYear(dt)) & "/" & Format(faCal.GetMonth(dt), "00") & "/" & Format(faCal.GetDayOfMonth(dt), "00")
-            Return res
+            Return CStr(faCal.GetYear(dt)) & "/" & Format(faCal.GetMonth(dt), "00") & "/" & Format(faCal.GetDayOfMonth(dt), "00")
         Catch ex As Exception
             Return ""
         End Try
@@ -247,8 +240,7 @@ Public Class Calendar
         Try
             Dim dgr As DateTime = DateTime.ParseExact([Date], allFormats, faCul.DateTimeFormat, DateTimeStyles.AllowWhiteSpaces)
 
-            Dim res As String = dgr.ToString("yyyy/MM/dd", enCul.DateTimeFormat)
-            Return res
+            Return dgr.ToString("yyyy/MM/dd", enCul.DateTimeFormat)
 
         Catch ex As Exception
             Return ""
@@ -269,8 +261,7 @@ Public Class Calendar
                 ddiff = ddiff.AddDays(_HijriDiff)
             End If
 
-            Dim res As String = ddiff.ToString("yyyy/MM/dd", arCul.DateTimeFormat)
-            Return res
+            Return ddiff.ToString("yyyy/MM/dd", arCul.DateTimeFormat)
 
         Catch ex As Exception
             Return ""
