@@ -3,7 +3,7 @@ Imports CALRIVIO.Windows.Forms.Controls
 Public Class DatePicker : Inherits CALRIVIO.Windows.Forms.Controls.TextBox
 #Region "Variable"
     Private _drm As New Picker
-    Private WithEvents Temp As New PopupControl.Popup(_drm)
+    Private WithEvents _popup As New PopupControl.Popup(_drm)
     Public WithEvents Btn As New GlassButton With {
            .Name = "btnPopUp",
            .ImageSize = New Size(12, 12),
@@ -94,9 +94,9 @@ Public Class DatePicker : Inherits CALRIVIO.Windows.Forms.Controls.TextBox
             .CalenderType = CalendarMode,
             .HijriCorrection = _hijriCorrection
         }
-        ' Temp is WithEvents, so assigning the new popup moves the Closed handler to it, and
+        ' _popup is WithEvents, so assigning the new popup moves the Closed handler to it, and
         ' GetText reads the picker that was actually shown.
-        Temp = New PopupControl.Popup(_drm)
+        _popup = New PopupControl.Popup(_drm)
 
         _drm.LastMonthDayColor = Color.Gray
         _drm.NextMonthDaysColor = Color.Gray
@@ -104,9 +104,9 @@ Public Class DatePicker : Inherits CALRIVIO.Windows.Forms.Controls.TextBox
         ' Only trimmed text of exactly 10 characters is passed on; empty text or any other length
         ' leaves the picker's own default.
         If Text.Trim.Length = 10 Then _drm.SelectedDate = Text
-        Temp.AutoSize = False
-        Temp.Size = New Size(212, 230)
-        Temp.Show(Me)
+        _popup.AutoSize = False
+        _popup.Size = New Size(212, 230)
+        _popup.Show(Me)
     End Sub
     Private Sub OnBtn() Handles Btn.MouseEnter, Btn.MouseHover
         Btn.Cursor = Cursors.Arrow
@@ -122,7 +122,7 @@ Public Class DatePicker : Inherits CALRIVIO.Windows.Forms.Controls.TextBox
         End If
         Btn.Dock = DockStyle.Right
     End Sub
-    Private Sub GetText() Handles Temp.Closed
+    Private Sub GetText() Handles _popup.Closed
         ' Nothing leaves the box unchanged when the popup closes without a choice.
         If _drm.SelectedDate IsNot Nothing Then Text = _drm.SelectedDate.ToString
     End Sub
