@@ -114,7 +114,7 @@ Public Class DatePicker : Inherits CALRIVIO.Windows.Forms.Controls.TextBox
     Private Sub LeaveBtn() Handles Btn.MouseLeave
         Btn.Cursor = Cursors.IBeam
     End Sub
-    Private Sub Check() Handles MyBase.RightToLeftChanged
+    Private Sub DockBtn() Handles MyBase.RightToLeftChanged
         ' Only Yes moves the button left; No and Inherit keep it on the right.
         If RightToLeft = System.Windows.Forms.RightToLeft.Yes Then
             Btn.Dock = DockStyle.Left
