@@ -1363,10 +1363,10 @@ Namespace SunCalendar.Now
             Dim Year As String
             Dim Month As String
             Dim Day As String
-            Dim Day31 As Boolean
+            Dim DayOk As Boolean
             Dim Kabiseh As Boolean
-            Dim DayStayled As Boolean
-            Dim MonthStayled As Boolean
+            Dim MonthOk As Boolean
+            Dim YearOk As Boolean
 
             '--------------- check for errors ------------------
             Dim strState As String = "y"
@@ -1387,9 +1387,9 @@ Namespace SunCalendar.Now
                     If Len(theYear) > 0 Then
                         strState = "m"
                         If Len(theYear) = 4 Then
-                            MonthStayled = True
+                            YearOk = True
                         Else
-                            MonthStayled = False
+                            YearOk = False
                         End If
                     End If
                     'if we found / in string then set flag because we geting the Month
@@ -1401,9 +1401,9 @@ Namespace SunCalendar.Now
                     If Len(Month) > 0 Then
                         strState = "d"
                         If Len(Month) = 2 Then
-                            DayStayled = True
+                            MonthOk = True
                         Else
-                            DayStayled = False
+                            MonthOk = False
                         End If
                     End If
                     'if we found / in string then set flag because we geting the Day
@@ -1412,14 +1412,14 @@ Namespace SunCalendar.Now
                         strChar = ""
                         I = j
                         If Len(Day) = 2 Then
-                            Day31 = True
+                            DayOk = True
                         Else
-                            Day31 = False
+                            DayOk = False
                         End If
                         Exit For
                     End If
                 Next
-                If MonthStayled = True And DayStayled = True And Day31 = True Then
+                If YearOk = True And MonthOk = True And DayOk = True Then
                     If CDbl(theYear) >= 1331 And _
                     CDbl(Month) >= 1 And _
                     CDbl(Month) <= 12 And _
