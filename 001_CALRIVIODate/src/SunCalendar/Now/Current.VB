@@ -615,15 +615,15 @@ Namespace SunCalendar.Now
 
         Private Function ShamsiWeekDayName() As String
 
-            Dim mYROW As String
+            Dim mDayNum As String
             Dim strWeekDayName As String
-            mYROW = CStr(DateTime.Now.DayOfWeek + 1)
+            mDayNum = CStr(DateTime.Now.DayOfWeek + 1)
 
             'Convert Days to weekday name
-            If mYROW + 1 >= 8 Then
+            If mDayNum + 1 >= 8 Then
                 strWeekDayName = 1
             Else
-                strWeekDayName = mYROW + 1
+                strWeekDayName = mDayNum + 1
             End If
 
             Select Case strWeekDayName
