@@ -235,8 +235,8 @@ Namespace SunCalendar.Now
 #Region " Weekday Names "
 
         Private Function FirstDayNameOfMonth(ByVal SunDate As String) As String
-            Dim mVar As String = Mid(SunDate, 1, 8) & "01"
-            Select Case ShamsiWeekDay_number(mVar) - 1
+            Dim mFirstDay As String = Mid(SunDate, 1, 8) & "01"
+            Select Case ShamsiWeekDay_number(mFirstDay) - 1
                 Case 0
                     Return DayName.شنبه.ToString
                 Case 1
@@ -257,8 +257,8 @@ Namespace SunCalendar.Now
         End Function
 
         Private Function FirstDayNumOfMonth(ByVal SunDate As String) As String
-            Dim mVar As String = Mid(SunDate, 1, 8) & "01"
-            Select Case ShamsiWeekDay_number(mVar) - 1
+            Dim mFirstDay As String = Mid(SunDate, 1, 8) & "01"
+            Select Case ShamsiWeekDay_number(mFirstDay) - 1
                 Case 0
                     Return 1
                 Case 1
@@ -279,8 +279,8 @@ Namespace SunCalendar.Now
         End Function
 
         Private Function FirstDayNameOfYear(ByVal SunDate As String) As String
-            Dim mVar As String = Mid(SunDate, 1, 5) & "01/01"
-            Select Case ShamsiWeekDay_number(mVar) - 1
+            Dim mFirstDay As String = Mid(SunDate, 1, 5) & "01/01"
+            Select Case ShamsiWeekDay_number(mFirstDay) - 1
                 Case 0
                     Return DayName.شنبه.ToString
                 Case 1
@@ -386,22 +386,22 @@ Namespace SunCalendar.Now
 
         Private Function ShamsiCurrentYear() As String
 
-            Dim mVar As String = CStr(shamsi(DateFormat.ShortDate))
-            Return Mid(mVar, 1, 4)
+            Dim mToday As String = CStr(shamsi(DateFormat.ShortDate))
+            Return Mid(mToday, 1, 4)
 
         End Function
 
         Private Function ShamsiCurrentMonth() As String
 
-            Dim mVar As String = CStr(shamsi(DateFormat.ShortDate))
-            Return Mid(mVar, 6, 2)
+            Dim mToday As String = CStr(shamsi(DateFormat.ShortDate))
+            Return Mid(mToday, 6, 2)
 
         End Function
 
         Private Function ShamsiCurrentDay() As String
 
-            Dim mVar As String = CStr(shamsi(DateFormat.ShortDate))
-            Return Mid(mVar, 9, 2)
+            Dim mToday As String = CStr(shamsi(DateFormat.ShortDate))
+            Return Mid(mToday, 9, 2)
 
         End Function
 
