@@ -1050,7 +1050,7 @@ Public Module SunCalendar
         Year = Val(ShamsiSplit(Shdate, ShSplit.Year))
         Month = Val(ShamsiSplit(Shdate, ShSplit.Month))
         Day = Val(ShamsiSplit(Shdate, ShSplit.Day))
-        Dim shrr As String
+        Dim rtn As String
         Dim dn As DayName
         Dim mn As MonthName
         Dim s1, s2 As String
@@ -1059,7 +1059,7 @@ Public Module SunCalendar
                 dn = DayOfWeek()
                 mn = Month
                 ' The day name is followed by two spaces, then day, month name and year.
-                shrr = dn.ToString.Replace("_", " ") & "  " & Day & " " & mn.ToString & " " & Year
+                rtn = dn.ToString.Replace("_", " ") & "  " & Day & " " & mn.ToString & " " & Year
             Case DateFormat.ShortDate
                 If Month < 10 Then s2 = "0" & Month.ToString _
                 Else _
@@ -1067,11 +1067,11 @@ Public Module SunCalendar
                 If Day < 10 Then s1 = "0" & Day.ToString _
                 Else _
                 s1 = Day.ToString
-                shrr = Year & "/" & s2 & "/" & s1
+                rtn = Year & "/" & s2 & "/" & s1
         End Select
 
 
-        Return shrr
+        Return rtn
     End Function
 
     'اين تابع تاريخ هجری شمسی ورودی را هر قدر که فرمت غير استاندارد داشته باشد، دريافت و آن را استانداردسازی مي کند
