@@ -1053,7 +1053,7 @@ Public Module SunCalendar
         Dim rtn As String
         Dim dn As DayName
         Dim mn As MonthName
-        Dim s1, s2 As String
+        Dim dayStr, monthStr As String
         Select Case Format
             Case DateFormat.LongDate
                 dn = DayOfWeek()
@@ -1061,13 +1061,13 @@ Public Module SunCalendar
                 ' The day name is followed by two spaces, then day, month name and year.
                 rtn = dn.ToString.Replace("_", " ") & "  " & Day & " " & mn.ToString & " " & Year
             Case DateFormat.ShortDate
-                If Month < 10 Then s2 = "0" & Month.ToString _
+                If Month < 10 Then monthStr = "0" & Month.ToString _
                 Else _
-                s2 = Month.ToString
-                If Day < 10 Then s1 = "0" & Day.ToString _
+                monthStr = Month.ToString
+                If Day < 10 Then dayStr = "0" & Day.ToString _
                 Else _
-                s1 = Day.ToString
-                rtn = Year & "/" & s2 & "/" & s1
+                dayStr = Day.ToString
+                rtn = Year & "/" & monthStr & "/" & dayStr
         End Select
 
 
