@@ -654,13 +654,13 @@ Public Module SunCalendar
         Dim FinalString As String = ""
         Dim FinalMonth As String = ""
         Dim shdate1 As String = ""
-        Dim shdate2 As Double
+        Dim days As Double
         If IsShamsiStyle(shdate) Then
             ' Converts to a day number, adds amount, then splits it back with the same steps as
             ' shamsi.
-            shdate2 = Shamsi2Day(shdate)
-            shdate2 += amount
-            FinalDay = shdate2
+            days = Shamsi2Day(shdate)
+            days += amount
+            FinalDay = days
             Do While FinalDay > 365
                 FinalDay -= 365
                 If IsKabiseh(CInt(Val(Year) + 1331)) Then FinalDay -= 1
@@ -722,11 +722,11 @@ Public Module SunCalendar
         Dim FinalString As String = ""
         Dim FinalMonth As String = ""
         Dim shdate1 As String = ""
-        Dim shdate2 As Double
+        Dim days As Double
         If IsShamsiStyle(shdate) Then
-            shdate2 = Shamsi2Day(shdate)
-            shdate2 -= amount
-            FinalDay = shdate2
+            days = Shamsi2Day(shdate)
+            days -= amount
+            FinalDay = days
             Do While FinalDay > 365
                 FinalDay -= 365
                 If IsKabiseh(CInt(Val(Year) + 1331)) Then FinalDay -= 1
