@@ -649,13 +649,13 @@ Namespace SunCalendar.Now
 
         Private Function ShamsiDiff(ByVal shdate1 As String, ByVal shdate2 As String) As Long
 
-            Dim mDiff1 As Long
-            Dim mDiff2 As Long
+            Dim mDays1 As Long
+            Dim mDays2 As Long
 
-            mDiff1 = Shamsi2Day(shdate1)
-            mDiff2 = Shamsi2Day(shdate2)
+            mDays1 = Shamsi2Day(shdate1)
+            mDays2 = Shamsi2Day(shdate2)
 
-            Return mDiff1 - mDiff2
+            Return mDays1 - mDays2
 
         End Function
 
