@@ -27,7 +27,7 @@ Public Class PickerTests
 
     ' ----- one test per job -----
 
-    ' Job 1: an untouched Picker shows a month; week start, brief titles, holiday and
+    ' An untouched Picker shows a month; week start, brief titles, holiday and
     ' neighbour-month colours reach the grid.
     <Fact>
     Public Sub GridShowsItsOptions()
@@ -47,7 +47,7 @@ Public Class PickerTests
         End Using
     End Sub
 
-    ' Job 2: next/prev month across the year's end, drill up by the title and down by the cells,
+    ' Next/prev month across the year's end, drill up by the title and down by the cells,
     ' and the today button brings the current month back.
     <Theory>
     <InlineData("Picker")>
@@ -75,7 +75,7 @@ Public Class PickerTests
         End Using
     End Sub
 
-    ' Job 3: a day clicked in any calendar becomes SelectedDate and raises DayClick; frmPicker closes.
+    ' A day clicked in any calendar becomes SelectedDate and raises DayClick; frmPicker closes.
     <Theory>
     <InlineData("Picker", 2)>
     <InlineData("frmPicker", 1)>
@@ -95,7 +95,7 @@ Public Class PickerTests
         End Using
     End Sub
 
-    ' Job 5: DatePicker hands its settings and a 10-character text to the popup, and right to
+    ' DatePicker hands its settings and a 10-character text to the popup, and right to
     ' left docks its button on the left.
     <Theory>
     <InlineData(DatePicker.CalendarStyle.Jalali, 0, "1405/09/24")>
