@@ -267,7 +267,7 @@ Partial Public Class MonthViewCAL
     End Sub
     Private Sub CurMonth(ByVal Year As Integer, ByVal Month As Integer)
         Dim FirstDayCode As Integer = -1
-        Dim monthname As String
+        Dim FirstDayName As String
         ' The grid holds 42 cells, 6 weeks of 7 days, named DM1 to DM42. They are all cleared
         ' first so no day numbers or dates from the previously shown month remain. A missing cell
         ' name makes the lookup return Nothing and the assignment fail.
@@ -280,8 +280,8 @@ Partial Public Class MonthViewCAL
             Dim d As Date = Date.ParseExact(Year & "/" & Format(Month, "00") & "/" & "01", "yyyy/MM/dd", enCul)
             ' This holds the weekday name of the first of the month, which DayNumber turns into
             ' the starting column code.
-            monthname = d.ToString("dddd", enCul.DateTimeFormat)
-            FirstDayCode = DayNumber(monthname)
+            FirstDayName = d.ToString("dddd", enCul.DateTimeFormat)
+            FirstDayCode = DayNumber(FirstDayName)
             Dim daysinmonth As Integer = Date.DaysInMonth(d.Year, d.Month)
             MakeCal(FirstDayCode, daysinmonth, d.Year, d.Month)
             Conversions(Date.Now)
@@ -292,16 +292,16 @@ Partial Public Class MonthViewCAL
             ' The first day's weekday is taken after shifting back by the Hijri correction. A
             ' correction of 1 uses the weekday of the day before.
             Dim nd As Date = d.AddDays(-1 * _HijriCorrection)
-            monthname = nd.ToString("dddd", enCul)
-            FirstDayCode = DayNumber(monthname)
+            FirstDayName = nd.ToString("dddd", enCul)
+            FirstDayCode = DayNumber(FirstDayName)
             Dim daysinmonth As Integer = frsth.GetDaysInMonth(Year, Month)
             MakeCal(FirstDayCode, daysinmonth, Year, Month)
             Conversions(Date.Now)
         Else
             ' Here Year and Month are Persian values.
             Dim ds As Date = New Date(Year, Month, 1, faCal)
-            monthname = ds.ToString("dddd", enCul)
-            FirstDayCode = DayNumber(monthname)
+            FirstDayName = ds.ToString("dddd", enCul)
+            FirstDayCode = DayNumber(FirstDayName)
             Dim daysinmonth As Integer = SunCalendar.DaysInMonth(Year, Month)
             MakeCal(FirstDayCode, daysinmonth, Year, Month)
             Conversions(Date.Now)
