@@ -286,15 +286,15 @@ Partial Public Class MonthViewCAL
             MakeCal(FirstDayCode, daysinmonth, d.Year, d.Month)
             Conversions(Date.Now)
         ElseIf CalenderType = CalendarStyle.Hijri Then
-            Dim frsth As HijriCalendar = New HijriCalendar()
+            Dim hijriCal As HijriCalendar = New HijriCalendar()
             ' Here Year and Month are Hijri values, and HijriCalendar converts them to a DateTime.
-            Dim d As Date = New Date(Year, Month, 1, frsth)
+            Dim d As Date = New Date(Year, Month, 1, hijriCal)
             ' The first day's weekday is taken after shifting back by the Hijri correction. A
             ' correction of 1 uses the weekday of the day before.
             Dim nd As Date = d.AddDays(-1 * _HijriCorrection)
             FirstDayName = nd.ToString("dddd", enCul)
             FirstDayCode = DayNumber(FirstDayName)
-            Dim daysinmonth As Integer = frsth.GetDaysInMonth(Year, Month)
+            Dim daysinmonth As Integer = hijriCal.GetDaysInMonth(Year, Month)
             MakeCal(FirstDayCode, daysinmonth, Year, Month)
             Conversions(Date.Now)
         Else
