@@ -256,8 +256,8 @@ Partial Public Class MonthViewCAL
             Dim dt As Date = New Date(CInt(Mid(d, 1, 4)), CInt(Mid(d, 6, 2)), CInt(Mid(d, 9, 2)), cal)
             ' Parts are zero-padded, so month 3 becomes 03. This keeps the yyyy/MM/dd layout that
             ' the Shamsi helpers and Tag receive.
-            Dim gd As String = faCal.GetYear(dt) & "/" & Format(faCal.GetMonth(dt), "00") & "/" & Format(faCal.GetDayOfMonth(dt), "00")
-            DToday.Text = ShamsiWeekDay(gd) & " " & ShamsiDay(gd) & " " & ShamsiMonthName(gd) & " " & ShamsiYear(gd)
+            Dim jalaliDate As String = faCal.GetYear(dt) & "/" & Format(faCal.GetMonth(dt), "00") & "/" & Format(faCal.GetDayOfMonth(dt), "00")
+            DToday.Text = ShamsiWeekDay(jalaliDate) & " " & ShamsiDay(jalaliDate) & " " & ShamsiMonthName(jalaliDate) & " " & ShamsiYear(jalaliDate)
             DToday.Tag = faCal.GetYear(dt) & "/" & Format(faCal.GetMonth(dt), "00") & "/" & Format(faCal.GetDayOfMonth(dt), "00")
         End If
         ' Today's view hides the selection button and collapses the first conversions column to
