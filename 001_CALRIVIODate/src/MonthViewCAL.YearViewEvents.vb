@@ -20,20 +20,20 @@ Partial Public Class MonthViewCAL
             ' "2020 - 2029", and buttons from 2019 (M1) to 2030 (M12), one year either side of the
             ' decade.
             Dim st As Integer = (CDbl(Me.btnT.Text) - (CDbl(Me.btnT.Text) Mod 10))
-            Me.btnT.Text = CInt(st) & " - " & CInt(st + 9)
+            Me.btnT.Text = st & " - " & st + 9
             Me.btnT.Tag = st
-            Me.M1.Text = CInt(st - 1)
-            Me.M2.Text = CInt(st)
-            Me.M3.Text = CInt(st + 1)
-            Me.M4.Text = CInt(st + 2)
-            Me.M5.Text = CInt(st + 3)
-            Me.M6.Text = CInt(st + 4)
-            Me.M7.Text = CInt(st + 5)
-            Me.M8.Text = CInt(st + 6)
-            Me.M9.Text = CInt(st + 7)
-            Me.M10.Text = CInt(st + 8)
-            Me.M11.Text = CInt(st + 9)
-            Me.M12.Text = CInt(st + 10)
+            Me.M1.Text = st - 1
+            Me.M2.Text = st
+            Me.M3.Text = st + 1
+            Me.M4.Text = st + 2
+            Me.M5.Text = st + 3
+            Me.M6.Text = st + 4
+            Me.M7.Text = st + 5
+            Me.M8.Text = st + 6
+            Me.M9.Text = st + 7
+            Me.M10.Text = st + 8
+            Me.M11.Text = st + 9
+            Me.M12.Text = st + 10
         End If
         If Me._CalendarViewMode = ViewMode.Century Then
             ' In Decade mode the title reads like "2020 - 2029", so the text before "-" is the
@@ -41,19 +41,19 @@ Partial Public Class MonthViewCAL
             ' 2099", and decade buttons from "1990 - 1999" to "2100 - 2109".
             Dim st As Integer = Me.btnT.Text.Split("-")(0) - (Me.btnT.Text.Split("-")(0) Mod 100)
             Me.btnT.Tag = st
-            Me.btnT.Text = CInt(st) & " - " & CInt(st + 99)
-            Me.M1.Text = CInt(st - 10) & " - " & CInt(st - 1)
-            Me.M2.Text = CInt(st) & " - " & CInt(st + 9)
-            Me.M3.Text = CInt(st + 10) & " - " & CInt(st + 19)
-            Me.M4.Text = CInt(st + 20) & " - " & CInt(st + 29)
-            Me.M5.Text = CInt(st + 30) & " - " & CInt(st + 39)
-            Me.M6.Text = CInt(st + 40) & " - " & CInt(st + 49)
-            Me.M7.Text = CInt(st + 50) & " - " & CInt(st + 59)
-            Me.M8.Text = CInt(st + 60) & " - " & CInt(st + 69)
-            Me.M9.Text = CInt(st + 70) & " - " & CInt(st + 79)
-            Me.M10.Text = CInt(st + 80) & " - " & CInt(st + 89)
-            Me.M11.Text = CInt(st + 90) & " - " & CInt(st + 99)
-            Me.M12.Text = CInt(st + 100) & " - " & CInt(st + 109)
+            Me.btnT.Text = st & " - " & st + 99
+            Me.M1.Text = st - 10 & " - " & st - 1
+            Me.M2.Text = st & " - " & st + 9
+            Me.M3.Text = st + 10 & " - " & st + 19
+            Me.M4.Text = st + 20 & " - " & st + 29
+            Me.M5.Text = st + 30 & " - " & st + 39
+            Me.M6.Text = st + 40 & " - " & st + 49
+            Me.M7.Text = st + 50 & " - " & st + 59
+            Me.M8.Text = st + 60 & " - " & st + 69
+            Me.M9.Text = st + 70 & " - " & st + 79
+            Me.M10.Text = st + 80 & " - " & st + 89
+            Me.M11.Text = st + 90 & " - " & st + 99
+            Me.M12.Text = st + 100 & " - " & st + 109
         End If
     End Sub
     ''' <summary>
@@ -149,20 +149,20 @@ Partial Public Class MonthViewCAL
             ' The clicked text is a range like "2010 - 2019", so st = 2010. The buttons then run
             ' from 2009 to 2020.
             Dim st As Integer = Me.btnT.Text.Split("-")(0) - (Me.btnT.Text.Split("-")(0) Mod 10)
-            Me.btnT.Text = CInt(st) & " - " & CInt(st + 9)
+            Me.btnT.Text = st & " - " & st + 9
             Me.btnT.Tag = st
-            Me.M1.Text = CInt(st - 1)
-            Me.M2.Text = CInt(st)
-            Me.M3.Text = CInt(st + 1)
-            Me.M4.Text = CInt(st + 2)
-            Me.M5.Text = CInt(st + 3)
-            Me.M6.Text = CInt(st + 4)
-            Me.M7.Text = CInt(st + 5)
-            Me.M8.Text = CInt(st + 6)
-            Me.M9.Text = CInt(st + 7)
-            Me.M10.Text = CInt(st + 8)
-            Me.M11.Text = CInt(st + 9)
-            Me.M12.Text = CInt(st + 10)
+            Me.M1.Text = st - 1
+            Me.M2.Text = st
+            Me.M3.Text = st + 1
+            Me.M4.Text = st + 2
+            Me.M5.Text = st + 3
+            Me.M6.Text = st + 4
+            Me.M7.Text = st + 5
+            Me.M8.Text = st + 6
+            Me.M9.Text = st + 7
+            Me.M10.Text = st + 8
+            Me.M11.Text = st + 9
+            Me.M12.Text = st + 10
         End If
     End Sub
     ''' <summary>
