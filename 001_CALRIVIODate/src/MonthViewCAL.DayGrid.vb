@@ -186,7 +186,7 @@ Partial Public Class MonthViewCAL
                 ' The last LastDayShow days of the previous month fill the leading cells. For
                 ' example, a 30-day month with 3 blanks gives 28, 29 and 30 in DM1 to DM3.
                 tblDays.Controls("DM" + CStr(i)).Text = CStr(MonthExtra - LastDayShow + i)
-                tblDays.Controls("DM" + CStr(i)).Tag = CStr(strs(0)) & "/" & Format(CInt(strs(1)), "00") & "/" & Format(MonthExtra - LastDayShow + i, "00")
+                tblDays.Controls("DM" + CStr(i)).Tag = strs(0) & "/" & Format(CInt(strs(1)), "00") & "/" & Format(MonthExtra - LastDayShow + i, "00")
                 tblDays.Controls("DM" + CStr(i)).ForeColor = _LastMonthDaysColor
                 tblDays.Controls("DM" + CStr(i)).Font = _PrevMonthDaysFont
             Next
@@ -218,7 +218,7 @@ Partial Public Class MonthViewCAL
                 ' The trailing blanks get 01, 02 and so on. For example, if the month ends at
                 ' DM33, DM34 to DM42 show 01 to 09.
                 tblDays.Controls("DM" + CStr(42 - FirstdayShow + i)).Text = Format(i, "00")
-                tblDays.Controls("DM" + CStr(42 - FirstdayShow + i)).Tag = CStr(strs(0)) & "/" & Format(CInt(strs(1)), "00") & "/" & Format(i, "00")
+                tblDays.Controls("DM" + CStr(42 - FirstdayShow + i)).Tag = strs(0) & "/" & Format(CInt(strs(1)), "00") & "/" & Format(i, "00")
                 tblDays.Controls("DM" + CStr(42 - FirstdayShow + i)).ForeColor = _NextMonthDaysColor
                 tblDays.Controls("DM" + CStr(42 - FirstdayShow + i)).Font = _NextMonthDaysFont
             Next
