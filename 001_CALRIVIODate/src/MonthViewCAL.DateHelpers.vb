@@ -79,8 +79,7 @@ Partial Public Class MonthViewCAL
             ' sm is the Jalali date as "yyyy/MM/dd" text, such as "1402/07/05". The Shamsi helpers
             ' below all take this text.
             sm = faCal.GetYear(mdate) & "/" & Format(faCal.GetMonth(mdate), "00") & "/" & Format(faCal.GetDayOfMonth(mdate), "00")
-            Dim sg As String = mdate.ToString("dddd, MMMM dd, yyyy", enCul.DateTimeFormat) & vbCrLf & "(" & mdate.ToString("yyyy/MM/dd", enCul.DateTimeFormat) & ")"
-            btnGreg.Text = sg
+            btnGreg.Text = mdate.ToString("dddd, MMMM dd, yyyy", enCul.DateTimeFormat) & vbCrLf & "(" & mdate.ToString("yyyy/MM/dd", enCul.DateTimeFormat) & ")"
             ' The weekday name comes from mdate unshifted, while the date part is shifted by
             ' _HijriCorrection. A correction therefore moves the Hijri date but not the weekday.
             btnHijri.Text = mdate.ToString("dddd", arCul.DateTimeFormat) & mdate.AddDays(_HijriCorrection).ToString(", MMMM dd, yyyy", arCul.DateTimeFormat) _
@@ -346,8 +345,7 @@ Partial Public Class MonthViewCAL
 
             Dim MDateGr As String = mdate.ToString("yyyy/MM/dd", enCul)
             sm = faCal.GetYear(mdate) & "/" & Format(faCal.GetMonth(mdate), "00") & "/" & Format(faCal.GetDayOfMonth(mdate), "00")
-            Dim sg As String = mdate.ToString("dddd, MMMM dd, yyyy", enCul.DateTimeFormat) & vbCrLf & "(" & mdate.ToString("yyyy/MM/dd", enCul.DateTimeFormat) & ")"
-            btnGreg.Text = sg
+            btnGreg.Text = mdate.ToString("dddd, MMMM dd, yyyy", enCul.DateTimeFormat) & vbCrLf & "(" & mdate.ToString("yyyy/MM/dd", enCul.DateTimeFormat) & ")"
 
         ElseIf calendart = CalendarStyle.Hijri Then
 
