@@ -11,11 +11,11 @@ Partial Public Class MonthViewCAL
             DToday.Text = Hijri.Dates.HDateNowLong(_HijriCorrection)
             DToday.Tag = Hijri.Dates.HDateNow(_HijriCorrection)
         Else
-            Dim mocc As String = Date.Now.ToString("yyyy/MM/dd", enCul)
+            Dim todayText As String = Date.Now.ToString("yyyy/MM/dd", enCul)
             Dim myCalg As New System.Globalization.GregorianCalendar()
             ' Rebuild today's date from fixed positions in the "yyyy/MM/dd" text: the year is
             ' characters 1-4, the month 6-7 and the day 9-10.
-            Dim mydt As New Date(Mid(mocc, 1, 4), Mid(mocc, 6, 2), Mid(mocc, 9, 2), myCalg)
+            Dim mydt As New Date(Mid(todayText, 1, 4), Mid(todayText, 6, 2), Mid(todayText, 9, 2), myCalg)
             Dim strDate1 As String = faCal.GetYear(mydt) & "/" & Format(faCal.GetMonth(mydt), "00") & "/" & Format(faCal.GetDayOfMonth(mydt), "00")
             DToday.Text = SunCalendar.SunCalendar.ShamsiWeekDay(strDate1) & " " & SunCalendar.SunCalendar.ShamsiDay(strDate1) & " " & SunCalendar.SunCalendar.ShamsiMonthName(strDate1) & " " & SunCalendar.SunCalendar.ShamsiYear(strDate1)
             DToday.Tag = faCal.GetYear(mydt) & "/" & Format(faCal.GetMonth(mydt), "00") & "/" & Format(faCal.GetDayOfMonth(mydt), "00")
