@@ -47,11 +47,11 @@ Partial Public Class MonthViewCAL
             DaysInMonth = Date.DaysInMonth(mDate.Year, mDate.Month)
             MakeCal(day1, DaysInMonth, mDate.Year, mDate.Month)
         ElseIf CalenderType = CalendarStyle.Hijri Then
-            Dim cc As System.Globalization.HijriCalendar
-            cc = New System.Globalization.HijriCalendar
+            Dim hijriCal As System.Globalization.HijriCalendar
+            hijriCal = New System.Globalization.HijriCalendar
 
             Dim mDate As Date
-            mDate = New Date(Year, Month, 1, cc)
+            mDate = New Date(Year, Month, 1, hijriCal)
             ' Step back by the Hijri correction so the weekday the grid starts on matches the
             ' corrected dates shown for today.
             Dim strDate As String = mDate.AddDays(-1 * _HijriCorrection).ToString("dddd", enCul.DateTimeFormat)
