@@ -41,8 +41,8 @@ Partial Public Class MonthViewCAL
             ' Parsing with enCul keeps the Gregorian calendar and digits whatever the current
             ' culture is.
             Dim mDate As DateTime = DateTime.ParseExact((Year & "/" & Format(Month, "00") & "/01"), "yyyy/MM/dd", enCul)
-            Dim strDate As String = mDate.ToString("dddd", enCul.DateTimeFormat)
-            day1 = DayNumber(strDate)
+            Dim firstDayName As String = mDate.ToString("dddd", enCul.DateTimeFormat)
+            day1 = DayNumber(firstDayName)
             Dim DaysInMonth As Integer
             DaysInMonth = Date.DaysInMonth(mDate.Year, mDate.Month)
             MakeCal(day1, DaysInMonth, mDate.Year, mDate.Month)
@@ -54,16 +54,16 @@ Partial Public Class MonthViewCAL
             mDate = New Date(Year, Month, 1, hijriCal)
             ' Step back by the Hijri correction so the weekday the grid starts on matches the
             ' corrected dates shown for today.
-            Dim strDate As String = mDate.AddDays(-1 * _HijriCorrection).ToString("dddd", enCul.DateTimeFormat)
-            day1 = DayNumber(strDate)
+            Dim firstDayName As String = mDate.AddDays(-1 * _HijriCorrection).ToString("dddd", enCul.DateTimeFormat)
+            day1 = DayNumber(firstDayName)
             Dim DaysinMonth As Integer = arCul.Calendar.GetDaysInMonth(Year, Month)
             MakeCal(day1, DaysinMonth, Year, Month)
 
         Else
             Dim mDate1 As New Date(Year, Month, 1, faCal)
             ' DayNumber gets the weekday name in Persian here but in English for Gregorian.
-            Dim strDate As String = mDate1.ToString("dddd", faCul.DateTimeFormat)
-            day1 = DayNumber(strDate)
+            Dim firstDayName As String = mDate1.ToString("dddd", faCul.DateTimeFormat)
+            day1 = DayNumber(firstDayName)
             Dim DaysinMonth As Integer = SunCalendar.SunCalendar.DaysInMonth(Year, Month)
             MakeCal(day1, DaysinMonth, Year, Month)
         End If
