@@ -239,20 +239,20 @@ Partial Public Class MonthViewCAL
             ' The DateCalcM result is read as year, then month, split on "/". Both parts are
             ' converted implicitly to Integer below, so a non-numeric part throws
             ' InvalidCastException.
-            Dim colres() As String = DateCalcM(year, month, -1).Split("/")
+            Dim yearMonth() As String = DateCalcM(year, month, -1).Split("/")
             Dim dys As Integer = 0
             If CalenderType = CalendarStyle.Gregorian Then
-                dys = System.DateTime.DaysInMonth(colres(0), colres(1))
+                dys = System.DateTime.DaysInMonth(yearMonth(0), yearMonth(1))
             ElseIf CalenderType = CalendarStyle.Hijri Then
-                dys = arCul.Calendar.GetDaysInMonth(colres(0), colres(1))
+                dys = arCul.Calendar.GetDaysInMonth(yearMonth(0), yearMonth(1))
             Else
-                dys = SunCalendar.SunCalendar.DaysInMonth(colres(0), colres(1))
+                dys = SunCalendar.SunCalendar.DaysInMonth(yearMonth(0), yearMonth(1))
             End If
             For j = 1 To add
                 ' The empty leading cells take the last days of the previous month. For example,
                 ' with 30 days and add = 3, DM1 to DM3 show 28, 29 and 30.
                 tblDays.Controls("DM" & j).Text = (dys - add) + j
-                tblDays.Controls("DM" & j).Tag = colres(0) & "/" & Format(CInt(colres(1)), "00") & "/" & Format(((dys - add) + j), "00")
+                tblDays.Controls("DM" & j).Tag = yearMonth(0) & "/" & Format(CInt(yearMonth(1)), "00") & "/" & Format(((dys - add) + j), "00")
                 tblDays.Controls("DM" & j).ForeColor = Me._LastMonthDaysColor
                 tblDays.Controls("DM" & j).Font = Me._PrevMonthDaysFont
             Next
@@ -261,16 +261,16 @@ Partial Public Class MonthViewCAL
         'Next Days
         If Me.ShowNextMonth = True Then
             Dim add As Integer = 0
-            Dim colres() As String
-            colres = DateCalc(year, month, 1).Split("/")
+            Dim yearMonth() As String
+            yearMonth = DateCalc(year, month, 1).Split("/")
 
             Dim dys As Integer = 0
             If CalenderType = CalendarStyle.Gregorian Then
-                dys = System.DateTime.DaysInMonth(colres(0), colres(1))
+                dys = System.DateTime.DaysInMonth(yearMonth(0), yearMonth(1))
             ElseIf CalenderType = CalendarStyle.Hijri Then
-                dys = arCul.Calendar.GetDaysInMonth(colres(0), colres(1))
+                dys = arCul.Calendar.GetDaysInMonth(yearMonth(0), yearMonth(1))
             Else
-                dys = SunCalendar.SunCalendar.DaysInMonth(colres(0), colres(1))
+                dys = SunCalendar.SunCalendar.DaysInMonth(yearMonth(0), yearMonth(1))
             End If
 
             ' Only the last 14 cells (DM29 to DM42) are checked for empty trailing slots.
@@ -280,7 +280,7 @@ Partial Public Class MonthViewCAL
             For j = 1 To add
                 ' With add = 5, cells DM38 to DM42 receive days 01 to 05 of the next month.
                 tblDays.Controls("DM" & (42 - add) + j).Text = Format(j, "00")
-                tblDays.Controls("DM" & (42 - add) + j).Tag = colres(0) & "/" & Format(CInt(colres(1)), "00") & "/" & Format(j, "00")
+                tblDays.Controls("DM" & (42 - add) + j).Tag = yearMonth(0) & "/" & Format(CInt(yearMonth(1)), "00") & "/" & Format(j, "00")
                 tblDays.Controls("DM" & (42 - add) + j).ForeColor = Me._NextMonthDaysColor
                 tblDays.Controls("DM" & (42 - add) + j).Font = Me._NextMonthDaysFont
             Next
