@@ -292,18 +292,18 @@ Partial Public Class MonthViewCAL
         If Me.FirstHoliday <> WeekDayGregorian.None Then
             If Me.FirstHoliday >= Me.WeekStartDay Then
                 'FD Holiday for week 1
-                Dim rr As Integer = (Me.FirstHoliday - Me.WeekStartDay) + 1
+                Dim holidayColumn As Integer = (Me.FirstHoliday - Me.WeekStartDay) + 1
                 For i = 0 To 5
                     ' This colours the same column in all six rows, including cells that hold
                     ' neighbouring-month days. For example, column 6 gives DM6, DM13, DM20, DM27,
                     ' DM34 and DM41.
-                    tblDays.Controls("DM" & (rr) + (i * 7)).ForeColor = _HolidaysColor
+                    tblDays.Controls("DM" & (holidayColumn) + (i * 7)).ForeColor = _HolidaysColor
                 Next
             Else
                 '' FD Holiday for most weeks
-                Dim rr As Integer = ((7 - Me.WeekStartDay) + Me.FirstHoliday) + 1
+                Dim holidayColumn As Integer = ((7 - Me.WeekStartDay) + Me.FirstHoliday) + 1
                 For i = 0 To 5
-                    tblDays.Controls("DM" & (rr) + (i * 7)).ForeColor = _HolidaysColor
+                    tblDays.Controls("DM" & (holidayColumn) + (i * 7)).ForeColor = _HolidaysColor
                 Next
             End If
         End If
@@ -311,14 +311,14 @@ Partial Public Class MonthViewCAL
         'SD Holiday
         If SecondHoliday <> WeekDayGregorian.None Then
             If Me.SecondHoliday >= Me.WeekStartDay Then
-                Dim rr As Integer = (Me.SecondHoliday - Me.WeekStartDay) + 1
+                Dim holidayColumn As Integer = (Me.SecondHoliday - Me.WeekStartDay) + 1
                 For i = 0 To 5
-                    tblDays.Controls("DM" & (rr) + (i * 7)).ForeColor = _HolidaysColor
+                    tblDays.Controls("DM" & (holidayColumn) + (i * 7)).ForeColor = _HolidaysColor
                 Next
             Else
-                Dim rr As Integer = ((7 - Me.WeekStartDay) + Me.SecondHoliday) + 1
+                Dim holidayColumn As Integer = ((7 - Me.WeekStartDay) + Me.SecondHoliday) + 1
                 For i = 0 To 5
-                    tblDays.Controls("DM" & (rr) + (i * 7)).ForeColor = _HolidaysColor
+                    tblDays.Controls("DM" & (holidayColumn) + (i * 7)).ForeColor = _HolidaysColor
                 Next
             End If
         End If
