@@ -218,21 +218,21 @@ Partial Public Class MonthViewCalLittle : Inherits System.Windows.Forms.UserCont
                 m = Diffs + Month
                 y = Year
             Else
-                Dim sa As Integer = Diffs - (12 - Month)
+                Dim monthsOver As Integer = Diffs - (12 - Month)
                 y = Year + 1
-                m = sa Mod 12
+                m = monthsOver Mod 12
                 If m = 0 Then
                     m = 12
                 End If
-                ' When sa is an exact multiple of 12, the month is already 12 of the year before.
-                ' Example: sa 24 lands on December of Year + 2, not Year + 3.
-                If sa / 12 > 1 Then
-                    If sa Mod 12 = 0 Then
-                        Dim oo As Integer = sa \ 12
-                        y = y + oo - 1
+                ' When monthsOver is an exact multiple of 12, the month is already 12 of the year before.
+                ' Example: monthsOver 24 lands on December of Year + 2, not Year + 3.
+                If monthsOver / 12 > 1 Then
+                    If monthsOver Mod 12 = 0 Then
+                        Dim fullYears As Integer = monthsOver \ 12
+                        y = y + fullYears - 1
                     Else
-                        Dim oo As Integer = sa \ 12
-                        y = y + oo
+                        Dim fullYears As Integer = monthsOver \ 12
+                        y = y + fullYears
 
                     End If
 
@@ -242,14 +242,14 @@ Partial Public Class MonthViewCalLittle : Inherits System.Windows.Forms.UserCont
             m = 12
             y = Year - 1
         ElseIf Math.Abs(Diffs) > Month Then
-            Dim asaxx As Integer = Month + Diffs
+            Dim monthSum As Integer = Month + Diffs
             y = Year - 1
-            ' Mod keeps the sign of a negative asaxx. Example: asaxx -2 gives m 10.
-            m = 12 + asaxx Mod 12
-            If System.Math.Abs(asaxx / 12) >= 1 Then
-                ' \ truncates toward zero. Example: asaxx -14 gives sj -1, so y becomes Year - 2.
-                Dim sj As Integer = asaxx \ 12
-                y = y + sj
+            ' Mod keeps the sign of a negative monthSum. Example: monthSum -2 gives m 10.
+            m = 12 + monthSum Mod 12
+            If System.Math.Abs(monthSum / 12) >= 1 Then
+                ' \ truncates toward zero. Example: monthSum -14 gives yearShift -1, so y becomes Year - 2.
+                Dim yearShift As Integer = monthSum \ 12
+                y = y + yearShift
             Else
 
             End If
