@@ -128,15 +128,15 @@ Partial Public Class MonthViewCalLittle : Inherits System.Windows.Forms.UserCont
         ' Day buttons are named DM1 to DM42 (six weeks of seven days). The loop stops at the first
         ' missing name, so the numbering must have no gaps.
         For I = 1 To 42
-            Dim me1 As GlassButton = CType(tblDays.Controls.Item("DM" & I), GlassButton)
-            If me1 Is Nothing Then Exit For
-            me1.ImageSize = New Size(me1.Width - 4, me1.Height - 4)
+            Dim dayButton As GlassButton = CType(tblDays.Controls.Item("DM" & I), GlassButton)
+            If dayButton Is Nothing Then Exit For
+            dayButton.ImageSize = New Size(dayButton.Width - 4, dayButton.Height - 4)
             If (tblDays.Controls("DM" & I).Tag) = DToday.Tag Then
-                me1.ShowBase = GlassButton.MB_ShowBase.Yes
-                me1.Image = My.Resources.TodaysS
+                dayButton.ShowBase = GlassButton.MB_ShowBase.Yes
+                dayButton.Image = My.Resources.TodaysS
             Else
-                me1.ShowBase = GlassButton.MB_ShowBase.No
-                me1.Image = Nothing
+                dayButton.ShowBase = GlassButton.MB_ShowBase.No
+                dayButton.Image = Nothing
             End If
         Next I
     End Sub
