@@ -371,15 +371,15 @@ Partial Public Class MonthViewCalLittle
             ' correction moves the whole grid.
             Dim dA As DateTime = d.AddDays(-1 * _hijriCorrection)
             ' The weekday name is read in en-US, the names DayNumber knows.
-            Dim y As [String] = dA.ToString("dddd", _enCul.DateTimeFormat)
-            Fday = DayNumber(y)
+            Dim firstDayName As [String] = dA.ToString("dddd", _enCul.DateTimeFormat)
+            Fday = DayNumber(firstDayName)
             DaysInM = _hjCal.GetDaysInMonth(Year, Month)
             MakeCal(Fday, DaysInM, Year, Month)
         Else
             Dim d As New DateTime(Year, Month, 1, _faCal)
             ' The weekday name is read in en-US, the names DayNumber knows.
-            Dim y As [String] = d.ToString("dddd", _enCul.DateTimeFormat)
-            Fday = DayNumber(y)
+            Dim firstDayName As [String] = d.ToString("dddd", _enCul.DateTimeFormat)
+            Fday = DayNumber(firstDayName)
             DaysInM = SunCalendar.SunCalendar.DaysInMonth(Year, Month)
             MakeCal(Fday, DaysInM, Year, Month)
             Dim dA As DateTime = DateTime.Now
