@@ -327,8 +327,8 @@ Partial Public Class MonthViewCalLittle
             ' Today's date is formatted in en-US and split back into parts, so the DateTime is
             ' built from Gregorian components before the Persian conversion.
             Dim d As String = DateTime.Now.ToString("yyyy/MM/dd", _enCul)
-            Dim ss As New Globalization.GregorianCalendar()
-            Dim dA As New DateTime(CInt(Mid(d, 1, 4)), CInt(Mid(d, 6, 2)), CInt(Mid(d, 9, 2)), ss)
+            Dim gregorianCal As New Globalization.GregorianCalendar()
+            Dim dA As New DateTime(CInt(Mid(d, 1, 4)), CInt(Mid(d, 6, 2)), CInt(Mid(d, 9, 2)), gregorianCal)
 
             ' Format(n, "00") pads single digits, so 7 becomes "07" and each part stays at a fixed
             ' position.
@@ -364,9 +364,9 @@ Partial Public Class MonthViewCalLittle
             DaysInM = DateTime.DaysInMonth(x.Year, x.Month)
             MakeCal(Fday, DaysInM, x.Year, x.Month)
         ElseIf CalenderType = CalendarStyle.Hijri Then
-            Dim ss As New Globalization.HijriCalendar()
+            Dim hijriCal As New Globalization.HijriCalendar()
 
-            Dim d As New DateTime(Year, Month, 1, ss)
+            Dim d As New DateTime(Year, Month, 1, hijriCal)
             ' The Hijri correction shifts the first day before its weekday is read, so a nonzero
             ' correction moves the whole grid.
             Dim dA As DateTime = d.AddDays(-1 * _hijriCorrection)
