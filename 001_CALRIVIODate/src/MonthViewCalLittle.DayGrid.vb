@@ -224,14 +224,14 @@ Partial Public Class MonthViewCalLittle
                 ' The holiday's column is its distance from the week start, wrapping past 7.
                 ' Example: a start numbered 3 and a holiday numbered 1 give 7 - 3 + 1 + 1 = 6, so
                 ' cells 6, 13 and on up to 41 are coloured in all six rows.
-                Dim LR As Integer = FirstHoliday - WeekStartDay + 1
+                Dim column As Integer = FirstHoliday - WeekStartDay + 1
                 For i As Integer = 0 To 5
-                    tblDays.Controls("DM" & LR + i * 7).ForeColor = _holidaysColor
+                    tblDays.Controls("DM" & column + i * 7).ForeColor = _holidaysColor
                 Next
             Else
-                Dim LR As Integer = 7 - WeekStartDay + FirstHoliday + 1
+                Dim column As Integer = 7 - WeekStartDay + FirstHoliday + 1
                 For i As Integer = 0 To 5
-                    tblDays.Controls("DM" & LR + i * 7).ForeColor = _holidaysColor
+                    tblDays.Controls("DM" & column + i * 7).ForeColor = _holidaysColor
                 Next
             End If
 
@@ -240,14 +240,14 @@ Partial Public Class MonthViewCalLittle
         ' column is simply coloured twice.
         If SecondHoliday <> WeekDayGregorian.None Then
             If SecondHoliday >= WeekStartDay Then
-                Dim LR As Integer = SecondHoliday - WeekStartDay + 1
+                Dim column As Integer = SecondHoliday - WeekStartDay + 1
                 For i As Integer = 0 To 5
-                    tblDays.Controls("DM" & LR + i * 7).ForeColor = _holidaysColor
+                    tblDays.Controls("DM" & column + i * 7).ForeColor = _holidaysColor
                 Next
             Else
-                Dim LR As Integer = 7 - WeekStartDay + SecondHoliday + 1
+                Dim column As Integer = 7 - WeekStartDay + SecondHoliday + 1
                 For i As Integer = 0 To 5
-                    tblDays.Controls("DM" & LR + i * 7).ForeColor = _holidaysColor
+                    tblDays.Controls("DM" & column + i * 7).ForeColor = _holidaysColor
                 Next
             End If
 
