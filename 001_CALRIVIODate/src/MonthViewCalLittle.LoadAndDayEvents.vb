@@ -82,8 +82,7 @@ Partial Public Class MonthViewCalLittle
         DM35.Click, DM36.Click, DM37.Click, DM38.Click, DM39.Click, DM40.Click, DM41.Click, DM42.Click
         ' The day's date is kept in the button's Tag. _selectedDate is set before DayClick is
         ' raised, so handlers read the new value.
-        Dim s As String = sender.Tag
-        _selectedDate = s
+        _selectedDate = sender.Tag
         RaiseEvent DayClick(sender, e)
     End Sub
 #End Region
