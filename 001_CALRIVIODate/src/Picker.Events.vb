@@ -6,7 +6,7 @@ Partial Public Class Picker
     ''' before the first display. The Go and GoN images trade places so the arrows point the right
     ''' way in each reading direction.
     ''' </summary>
-    Private Sub MonthViewCAL_RightToLeftChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.RightToLeftChanged, MyBase.Load
+    Private Sub Picker_RightToLeftChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.RightToLeftChanged, MyBase.Load
         If Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes Then
 
             GlassButton1.Image = My.Resources._24x24_GoN
