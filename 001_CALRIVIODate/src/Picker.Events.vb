@@ -87,8 +87,8 @@ Partial Public Class Picker
         RaiseEvent DayClick(sender, e)
 
         ' Inside a PopupControl.Popup (DatePicker's), closing the popup ends the pick.
-        Dim Me3 As PopupControl.Popup = TryCast(Parent, PopupControl.Popup)
-        If Me3 IsNot Nothing Then Me3.Close()
+        Dim ParentPopup As PopupControl.Popup = TryCast(Parent, PopupControl.Popup)
+        If ParentPopup IsNot Nothing Then ParentPopup.Close()
 
 
 
