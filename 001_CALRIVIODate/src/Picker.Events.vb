@@ -82,8 +82,7 @@ Partial Public Class Picker
     Private Sub DM1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DM1.Click, DM2.Click, DM3.Click, DM4.Click, DM5.Click, DM6.Click, DM7.Click, DM8.Click, DM9.Click, DM10.Click, DM11.Click, DM12.Click, DM13.Click, DM14.Click, DM15.Click, DM16.Click, DM17.Click, DM18.Click, DM19.Click, DM20.Click, DM21.Click, DM22.Click, DM23.Click, DM24.Click, DM25.Click, DM26.Click, DM27.Click, DM28.Click, DM29.Click, DM30.Click, DM31.Click, DM32.Click, DM33.Click, DM34.Click, DM35.Click, DM36.Click, DM37.Click, DM38.Click, DM39.Click, DM40.Click, DM41.Click, DM42.Click
 
         ' Assigning the backing field skips any logic in the SelectedDate property setter.
-        Dim Str As String = sender.Tag
-        _SelectedDate = Str
+        _SelectedDate = sender.Tag
         RaiseEvent DayClick(sender, e)
 
         ' Inside a PopupControl.Popup (DatePicker's), closing the popup ends the pick.
