@@ -156,13 +156,13 @@ Partial Public Class Picker
         End Select
         ' The names come back in dayPosition order, so D1 heads the first column.
         Dim Days() As String = ChangeCodeDay(dayPosition, daytype)
-        D1.Text = CStr(Days(0))
-        D2.Text = CStr(Days(1))
-        D3.Text = CStr(Days(2))
-        D4.Text = CStr(Days(3))
-        D5.Text = CStr(Days(4))
-        D6.Text = CStr(Days(5))
-        D7.Text = CStr(Days(6))
+        D1.Text = Days(0)
+        D2.Text = Days(1)
+        D3.Text = Days(2)
+        D4.Text = Days(3)
+        D5.Text = Days(4)
+        D6.Text = Days(5)
+        D7.Text = Days(6)
 
     End Sub
 
