@@ -384,15 +384,12 @@ Partial Public Class Picker
         If CalenderType = CalendarStyle.Gregorian Then
             ' The Integer becomes the month enum. ToString then shows the member name, or just the
             ' number if no member has that value.
-            Dim GCurMonth As GregorianMonth = Month
-            GrMonthName = GCurMonth
+            GrMonthName = Month
         Else
             If CalenderType = CalendarStyle.Hijri Then
-                Dim ECurMonth As HijriMonth = Month
-                HjMonthName = ECurMonth
+                HjMonthName = Month
             Else
-                Dim MCurMonth As JalaliMonth = Month
-                JaMonthName = MCurMonth
+                JaMonthName = Month
             End If
         End If
 
