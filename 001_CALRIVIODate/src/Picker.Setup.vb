@@ -330,8 +330,8 @@ Partial Public Class Picker
                 Dim FDate As String = DateTime.Now.ToString("yyyy/MM/dd", enCul)
                 Dim gr As New System.Globalization.GregorianCalendar()
                 Dim dt As New DateTime(CInt(Mid(FDate, 1, 4)), CInt(Mid(FDate, 6, 2)), CInt(Mid(FDate, 9, 2)), gr)
-                Dim WeekDayPar As String = faCal.GetYear(dt) & "/" & Format(faCal.GetMonth(dt), "00") & "/" & Format(faCal.GetDayOfMonth(dt), "00")
-                DToday.Text = SunCalendar.SunCalendar.ShamsiWeekDay(WeekDayPar) & " " & SunCalendar.SunCalendar.ShamsiDay(WeekDayPar) & " " & SunCalendar.SunCalendar.ShamsiMonthName(WeekDayPar) & " " & SunCalendar.SunCalendar.ShamsiYear(WeekDayPar)
+                Dim JalaliDate As String = faCal.GetYear(dt) & "/" & Format(faCal.GetMonth(dt), "00") & "/" & Format(faCal.GetDayOfMonth(dt), "00")
+                DToday.Text = SunCalendar.SunCalendar.ShamsiWeekDay(JalaliDate) & " " & SunCalendar.SunCalendar.ShamsiDay(JalaliDate) & " " & SunCalendar.SunCalendar.ShamsiMonthName(JalaliDate) & " " & SunCalendar.SunCalendar.ShamsiYear(JalaliDate)
                 DToday.Tag = faCal.GetYear(dt) & "/" & Format(faCal.GetMonth(dt), "00") & "/" & Format(faCal.GetDayOfMonth(dt), "00")
             End If
         End If
