@@ -142,11 +142,11 @@ Partial Public Class Picker
             Exit Sub
         End If
         If ShowPrevMonth = True Then
-            Dim cc As Integer = 0
+            Dim LeadingBlanks As Integer = 0
             ' Only cells 1 to 10 are scanned because the empty cells here are the ones before day
             ' 1; the month's own days fill the cells from there onward.
             For I = 1 To 10
-                If tblDays.Controls("DM" & I).Text = "" Then cc += 1
+                If tblDays.Controls("DM" & I).Text = "" Then LeadingBlanks += 1
             Next
             ' Only the first two fields of the DateCalcM result are read, as year and month. They
             ' reach DaysInMonth through implicit string-to-Integer conversion, so a non-numeric
@@ -160,12 +160,12 @@ Partial Public Class Picker
             Else
                 LastDays = SunCalendar.SunCalendar.DaysInMonth(DatArray(0), DatArray(1))
             End If
-            For I = 1 To cc
+            For I = 1 To LeadingBlanks
 
                 ' Fills the leading blanks with the last days of the previous month. For example,
-                ' cc = 3 and LastDays = 31 give 29, 30, 31 in DM1 to DM3.
-                tblDays.Controls("DM" & I).Text = LastDays - cc + I
-                tblDays.Controls("DM" & I).Tag = DatArray(0) & "/" & Format(CInt(DatArray(1)), "00") & "/" & Format(LastDays - cc + I, "00")
+                ' LeadingBlanks = 3 and LastDays = 31 give 29, 30, 31 in DM1 to DM3.
+                tblDays.Controls("DM" & I).Text = LastDays - LeadingBlanks + I
+                tblDays.Controls("DM" & I).Tag = DatArray(0) & "/" & Format(CInt(DatArray(1)), "00") & "/" & Format(LastDays - LeadingBlanks + I, "00")
                 tblDays.Controls("DM" & I).ForeColor = _LastMonthDaysColor
                 tblDays.Controls("DM" & I).Font = _PrevMonthDaysFont
             Next
