@@ -10,7 +10,7 @@ Partial Public Class Picker
     ''' adjacent months and colours up to two weekly holiday columns.
     ''' </summary>
     Private Sub MakeCal(ByVal fd As Integer, ByVal days As Integer, ByVal year As Integer, ByVal month As Integer)
-        Dim enableFlag As Boolean
+        Dim AnyDayFilled As Boolean
         If WeekStartDay = WeekDayGregorian.Saturday Then
             ' When fd is below WeekStartDay the plain offset would put day 1 at or before DM0, so
             ' 7 is added to move it back into the first row.
@@ -130,15 +130,15 @@ Partial Public Class Picker
         End If
         ' On a grid with no text at all, for example when no WeekStartDay branch above matched,
         ' neighbour days and holidays are skipped.
-        enableFlag = False
+        AnyDayFilled = False
         For I = 1 To 42
             If tblDays.Controls("DM" & I).Text <> "" Then
-                enableFlag = True
+                AnyDayFilled = True
                 Exit For
             End If
 
         Next
-        If enableFlag = False Then
+        If AnyDayFilled = False Then
             Exit Sub
         End If
         If ShowPrevMonth = True Then
