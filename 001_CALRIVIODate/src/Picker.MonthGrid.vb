@@ -174,13 +174,13 @@ Partial Public Class Picker
             'Complete the days of last week with first of the next months
             Dim clastWeek As Integer = 0
             Dim DatArray2() As String = DateCalc(year, month, 1).Split("/")
-            Dim LastDays As Integer = 0
+            Dim NextMonthDays As Integer = 0
             If CalenderType = CalendarStyle.Gregorian Then
-                LastDays = System.DateTime.DaysInMonth(DatArray2(0), DatArray2(1))
+                NextMonthDays = System.DateTime.DaysInMonth(DatArray2(0), DatArray2(1))
             ElseIf CalenderType = CalendarStyle.Hijri Then
-                LastDays = hjCal.GetDaysInMonth(DatArray2(0), DatArray2(1))
+                NextMonthDays = hjCal.GetDaysInMonth(DatArray2(0), DatArray2(1))
             Else
-                LastDays = SunCalendar.SunCalendar.DaysInMonth(DatArray2(0), DatArray2(1))
+                NextMonthDays = SunCalendar.SunCalendar.DaysInMonth(DatArray2(0), DatArray2(1))
             End If
             ' Only the last two rows are scanned, because the month's final day falls in cell 29
             ' or later. Empty cells there are taken to be the trailing run up to DM42.
