@@ -24,9 +24,9 @@ Partial Public Class Picker
             ' Formatting with enCul keeps Gregorian years and ASCII digits whatever the current
             ' culture is, so the fixed Mid offsets 1, 6 and 9 of "yyyy/MM/dd" parse correctly.
             Dim dtmDate As New DateTime(CInt(Mid(dtmCurDate, 1, 4)), CInt(Mid(dtmCurDate, 6, 2)), CInt(Mid(dtmCurDate, 9, 2)), gc)
-            Dim Cur As String = faCal.GetYear(dtmDate) & "/" & Format(faCal.GetMonth(dtmDate), "00") & "/" & Format(faCal.GetDayOfMonth(dtmDate), "00")
+            Dim JalaliDate As String = faCal.GetYear(dtmDate) & "/" & Format(faCal.GetMonth(dtmDate), "00") & "/" & Format(faCal.GetDayOfMonth(dtmDate), "00")
 
-            DToday.Text = SunCalendar.SunCalendar.ShamsiWeekDay(Cur) & " " & SunCalendar.SunCalendar.ShamsiDay(Cur) & " " & SunCalendar.SunCalendar.ShamsiMonthName(Cur) & " " & SunCalendar.SunCalendar.ShamsiYear(Cur)
+            DToday.Text = SunCalendar.SunCalendar.ShamsiWeekDay(JalaliDate) & " " & SunCalendar.SunCalendar.ShamsiDay(JalaliDate) & " " & SunCalendar.SunCalendar.ShamsiMonthName(JalaliDate) & " " & SunCalendar.SunCalendar.ShamsiYear(JalaliDate)
             DToday.Tag = faCal.GetYear(dtmDate) & "/" & Format(faCal.GetMonth(dtmDate), "00") & "/" & Format(faCal.GetDayOfMonth(dtmDate), "00")
 
         End If
