@@ -144,17 +144,17 @@ Partial Public Class Picker
         End If
 
 
-        Dim blank As Boolean = False
+        Dim anyDayFilled As Boolean = False
         ' Nothing below works if this pass filled no cell, so the method stops early. Every cell's
         ' Text must be empty before the call, because the leading and trailing counts below treat
         ' any text as a filled day.
         For i = 1 To 42
             If tblDays.Controls("DM" & i).Text <> "" Then
-                blank = True
+                anyDayFilled = True
                 Exit For
             End If
         Next
-        If blank = False Then Exit Sub
+        If anyDayFilled = False Then Exit Sub
 
         If ShowPrevMonth = True Then
 
