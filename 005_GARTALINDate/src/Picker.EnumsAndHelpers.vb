@@ -97,7 +97,7 @@ Partial Public Class Picker
                 ResMonth = 12
                 ResYear = Year - 1
             Else
-                ResMonth = 12 - (Math.Abs(CInt((Month + Diffs))) Mod 12)
+                ResMonth = 12 - (Math.Abs(Month + Diffs) Mod 12)
                 ' The / here is floating-point, so Math.Floor rounds down. Month 3 and Diffs -15
                 ' give Year - 2, month 12.
                 ResYear = CInt(Year + Math.Floor((Month + Diffs - 1) / 12))
