@@ -6,7 +6,7 @@ Partial Class frmPicker
     ''' pair (1/2 and 3/4) the two images are swapped, so the arrow glyphs mirror together with the
     ''' layout.
     ''' </summary>
-    Private Sub MonthViewCAL_RightToLeftChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.RightToLeftChanged, MyBase.Load
+    Private Sub frmPicker_RightToLeftChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.RightToLeftChanged, MyBase.Load
         If RightToLeft = System.Windows.Forms.RightToLeft.Yes Then
             Me.GlassButton1.Image = My.Resources._24x24_GoN
             Me.GlassButton2.Image = My.Resources._24x24_Go
