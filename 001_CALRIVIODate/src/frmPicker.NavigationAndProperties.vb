@@ -63,24 +63,24 @@ Partial Friend Class frmPicker
             ' title reads "2100 - 2199".
             btnT.Tag += 100
             btnT.Text = btnT.Tag & " - " & (btnT.Tag + 99)
-            Dim bbb = btnT.Tag
-            btnT.Text = bbb & " - " & (bbb + 99)
+            Dim centuryTag = btnT.Tag
+            btnT.Text = centuryTag & " - " & (centuryTag + 99)
 
             ' & binds more loosely than + and -, so each side of " - " is computed before joining.
-            ' For bbb 2100, M1 is "2090 - 2099" and M12 is "2200 - 2209": one decade before the
+            ' For centuryTag 2100, M1 is "2090 - 2099" and M12 is "2200 - 2209": one decade before the
             ' century to one decade after it.
-            M1.Text = bbb - 10 & " - " & bbb - 1
-            M2.Text = bbb & " - " & bbb + 9
-            M3.Text = bbb + 10 & " - " & bbb + 19
-            M4.Text = bbb + 20 & " - " & bbb + 29
-            M5.Text = bbb + 30 & " - " & bbb + 39
-            M6.Text = bbb + 40 & " - " & bbb + 49
-            M7.Text = bbb + 50 & " - " & bbb + 59
-            M8.Text = bbb + 60 & " - " & bbb + 69
-            M9.Text = bbb + 70 & " - " & bbb + 79
-            M10.Text = bbb + 80 & " - " & bbb + 89
-            M11.Text = bbb + 90 & " - " & bbb + 99
-            M12.Text = bbb + 100 & " - " & bbb + 109
+            M1.Text = centuryTag - 10 & " - " & centuryTag - 1
+            M2.Text = centuryTag & " - " & centuryTag + 9
+            M3.Text = centuryTag + 10 & " - " & centuryTag + 19
+            M4.Text = centuryTag + 20 & " - " & centuryTag + 29
+            M5.Text = centuryTag + 30 & " - " & centuryTag + 39
+            M6.Text = centuryTag + 40 & " - " & centuryTag + 49
+            M7.Text = centuryTag + 50 & " - " & centuryTag + 59
+            M8.Text = centuryTag + 60 & " - " & centuryTag + 69
+            M9.Text = centuryTag + 70 & " - " & centuryTag + 79
+            M10.Text = centuryTag + 80 & " - " & centuryTag + 89
+            M11.Text = centuryTag + 90 & " - " & centuryTag + 99
+            M12.Text = centuryTag + 100 & " - " & centuryTag + 109
         End If
     End Sub
 
@@ -131,21 +131,21 @@ Partial Friend Class frmPicker
             ' reads "1900 - 1999".
             btnT.Tag -= 100
             btnT.Text = btnT.Tag & " - " & (btnT.Tag + 99)
-            Dim bbb = btnT.Tag
-            btnT.Text = bbb & " - " & (bbb + 99)
+            Dim centuryTag = btnT.Tag
+            btnT.Text = centuryTag & " - " & (centuryTag + 99)
 
-            M1.Text = bbb - 10 & " - " & bbb - 1
-            M2.Text = bbb & " - " & bbb + 9
-            M3.Text = bbb + 10 & " - " & bbb + 19
-            M4.Text = bbb + 20 & " - " & bbb + 29
-            M5.Text = bbb + 30 & " - " & bbb + 39
-            M6.Text = bbb + 40 & " - " & bbb + 49
-            M7.Text = bbb + 50 & " - " & bbb + 59
-            M8.Text = bbb + 60 & " - " & bbb + 69
-            M9.Text = bbb + 70 & " - " & bbb + 79
-            M10.Text = bbb + 80 & " - " & bbb + 89
-            M11.Text = bbb + 90 & " - " & bbb + 99
-            M12.Text = bbb + 100 & " - " & bbb + 109
+            M1.Text = centuryTag - 10 & " - " & centuryTag - 1
+            M2.Text = centuryTag & " - " & centuryTag + 9
+            M3.Text = centuryTag + 10 & " - " & centuryTag + 19
+            M4.Text = centuryTag + 20 & " - " & centuryTag + 29
+            M5.Text = centuryTag + 30 & " - " & centuryTag + 39
+            M6.Text = centuryTag + 40 & " - " & centuryTag + 49
+            M7.Text = centuryTag + 50 & " - " & centuryTag + 59
+            M8.Text = centuryTag + 60 & " - " & centuryTag + 69
+            M9.Text = centuryTag + 70 & " - " & centuryTag + 79
+            M10.Text = centuryTag + 80 & " - " & centuryTag + 89
+            M11.Text = centuryTag + 90 & " - " & centuryTag + 99
+            M12.Text = centuryTag + 100 & " - " & centuryTag + 109
         End If
 
     End Sub
