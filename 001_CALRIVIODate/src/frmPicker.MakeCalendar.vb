@@ -19,7 +19,7 @@ Partial Friend Class frmPicker
     Private Sub MakeCal(ByVal fd As Integer, ByVal days As Integer, ByVal year As Integer, ByVal month As Integer)
         Dim i, cI As Integer
 
-        Dim iFirstDay As Integer
+        Dim iHolidayCol As Integer
 
         Dim bAny As Boolean = False
         ' Each branch puts day i in cell i + fd minus a constant fixed for that week start. 7 is
@@ -241,30 +241,30 @@ Partial Friend Class frmPicker
             If FirstHoliday >= WeekStartDay Then
                 ' The column is the holiday's offset from the week start, counted from 1. Cells k,
                 ' k+7 and so on up to k+35 cover all six rows.
-                iFirstDay = FirstHoliday - WeekStartDay + 1
+                iHolidayCol = FirstHoliday - WeekStartDay + 1
                 For i = 0 To 5
-                    tblDays.Controls(String.Concat("DM", (iFirstDay + (i * 7)))).ForeColor = _HolidaysColor
+                    tblDays.Controls(String.Concat("DM", (iHolidayCol + (i * 7)))).ForeColor = _HolidaysColor
                 Next i
             Else
                 ' A holiday before the week start wraps to the end of the row. For example, week
                 ' start 3 and holiday 1 give column 7 - 3 + 1 + 1 = 6.
-                iFirstDay = 7 - WeekStartDay + FirstHoliday + 1
+                iHolidayCol = 7 - WeekStartDay + FirstHoliday + 1
                 For i = 0 To 5
-                    tblDays.Controls(String.Concat("DM", (iFirstDay + (i * 7)))).ForeColor = _HolidaysColor
+                    tblDays.Controls(String.Concat("DM", (iHolidayCol + (i * 7)))).ForeColor = _HolidaysColor
                 Next i
             End If
         End If
 
         If Not SecondHoliday = frmPicker.WeekDayGregorian.None Then
             If SecondHoliday >= WeekStartDay Then
-                iFirstDay = SecondHoliday - WeekStartDay + 1
+                iHolidayCol = SecondHoliday - WeekStartDay + 1
                 For i = 0 To 5
-                    tblDays.Controls(String.Concat("DM", (iFirstDay + (i * 7)))).ForeColor = _HolidaysColor
+                    tblDays.Controls(String.Concat("DM", (iHolidayCol + (i * 7)))).ForeColor = _HolidaysColor
                 Next i
             Else
-                iFirstDay = 7 - WeekStartDay + SecondHoliday + 1
+                iHolidayCol = 7 - WeekStartDay + SecondHoliday + 1
                 For i = 0 To 5
-                    tblDays.Controls(String.Concat("DM", (iFirstDay + (i * 7)))).ForeColor = _HolidaysColor
+                    tblDays.Controls(String.Concat("DM", (iHolidayCol + (i * 7)))).ForeColor = _HolidaysColor
                 Next i
             End If
         End If
