@@ -25,8 +25,7 @@ Partial Class frmPicker
     ''' date as a string, which is kept in _SelectedDate so it can still be read after Close.
     ''' </summary>
     Private Sub DM1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles DM42.Click, DM41.Click, DM40.Click, DM39.Click, DM38.Click, DM37.Click, DM36.Click, DM35.Click, DM34.Click, DM33.Click, DM32.Click, DM31.Click, DM30.Click, DM29.Click, DM28.Click, DM27.Click, DM26.Click, DM25.Click, DM24.Click, DM23.Click, DM22.Click, DM21.Click, DM20.Click, DM19.Click, DM18.Click, DM17.Click, DM16.Click, DM15.Click, DM14.Click, DM13.Click, DM12.Click, DM11.Click, DM10.Click, DM9.Click, DM8.Click, DM7.Click, DM6.Click, DM5.Click, DM4.Click, DM3.Click, DM2.Click, DM1.Click
-        Dim D As String = sender.Tag
-        _SelectedDate = D
+        _SelectedDate = sender.Tag
         RaiseEvent DayClick(sender, e)
         Me.Close()
     End Sub
