@@ -94,23 +94,23 @@ Partial Friend Class frmPicker
                 ResultMonth = Diffs + Month
                 ResultYear = Year
             Else
-                ' Example: 2020/11 plus 14 months gives YrWode12 = 13, so the month is 13 Mod 12 =
+                ' Example: 2020/11 plus 14 months gives MonthsPastYearEnd = 13, so the month is 13 Mod 12 =
                 ' 1 in 2021. The check below then adds 13 \ 12 = 1 more year, giving 2022/1.
-                Dim YrWode12 As Integer = Diffs - (12 - Month)
+                Dim MonthsPastYearEnd As Integer = Diffs - (12 - Month)
                 ResultYear = Year + 1
-                ResultMonth = YrWode12 Mod 12
+                ResultMonth = MonthsPastYearEnd Mod 12
                 If ResultMonth = 0 Then
                     ResultMonth = 12
                 End If
-                If YrWode12 / 12 > 1 Then
-                    ' When YrWode12 is a whole number of years, the landing month is December,
-                    ' which falls one year earlier than YrWode12 \ 12 would give. Example: 2020/11
+                If MonthsPastYearEnd / 12 > 1 Then
+                    ' When MonthsPastYearEnd is a whole number of years, the landing month is December,
+                    ' which falls one year earlier than MonthsPastYearEnd \ 12 would give. Example: 2020/11
                     ' plus 25 months gives 2022/12.
-                    If YrWode12 Mod 12 = 0 Then
-                        Dim YNm As Integer = YrWode12 \ 12
+                    If MonthsPastYearEnd Mod 12 = 0 Then
+                        Dim YNm As Integer = MonthsPastYearEnd \ 12
                         ResultYear = ResultYear + YNm - 1
                     Else
-                        Dim YNm As Integer = YrWode12 \ 12
+                        Dim YNm As Integer = MonthsPastYearEnd \ 12
                         ResultYear = ResultYear + YNm
 
                     End If
@@ -132,8 +132,8 @@ Partial Friend Class frmPicker
 
 
                 If Math.Abs(MonthPls / 12) >= 1 Then
-                    Dim YrWode12 As Integer = MonthPls \ 12
-                    ResultYear = ResultYear + YrWode12
+                    Dim ExtraYears As Integer = MonthPls \ 12
+                    ResultYear = ResultYear + ExtraYears
                 Else
 
                 End If
