@@ -33,7 +33,7 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
     Public Shared Function Wow64EnableWow64FsRedirection(ByRef oldvalue As Long) As Boolean
 
     End Function
-    Private _Klist As New List(Of String) With {.Capacity = 0}
+    Private _PathList As New List(Of String) With {.Capacity = 0}
     Private _mdCode As Integer = 0
     ''' <summary>
     ''' The menu is built here before SharpShell asks for it, and the extension always offers a menu
@@ -81,19 +81,19 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
                 End If
 
                 ' The code is chosen from the selected items alone, before the folder path is
-                ' appended. For a background click with nothing selected, _mdCode is 54 and _Klist
+                ' appended. For a background click with nothing selected, _mdCode is 54 and _PathList
                 ' holds one entry, the folder.
-                _Klist.Clear()
-                _Klist.AddRange(SelectedItemPaths)
-                If _Klist.Count > 0 Then
+                _PathList.Clear()
+                _PathList.AddRange(SelectedItemPaths)
+                If _PathList.Count > 0 Then
                     _mdCode = 53
                 Else
                     _mdCode = 54
                 End If
 
                 ' FolderPath is appended only when it is non-empty, so it counts toward
-                ' _Klist.Count.
-                If Not FolderPath = "" Then _Klist.Add(FolderPath)
+                ' _PathList.Count.
+                If Not FolderPath = "" Then _PathList.Add(FolderPath)
             Else
 
                 If Language = Languages.Persian Then
@@ -142,12 +142,12 @@ RetryDelete:
         Catch ex As Exception : GoTo RetryDelete : End Try
 RetryClrList:
         ' The list is written with one path per line.
-        Try : FileSystem.WriteAllText(swgPath & "List.dll", Join(_Klist.ToArray, vbNewLine), False) : Catch ex As Exception : GoTo RetryClrList : End Try
+        Try : FileSystem.WriteAllText(swgPath & "List.dll", Join(_PathList.ToArray, vbNewLine), False) : Catch ex As Exception : GoTo RetryClrList : End Try
 RetryClrPath:
         Try : FileSystem.WriteAllText(swgPath & "Path.dll", "", False) : Catch ex As Exception : GoTo RetryClrPath : End Try
 
         ' Both the code and the entry count are encoded, for example 53 with 3 selected paths.
-        dll = fnd.EncryptTextU(_mdCode, _Klist.Count)
+        dll = fnd.EncryptTextU(_mdCode, _PathList.Count)
 RetryCmdDLL:
         Try : FileSystem.WriteAllText(swgPath & "Cmd.dll", dll, False) : Catch ex As Exception : GoTo RetryCmdDLL : End Try
 
