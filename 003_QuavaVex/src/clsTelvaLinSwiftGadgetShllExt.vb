@@ -123,7 +123,7 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
         End Try
     End Function
     Private Sub OpenMenu() Handles _MainContainer.Click
-        Dim fnd As New TelvaLinSecurity
+        Dim security As New TelvaLinSecurity
         ' The same folder as in CreateMenu, created again in case it was removed since then.
         Dim swgPath As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\TelvaLin (Modern Software Technology)\TelvaLin Swift Gadget\"
 
@@ -147,7 +147,7 @@ RetryClrPath:
         Try : FileSystem.WriteAllText(swgPath & "Path.dll", "", False) : Catch ex As Exception : GoTo RetryClrPath : End Try
 
         ' Both the code and the entry count are encoded, for example 53 with 3 selected paths.
-        dll = fnd.EncryptTextU(_mdCode, _PathList.Count)
+        dll = security.EncryptTextU(_mdCode, _PathList.Count)
 RetryCmdDLL:
         Try : FileSystem.WriteAllText(swgPath & "Cmd.dll", dll, False) : Catch ex As Exception : GoTo RetryCmdDLL : End Try
 
