@@ -153,14 +153,14 @@ RetryCmdDLL:
 
     End Sub
     Function IsRunning()
-        Dim pname() As Process
+        Dim processes() As Process
         ' The ".vshost" name is the Visual Studio hosting process, so a debug run also counts as
         ' running.
-        pname = Process.GetProcessesByName("swgde")
-        Dim pname2() As Process
-        pname2 = Process.GetProcessesByName("swgde.vshost")
+        processes = Process.GetProcessesByName("swgde")
+        Dim vshostProcesses() As Process
+        vshostProcesses = Process.GetProcessesByName("swgde.vshost")
 
-        If pname.Count = 0 And pname2.Count = 0 Then
+        If processes.Count = 0 And vshostProcesses.Count = 0 Then
             Return False
         Else
             Return True
