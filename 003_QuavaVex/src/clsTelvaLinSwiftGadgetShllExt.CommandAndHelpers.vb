@@ -502,7 +502,7 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
     ''' </summary>
     Public Async Sub Command(ByVal _List As List(Of String), Optional ByVal _Path As String = "", Optional ByVal _Section As Sections = Nothing)
 
-        Dim o As New TelvaLinSecurity
+        Dim _Security As New TelvaLinSecurity
 
         Dim _CmdPath As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\TelvaLin (Sample Vendor)\TelvaLin Swift Gadget\"
         If Not FileSystem.DirectoryExists(_CmdPath) Then
@@ -530,7 +530,7 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
         Dim _Num As Integer = _Section
         ' The pass text is built only from the section number and the entry count. List.dll and
         ' Path.dll must describe the same command, or the count no longer matches the list.
-        Dim _Pass As String = o.EncryptTextU(_Num, _List.Count)
+        Dim _Pass As String = _Security.EncryptTextU(_Num, _List.Count)
         System.Diagnostics.Debug.WriteLine(Join((_List.ToArray), vbCrLf) & vbCrLf & _Num)
         ' Keeps retrying until Cmd.dll is written; the loop leaves only through the successful
         ' write.
