@@ -451,8 +451,8 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
                     ' the first selected item decides the type.
                     Dim _Drive As String = Mid(SelectedItemPaths.First, 1, 3)
 
-                    Dim _I As DriveInfo = FileSystem.GetDriveInfo(_Drive)
-                    Select Case _I.DriveType
+                    Dim _DriveInfo As DriveInfo = FileSystem.GetDriveInfo(_Drive)
+                    Select Case _DriveInfo.DriveType
                         Case IO.DriveType.CDRom
                             Return DriveTypes.CD_DVD
                         Case IO.DriveType.Fixed
@@ -471,8 +471,8 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
                     Return DriveTypes.Network
                 Else
                     Dim _Drive As String = Mid(FolderPath, 1, 3)
-                    Dim _I As DriveInfo = FileSystem.GetDriveInfo(_Drive)
-                    Select Case _I.DriveType
+                    Dim _DriveInfo As DriveInfo = FileSystem.GetDriveInfo(_Drive)
+                    Select Case _DriveInfo.DriveType
                         Case IO.DriveType.CDRom
                             Return DriveTypes.CD_DVD
                         Case IO.DriveType.Fixed
