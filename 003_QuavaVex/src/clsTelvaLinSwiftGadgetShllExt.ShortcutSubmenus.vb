@@ -173,8 +173,8 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
                     ' Adding "-" creates a separator, and it counts as an item, so it shifts the
                     ' indexes used below.
                     .Add("-")
-                    Dim _val01 As Integer = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", "Hidden", _val01)
-                    If _val01 <> 1 Then
+                    Dim _HiddenVal As Integer = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", "Hidden", _HiddenVal)
+                    If _HiddenVal <> 1 Then
                         Try
                             .Add("Don't show hidden files && folders", My.Resources.Checked_16px, AddressOf ShowHidden)
                             .Add("Show hidden files && folders", Nothing, AddressOf ShowHidden)
@@ -182,7 +182,7 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
                         Catch ex As Exception
 
                         End Try
-                    ElseIf _val01 = 1 Then
+                    ElseIf _HiddenVal = 1 Then
                         ' A missing ShowSuperHidden value reads as 0, so the hidden + system
                         ' option is not checked.
                         If My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", "ShowSuperHidden", 0) = 0 Then
@@ -237,8 +237,8 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
                     End With
                     .Add(_ShowExtMnu)
                     .Add("-")
-                    Dim _val01 As Integer = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", "Hidden", _val01)
-                    If _val01 <> 1 Then
+                    Dim _HiddenVal As Integer = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", "Hidden", _HiddenVal)
+                    If _HiddenVal <> 1 Then
                         Try
                             .Add("عدم نمایش فایل های مخفی", My.Resources.Checked_16px, AddressOf ShowHidden)
                             .Add("نمایش فایل های مخفی", Nothing, AddressOf ShowHidden)
@@ -246,7 +246,7 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
                         Catch ex As Exception
 
                         End Try
-                    ElseIf _val01 = 1 Then
+                    ElseIf _HiddenVal = 1 Then
                         If My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", "ShowSuperHidden", 0) = 0 Then
                             .Add("عدم نمایش فایل های مخفی", Nothing, AddressOf ShowHidden)
                             .Add("نمایش فایل های مخفی", My.Resources.Checked_16px, AddressOf ShowHidden)
