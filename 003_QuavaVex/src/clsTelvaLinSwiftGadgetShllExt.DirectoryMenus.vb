@@ -138,30 +138,30 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
             SubItems.Add("کپی/انتقال به مسیر جدید", Folder_Tree_16px, AddressOf _CopyMoveTo)
 
             SubItems.Add("-")
-            Dim MultiSeparator As Boolean = False
+            Dim MediaAdded As Boolean = False
             ' Audio and image items appear for a single selected folder, or for a selection of
             ' files only that includes at least one file of that kind. Video appears only for a
             ' single folder.
             If SelectedItemPaths.Count = 1 AndAlso IsFolderIncluded() = True Then
                 SubItems.Add(_02_AudioFiles)
-                MultiSeparator = True
+                MediaAdded = True
             ElseIf SelectedItemPaths.Count >= 1 AndAlso IsFolderIncluded() = False AndAlso IsAudioIncluded() = True Then
                 SubItems.Add(_02_AudioFiles)
-                MultiSeparator = True
+                MediaAdded = True
             End If
             If SelectedItemPaths.Count = 1 AndAlso IsFolderIncluded() = True Then
                 SubItems.Add(_03_VideoFiles)
-                MultiSeparator = True
+                MediaAdded = True
             End If
             If SelectedItemPaths.Count = 1 AndAlso IsFolderIncluded() = True Then
                 SubItems.Add(_04_ImageFiles)
-                MultiSeparator = True
+                MediaAdded = True
             ElseIf SelectedItemPaths.Count >= 1 AndAlso IsFolderIncluded() = False AndAlso IsImageIncluded() = True Then
                 SubItems.Add(_04_ImageFiles)
-                MultiSeparator = True
+                MediaAdded = True
             End If
             ' A separator closes the media group only if some media item was added.
-            If MultiSeparator = True Then
+            If MediaAdded = True Then
                 SubItems.Add("-")
             End If
             SubItems.Add(_13_WindowsTools)
