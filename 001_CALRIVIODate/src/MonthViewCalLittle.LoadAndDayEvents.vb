@@ -10,7 +10,7 @@ Partial Public Class MonthViewCalLittle
     ''' first display. Under right-to-left each pair of arrow images is swapped so each arrow points
     ''' the way its button moves.
     ''' </summary>
-    Private Sub MonthViewCAL_RightToLeftChanged(sender As Object, e As EventArgs) Handles MyBase.Load, _
+    Private Sub MonthViewCalLittle_RightToLeftChanged(sender As Object, e As EventArgs) Handles MyBase.Load, _
         Me.RightToLeftChanged
         If Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes Then
             GlassButton1.Image = My.Resources._24x24_GoN
