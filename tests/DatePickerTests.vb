@@ -12,7 +12,7 @@ Public Class DatePickerTests
             f.Controls.Add(dp)
             f.Show()
             dp.Btn.PerformClick()
-            Dim picker = CType(GetType(DatePicker).GetField("_drm", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dp), Picker)
+            Dim picker = CType(GetType(DatePicker).GetField("_picker", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dp), Picker)
             Assert.IsType(Of PopupControl.Popup)(picker.Parent)
             Assert.True(picker.Parent.Visible)
             Dim day = CType(picker.Controls.Find("DM10", True)(0), GlassButton)

@@ -109,7 +109,7 @@ Public Class PickerTests
             dp.RightToLeft = RightToLeft.Yes
             Assert.Equal(DockStyle.Left, dp.Btn.Dock)
             dp.Btn.PerformClick()
-            Dim p = CType(GetType(DatePicker).GetField("_drm", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dp), Picker)
+            Dim p = CType(GetType(DatePicker).GetField("_picker", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dp), Picker)
             Assert.Equal(Picker.WeekDayGregorian.Sunday, p.WeekStartDay)
             Assert.Equal(Picker.WeekDayGregorian.Friday, p.FirstHoliday)
             Assert.Equal(Picker.WeekDayGregorian.None, p.SecondHoliday)

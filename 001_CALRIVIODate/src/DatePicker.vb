@@ -2,8 +2,8 @@ Imports System.ComponentModel
 Imports CALRIVIO.Windows.Forms.Controls
 Public Class DatePicker : Inherits CALRIVIO.Windows.Forms.Controls.TextBox
 #Region "Variable"
-    Private _drm As New Picker
-    Private WithEvents _popup As New PopupControl.Popup(_drm)
+    Private _picker As New Picker
+    Private WithEvents _popup As New PopupControl.Popup(_picker)
     Public WithEvents Btn As New GlassButton With {
            .Name = "btnPopUp",
            .ImageSize = New Size(12, 12),
@@ -86,7 +86,7 @@ Public Class DatePicker : Inherits CALRIVIO.Windows.Forms.Controls.TextBox
 #Region "Methods, Functions And Subs"
     Private Sub ShowCal() Handles Btn.Click
         ' A new picker on every click picks up the current property values.
-        _drm = New Picker With {
+        _picker = New Picker With {
             .WeekStartDay = _weekStartDay,
             .FirstHoliday = _firstHoliday,
             .SecondHoliday = _secondHoliday,
@@ -96,14 +96,14 @@ Public Class DatePicker : Inherits CALRIVIO.Windows.Forms.Controls.TextBox
         }
         ' _popup is WithEvents, so assigning the new popup moves the Closed handler to it, and
         ' GetText reads the picker that was actually shown.
-        _popup = New PopupControl.Popup(_drm)
+        _popup = New PopupControl.Popup(_picker)
 
-        _drm.LastMonthDayColor = Color.Gray
-        _drm.NextMonthDaysColor = Color.Gray
+        _picker.LastMonthDayColor = Color.Gray
+        _picker.NextMonthDaysColor = Color.Gray
 
         ' Only trimmed text of exactly 10 characters is passed on; empty text or any other length
         ' leaves the picker's own default.
-        If Text.Trim.Length = 10 Then _drm.SelectedDate = Text
+        If Text.Trim.Length = 10 Then _picker.SelectedDate = Text
         _popup.AutoSize = False
         _popup.Size = New Size(212, 230)
         _popup.Show(Me)
@@ -124,7 +124,7 @@ Public Class DatePicker : Inherits CALRIVIO.Windows.Forms.Controls.TextBox
     End Sub
     Private Sub GetText() Handles _popup.Closed
         ' Nothing leaves the box unchanged when the popup closes without a choice.
-        If _drm.SelectedDate IsNot Nothing Then Text = _drm.SelectedDate.ToString
+        If _picker.SelectedDate IsNot Nothing Then Text = _picker.SelectedDate.ToString
     End Sub
 #End Region
 #Region "Constructor"
