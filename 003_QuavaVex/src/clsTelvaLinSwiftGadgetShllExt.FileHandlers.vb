@@ -40,7 +40,7 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
     End Sub
 
     ''' <summary>
-    ''' Every error is swallowed, and then the menus are not disposed.
+    ''' Every error is logged, and then the menus are not disposed.
     ''' </summary>
     Public Sub _MatchName()
 
@@ -403,7 +403,7 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
     End Sub
 
     ''' <summary>
-    ''' Same rules as _SortImagesBySize, but errors are dropped without logging.
+    ''' Same rules as _SortImagesBySize.
     ''' </summary>
     Public Sub _SortByDate()
 
