@@ -112,6 +112,7 @@ Public Class CalendarTests
     <InlineData("1404/06/31", True, True)>
     <InlineData("1404/7/1", True, False)>
     <InlineData("1330/01/01", False, False)>
+    <InlineData("13a9/01/01", False, False)>
     <InlineData("", False, False)>
     Public Sub SunCalendarChecksShamsiDatesAndTheirStyle(text As String, isShamsi As Boolean, isStyle As Boolean)
         Assert.Equal(isShamsi, Sun.IsShamsi(text))
@@ -123,6 +124,7 @@ Public Class CalendarTests
     <InlineData("7:5", True, "07:05")>
     <InlineData("24:00", False, "24:00")>
     <InlineData("7", False, "---")>
+    <InlineData("ab:30", False, "00:30")>
     Public Sub SunCalendarChecksAndFormatsTimes(text As String, isTime As Boolean, formatted As String)
         Assert.Equal(isTime, Sun.IsTime(text))
         Assert.Equal(formatted, Sun.TimeFormat(text))

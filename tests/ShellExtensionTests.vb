@@ -35,9 +35,12 @@ Public Class ShellExtensionTests
         Directory.Delete(_Root, True)
     End Sub
 
+    Private Shared Function DataFile(name As String) As String
+        Return Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "TelvaLin (Modern Software Technology)", "TelvaLin Swift Gadget", name)
+    End Function
+
     Private Function Written(name As String) As String
-        Dim f = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "TelvaLin (Modern Software Technology)", "TelvaLin Swift Gadget", name)
-        Return If(File.Exists(f), File.ReadAllText(f), Nothing)
+        Return If(File.Exists(DataFile(name)), File.ReadAllText(DataFile(name)), Nothing)
     End Function
 
     Private Shared Function AskForMenu(selection As String(), folder As String) As ContextMenuStrip
@@ -68,12 +71,20 @@ Public Class ShellExtensionTests
     <Fact>
     Public Sub ClickWithSwgdeRunningHandsSelectionOver()
         StartSwgde()
-        AskForMenu(_Files, "").Items(0).PerformClick()
+        Dim menu = AskForMenu(_Files, "")
+        menu.Items(0).PerformClick()
 
         Assert.Equal(_Files, Written("List.dll").Split({vbNewLine}, StringSplitOptions.None))
         Assert.Equal("", Written("Path.dll"))
         Assert.Equal(New TelvaLinSecurity().EncryptTextU(53, 2), Written("Cmd.dll"))
         Assert.Equal("53;2", Decoded(Written("Cmd.dll")))
+
+        ' A List.dll that can't be written (a folder stands in its place) ends the click after a
+        ' few tries, and no Cmd.dll is left for swgde to act on.
+        File.Delete(DataFile("List.dll"))
+        Directory.CreateDirectory(DataFile("List.dll"))
+        Assert.True(Task.Run(Sub() menu.Items(0).PerformClick()).Wait(10000))
+        Assert.Null(Written("Cmd.dll"))
     End Sub
 
     <Fact>

@@ -122,7 +122,7 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
             Return Nothing
         End Try
     End Function
-    Private Sub OpenMenu() Handles _MainContainer.Click
+    Private Sub OpenMenu()
         Dim security As New TelvaLinSecurity
         ' The same folder as in CreateMenu, created again in case it was removed since then.
         Dim swgPath As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\TelvaLin (Modern Software Technology)\TelvaLin Swift Gadget\"
@@ -130,8 +130,10 @@ Partial Public Class clsTelvaLinSwiftGadgetShllExt
         If FileSystem.DirectoryExists(swgPath) = False Then Directory.CreateDirectory(swgPath)
 
         Dim dll As String
-' Each file step jumps back to its own label on any exception, so the method only moves on once
-' that step has succeeded.
+        Dim tries As Integer = 0
+' Each file step jumps back to its own label on an exception, so the method only moves on once
+' that step has succeeded. After ten failed tries in all, or a Cancel in the delete's error dialog,
+' nothing more is written.
 RetryDelete:
         Try
             ' Cmd.dll is removed first and written last. When it appears again, List.dll and
@@ -139,19 +141,33 @@ RetryDelete:
             If FileSystem.FileExists(swgPath & "Cmd.dll") = True Then
                 FileSystem.DeleteFile(swgPath & "Cmd.dll", UIOption.OnlyErrorDialogs, RecycleOption.DeletePermanently)
             End If
-        Catch ex As Exception : GoTo RetryDelete : End Try
+        Catch ex As Exception : If _TryAgain(tries, ex) Then GoTo RetryDelete Else Exit Sub
+        End Try
 RetryClrList:
         ' The list is written with one path per line.
-        Try : FileSystem.WriteAllText(swgPath & "List.dll", Join(_PathList.ToArray, vbNewLine), False) : Catch ex As Exception : GoTo RetryClrList : End Try
+        Try : FileSystem.WriteAllText(swgPath & "List.dll", Join(_PathList.ToArray, vbNewLine), False) : Catch ex As Exception : If _TryAgain(tries, ex) Then GoTo RetryClrList Else Exit Sub
+        End Try
 RetryClrPath:
-        Try : FileSystem.WriteAllText(swgPath & "Path.dll", "", False) : Catch ex As Exception : GoTo RetryClrPath : End Try
+        Try : FileSystem.WriteAllText(swgPath & "Path.dll", "", False) : Catch ex As Exception : If _TryAgain(tries, ex) Then GoTo RetryClrPath Else Exit Sub
+        End Try
 
         ' Both the code and the entry count are encoded, for example 53 with 3 selected paths.
         dll = security.EncryptTextU(_mdCode, _PathList.Count)
 RetryCmdDLL:
-        Try : FileSystem.WriteAllText(swgPath & "Cmd.dll", dll, False) : Catch ex As Exception : GoTo RetryCmdDLL : End Try
+        Try : FileSystem.WriteAllText(swgPath & "Cmd.dll", dll, False) : Catch ex As Exception : If _TryAgain(tries, ex) Then GoTo RetryCmdDLL Else Exit Sub
+        End Try
 
     End Sub
+    ''' <summary>
+    ''' Counts a failed OpenMenu file step. Unless it was the tenth, or the user cancelled, it waits a
+    ''' tenth of a second and returns True, so the step is tried again.
+    ''' </summary>
+    Private Shared Function _TryAgain(ByRef tries As Integer, ex As Exception) As Boolean
+        tries += 1
+        If tries >= 10 OrElse TypeOf ex Is OperationCanceledException Then Return False
+        Threading.Thread.Sleep(100)
+        Return True
+    End Function
     Function IsRunning()
         Dim processes() As Process
         ' The ".vshost" name is the Visual Studio hosting process, so a debug run also counts as
@@ -180,7 +196,8 @@ RetryCmdDLL:
                 .StartInfo.WorkingDirectory = My.Application.Info.DirectoryPath & "\"
                 ' The "runas" verb makes Windows ask for elevation before starting the app.
                 .StartInfo.Verb = "runas"
-                .Start()
+                ' Declining the prompt makes Start fail with error 1223, and swgde stays stopped.
+                Try : .Start() : Catch ex As System.ComponentModel.Win32Exception When ex.NativeErrorCode = 1223 : End Try
             End With
         End If
 

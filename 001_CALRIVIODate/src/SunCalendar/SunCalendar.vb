@@ -1016,7 +1016,7 @@ Public Module SunCalendar
         Select Case InTime
             Case Else
                 If InTime.Split(CChar(":")).Length <> 2 Then IsTime = False : Exit Select
-                ' A non-numeric hour or minute makes CDbl throw instead of returning False.
+                If Not IsNumeric(TimeSplit(InTime, ShSplitTime.Hour)) Or Not IsNumeric(TimeSplit(InTime, ShSplitTime.Minute)) Then IsTime = False : Exit Select
                 If CDbl(TimeSplit(InTime, ShSplitTime.Hour)) < 0 Or CDbl(TimeSplit(InTime, ShSplitTime.Hour)) > 23 Or CDbl(TimeSplit(InTime, ShSplitTime.Minute)) < 0 Or CDbl(TimeSplit(InTime, ShSplitTime.Minute)) > 59 Then Return False Else Return True
 
 
@@ -1127,8 +1127,7 @@ Public Module SunCalendar
                 End If
             Next i
             If YearOk And MonthOk And DayOk Then
-                ' CDbl throws on a non-digit piece of the right length, such as "13a9/01/01",
-                ' instead of returning False.
+                If Not (IsNumeric(y) And IsNumeric(m) And IsNumeric(d)) Then Return False
                 If CDbl(y) >= 1331 And CDbl(m) >= 1 And CDbl(m) <= 12 And CDbl(d) >= 1 And CDbl(d) <= 31 Then rtn = True
             Else
                 rtn = False
